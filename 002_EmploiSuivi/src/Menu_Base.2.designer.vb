@@ -1,0 +1,50 @@
+Partial Class Menu_Base
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents contact_sur_site As System.Windows.Forms.RadioButton
+    Friend WithEvents nom_contact_offre As System.Windows.Forms.TextBox
+    Friend WithEvents nom_societe_offre As System.Windows.Forms.ListBox
+    Friend WithEvents numero_offre As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents bt_nouvelle_societe_offre As System.Windows.Forms.Button
+    Friend WithEvents TextBox24 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox16 As System.Windows.Forms.TextBox
+    Friend WithEvents Panel_Impressions As System.Windows.Forms.Panel
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ImpressionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImprimerLesOFFRESToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImprimerLesRELANCESToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImprimerLesSOCIÉTÉSToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportationsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExporterLesOFFRESToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExporterLesRELANCESToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExporterLesSOCIÉTÉSToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportationsPDFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportationOFFRESPDFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportationRELANCESPDFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportationSOCIÉTÉSPDFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel_Sauvegarde As System.Windows.Forms.Panel
+    Friend WithEvents TextBox25 As System.Windows.Forms.TextBox
+    Friend WithEvents bt_parcourir_sauvegarde As System.Windows.Forms.Button
+    Friend WithEvents TextBox26 As System.Windows.Forms.TextBox
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents bt_sauver_sauvegarde As System.Windows.Forms.Button
+    Friend WithEvents Panel_Restauration As System.Windows.Forms.Panel
+    Friend WithEvents bt_retaurer_restauration As System.Windows.Forms.Button
+    Friend WithEvents TextBox27 As System.Windows.Forms.TextBox
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents TextBox28 As System.Windows.Forms.TextBox
+    Friend WithEvents MenuStrip2 As System.Windows.Forms.MenuStrip
+    Friend WithEvents AjoutDuneAdresseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ListerLesAdressesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ModifierDesAdressesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuStrip3 As System.Windows.Forms.MenuStrip
+    Friend WithEvents AjoutDuneOffreToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ListerLesOffresToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SupprimerDesOffresToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel_Relances As System.Windows.Forms.Panel
+End Class

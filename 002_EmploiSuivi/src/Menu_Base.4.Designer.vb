@@ -1,0 +1,54 @@
+Partial Class Menu_Base
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As ToolStripMenuItem
+    Friend WithEvents MenuStrip6 As MenuStrip
+    Friend WithEvents ToolStripMenuItem4 As ToolStripMenuItem
+    Friend WithEvents MenuToolStripMenuItem4 As ToolStripMenuItem
+    Friend WithEvents AideToolStripMenuItem4 As ToolStripMenuItem
+    Friend WithEvents MenuStrip7 As MenuStrip
+    Friend WithEvents ToolStripMenuItem6 As ToolStripMenuItem
+    Friend WithEvents MenuStrip9 As MenuStrip
+    Friend WithEvents ToolStripMenuItem10 As ToolStripMenuItem
+    Friend WithEvents bt_parcourir_restauration As Button
+    Friend WithEvents TextBox37 As TextBox
+    Friend WithEvents Label13 As Label
+    Friend WithEvents Button49 As Button
+    Friend WithEvents Label14 As Label
+    Friend WithEvents CheckBox2 As CheckBox
+    Friend WithEvents CheckBox1 As CheckBox
+    Friend WithEvents ListBox1 As ListBox
+    Friend WithEvents Label68 As Label
+    Friend WithEvents Label74 As Label
+    Friend WithEvents ListBox2 As ListBox
+    Friend WithEvents Label85 As Label
+    Friend WithEvents Label86 As Label
+    Friend WithEvents ListBox3 As ListBox
+    Friend WithEvents Panel6 As Panel
+    Friend WithEvents Panel5 As Panel
+    Friend WithEvents Panel4 As Panel
+    Friend WithEvents Panel7 As Panel
+    Friend WithEvents FermerToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Label87 As Label
+    Friend WithEvents Label30 As Label
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents Timer2 As Timer
+    Friend WithEvents Label88 As Label
+    Friend WithEvents Label89 As Label
+    Friend WithEvents Timer3 As Timer
+    Friend WithEvents Panel8 As Panel
+    Friend WithEvents ComboBox1 As ComboBox
+    Friend WithEvents ComboBox2 As ComboBox
+    Friend WithEvents Label10 As Label
+    Friend WithEvents Label31 As Label
+    Friend WithEvents Label71 As Label
+    Friend WithEvents ListBox4 As ListBox
+    Friend WithEvents TextBox32 As TextBox
+    Friend WithEvents Label72 As Label
+    Friend WithEvents Label91 As Label
+    Friend WithEvents Label73 As Label
+    Friend WithEvents TextBox33 As TextBox
+    Friend WithEvents Label93 As Label
+    Friend WithEvents ListBox5 As ListBox
+End Class

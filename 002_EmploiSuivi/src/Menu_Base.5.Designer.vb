@@ -1,0 +1,56 @@
+Partial Class Menu_Base
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents TextBox34 As System.Windows.Forms.TextBox
+    Friend WithEvents Mail_Utilisateur_Saisie As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox44 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox43 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox42 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox38 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox39 As System.Windows.Forms.TextBox
+    Friend WithEvents complement_adresse_utilisateur_saisie As System.Windows.Forms.TextBox
+    Friend WithEvents Label94 As System.Windows.Forms.Label
+    Friend WithEvents TextBox40 As System.Windows.Forms.TextBox
+    Friend WithEvents Telephone_utilisateur_saisie As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox41 As System.Windows.Forms.TextBox
+    Friend WithEvents Label95 As System.Windows.Forms.Label
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents OuvrirToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FermerToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MiniToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SiteToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ForumToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AideToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer4 As System.Windows.Forms.Timer
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents Button12 As System.Windows.Forms.Button
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+    Friend WithEvents Bt_Lister_Offres As System.Windows.Forms.Button
+    Friend WithEvents Bt_Lister_Societes As System.Windows.Forms.Button
+    Friend WithEvents Bt_Lister_Relances As System.Windows.Forms.Button
+    Friend WithEvents Button13 As System.Windows.Forms.Button
+    Friend WithEvents Panel_Menu As System.Windows.Forms.Panel
+    Friend WithEvents MenuStrip8 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProblématiqueOffresEtRelancesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Button_Don As System.Windows.Forms.Button
+    Friend WithEvents Label96 As System.Windows.Forms.Label
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents Button14 As System.Windows.Forms.Button
+    Friend WithEvents Button15 As System.Windows.Forms.Button
+    Friend WithEvents Button16 As System.Windows.Forms.Button
+    Friend WithEvents Button17 As System.Windows.Forms.Button
+End Class

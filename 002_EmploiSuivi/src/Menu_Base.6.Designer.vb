@@ -1,0 +1,53 @@
+Partial Class Menu_Base
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Button18 As System.Windows.Forms.Button
+    Friend WithEvents Button19 As System.Windows.Forms.Button
+    Friend WithEvents Button20 As System.Windows.Forms.Button
+    Friend WithEvents Button21 As System.Windows.Forms.Button
+    Friend WithEvents Button22 As System.Windows.Forms.Button
+    Friend WithEvents Button23 As System.Windows.Forms.Button
+    Friend WithEvents Label97 As System.Windows.Forms.Label
+    Friend WithEvents But_Saisies As System.Windows.Forms.Button
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents Timer5 As System.Windows.Forms.Timer
+    Friend WithEvents TextBox12 As System.Windows.Forms.TextBox
+    Friend WithEvents Button25 As System.Windows.Forms.Button
+    Friend WithEvents Button24 As System.Windows.Forms.Button
+    Friend WithEvents PrincipeDeFonctionnementToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AnnuaireSociétésToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel_Annuaire As System.Windows.Forms.Panel
+    Friend WithEvents TextBox50 As System.Windows.Forms.TextBox
+    Friend WithEvents MenuStrip10 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GHToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KLToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MNToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OPToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents QRToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents STToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UVToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WXToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem14 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem21 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToutesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents List_Nom_Societes As System.Windows.Forms.ListBox
+    Friend WithEvents Label98 As System.Windows.Forms.Label
+    Friend WithEvents Label99 As System.Windows.Forms.Label
+    Friend WithEvents Label100 As System.Windows.Forms.Label
+    Friend WithEvents Label101 As System.Windows.Forms.Label
+    Friend WithEvents Label102 As System.Windows.Forms.Label
+    Friend WithEvents Label103 As System.Windows.Forms.Label
+    Friend WithEvents TextBox13 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox14 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox21 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox45 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox46 As TextBox
+    Friend WithEvents TextBox47 As TextBox
+    Friend WithEvents Label104 As Label
+End Class

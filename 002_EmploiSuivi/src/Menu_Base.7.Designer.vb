@@ -1,0 +1,57 @@
+Partial Class Menu_Base
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label105 As Label
+    Friend WithEvents Label106 As Label
+    Friend WithEvents Label107 As Label
+    Friend WithEvents Label108 As Label
+    Friend WithEvents Label109 As Label
+    Friend WithEvents Button26 As Button
+    Friend WithEvents Button27 As Button
+    Friend WithEvents Button28 As Button
+    Friend WithEvents LinkLabel1 As LinkLabel
+    Friend WithEvents IcôneBarreDesTâchesToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PortabilitéToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ImprimerLesSUIVISToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ExporterLesSUIVISVersExcelToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ExportationSUIVISVersPDFToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PagePrincipaleToolStripMenuItem5 As ToolStripMenuItem
+    Friend WithEvents HomeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents HomeToolStripMenuItem5 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem13 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem16 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem17 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem18 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem19 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem20 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem15 As ToolStripMenuItem
+    Friend WithEvents Button29 As Button
+    Friend WithEvents GroupBox2 As GroupBox
+    Friend WithEvents TextBox48 As TextBox
+    Friend WithEvents Label111 As Label
+    Friend WithEvents Label53 As Label
+    Friend WithEvents PictureBox2 As PictureBox
+    Friend WithEvents TextBox49 As TextBox
+    Friend WithEvents Label110 As Label
+    Friend WithEvents Timer6 As Timer
+    Friend WithEvents GB_DATE As GroupBox
+    Friend WithEvents Label92 As Label
+    Friend WithEvents Label66 As Label
+    Friend WithEvents Label40 As Label
+    Friend WithEvents Label32 As Label
+    Friend WithEvents Label23 As Label
+    Friend WithEvents Label22 As Label
+    Friend WithEvents Label17 As Label
+    Friend WithEvents Label16 As Label
+    Friend WithEvents Label12 As Label
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents MonthCalendar1 As MonthCalendar
+    Friend WithEvents date_offre As Label
+    Friend WithEvents Label129 As Label
+    Friend WithEvents Label128 As Label
+    Friend WithEvents Label127 As Label
+    Friend WithEvents TextBox54 As TextBox
+End Class

@@ -1,0 +1,54 @@
+Partial Class Menu_Base
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents bt_a_propos As System.Windows.Forms.Button
+    Friend WithEvents bt_liens As System.Windows.Forms.Button
+    Friend WithEvents bt_editions As System.Windows.Forms.Button
+    Friend WithEvents bt_societes As System.Windows.Forms.Button
+    Friend WithEvents bt_relances As System.Windows.Forms.Button
+    Friend WithEvents bt_offres As System.Windows.Forms.Button
+    Friend WithEvents Panel_parametres As System.Windows.Forms.Panel
+    Friend WithEvents titre_parametres As System.Windows.Forms.TextBox
+    Friend WithEvents Nom_utilisateur As System.Windows.Forms.TextBox
+    Friend WithEvents code_postal_utilisateur As System.Windows.Forms.TextBox
+    Friend WithEvents adresse_utilisateur As System.Windows.Forms.TextBox
+    Friend WithEvents Prenom_utilisateur As System.Windows.Forms.TextBox
+    Friend WithEvents numero_utilisateur_saisie As System.Windows.Forms.TextBox
+    Friend WithEvents ville_utilisateur_saisie As System.Windows.Forms.TextBox
+    Friend WithEvents code_postal_utilisateur_saisie As System.Windows.Forms.TextBox
+    Friend WithEvents adresse_utilisateur_saisie As System.Windows.Forms.TextBox
+    Friend WithEvents prenom_utilisateur_saisie As System.Windows.Forms.TextBox
+    Friend WithEvents nom_utilisateur_saisie As System.Windows.Forms.TextBox
+    Friend WithEvents ville_utilisateur As System.Windows.Forms.TextBox
+    Friend WithEvents relance_utilisateur_saisie As System.Windows.Forms.ListBox
+    Friend WithEvents duree_relances_utilisateur As System.Windows.Forms.TextBox
+    Friend WithEvents bt_valider_parametres As System.Windows.Forms.Button
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents nbr_relances_utilisateur_saisie As System.Windows.Forms.ListBox
+    Friend WithEvents nbr_relances_utilisateur As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox7 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox6 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox8 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox15 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox11 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox10 As System.Windows.Forms.TextBox
+    Friend WithEvents bt_quitter As System.Windows.Forms.Button
+    Friend WithEvents bt_sauvegarde As System.Windows.Forms.Button
+    Friend WithEvents bt_restauration As System.Windows.Forms.Button
+    Friend WithEvents bt_parametres As System.Windows.Forms.Button
+    Friend WithEvents bt_vider_parametres As System.Windows.Forms.Button
+    Friend WithEvents TextBox19 As System.Windows.Forms.TextBox
+    Friend WithEvents mdp2 As System.Windows.Forms.TextBox
+    Friend WithEvents mdp1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox18 As System.Windows.Forms.TextBox
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,50 @@
+Partial Class OFFRES_Modifiers
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DataGridView1 As DataGridView
+    Friend WithEvents bt_modifier_offres_fermer As Button
+    Friend WithEvents bt_modifier_offres_sauver As Button
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Label10 As Label
+    Friend WithEvents Label9 As Label
+    Friend WithEvents MenuStrip1 As MenuStrip
+    Friend WithEvents AideSpécifiqueToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Box_Choix As GroupBox
+    Friend WithEvents Label34 As Label
+    Friend WithEvents RadioButton_vider As RadioButton
+    Friend WithEvents RadioButton_refus As RadioButton
+    Friend WithEvents RadioButton_non As RadioButton
+    Friend WithEvents RadioButton_oui As RadioButton
+    Friend WithEvents quitter_choix As Button
+    Friend WithEvents LinkLabel1 As LinkLabel
+    Friend WithEvents Label12 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Label13 As Label
+    Friend WithEvents Label14 As Label
+    Friend WithEvents CodesCouleursToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents FermerToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents RadioButton_RF As RadioButton
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label15 As Label
+    Friend WithEvents Label16 As Label
+    Friend WithEvents Timer1 As Timer
+    Friend WithEvents Timer2 As Timer
+    Friend WithEvents Label25 As Label
+    Friend WithEvents Label19 As Label
+    Friend WithEvents Label18 As Label
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents Label7 As Label
+    Friend WithEvents PictureBox2 As PictureBox
+    Friend WithEvents Label17 As Label
+    Friend WithEvents numero_offre As DataGridViewTextBoxColumn
+    Friend WithEvents Origine As DataGridViewTextBoxColumn
+    Friend WithEvents libelle_offre As DataGridViewTextBoxColumn
+    Friend WithEvents nom_societe_offre As DataGridViewTextBoxColumn
+    Friend WithEvents contact_offre As DataGridViewTextBoxColumn
+    Friend WithEvents type_contact_offre As DataGridViewTextBoxColumn
+End Class

@@ -1,0 +1,54 @@
+Partial Class Relances_Lister
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents bt_relances_offres_fermer As Button
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents bt_relances_offres_export_pdf As Button
+    Friend WithEvents bt_relances_offres_export_excel As Button
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents MenuStrip1 As MenuStrip
+    Friend WithEvents AperçuImpressionToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ImprimerToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ParamètresImpressionToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AideToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents FermerToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PrintDialog1 As PrintDialog
+    Friend WithEvents PageSetupDialog1 As PageSetupDialog
+    Friend WithEvents PrintPreviewDialog1 As PrintPreviewDialog
+    Friend WithEvents Label1 As Label
+    Friend WithEvents PageSetupDialog2 As PageSetupDialog
+    Friend WithEvents PrintDialog2 As PrintDialog
+    Friend WithEvents ExportExcelToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ExportPdfToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents LinkLabel1 As LinkLabel
+    Friend WithEvents Label12 As Label
+    Friend WithEvents CodesCouleursToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Label5 As Label
+    Friend WithEvents TextBox1 As TextBox
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label19 As Label
+    Friend WithEvents Label18 As Label
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents Label16 As Label
+    Friend WithEvents Label25 As Label
+    Friend WithEvents PictureBox2 As PictureBox
+    Friend WithEvents Label17 As Label
+    Friend WithEvents numero_offre As DataGridViewTextBoxColumn
+    Friend WithEvents Origine As DataGridViewTextBoxColumn
+    Friend WithEvents libelle_offre As DataGridViewTextBoxColumn
+    Friend WithEvents nom_societe_offre As DataGridViewTextBoxColumn
+    Friend WithEvents contact_offre As DataGridViewTextBoxColumn
+    Friend WithEvents type_contact_offre As DataGridViewTextBoxColumn
+    Friend WithEvents date_1_offre As DataGridViewTextBoxColumn
+    Friend WithEvents rep1_offre As DataGridViewTextBoxColumn
+    Friend WithEvents date2_offre As DataGridViewTextBoxColumn
+    Friend WithEvents reponse2_offre As DataGridViewTextBoxColumn
+    Friend WithEvents date3_offre As DataGridViewTextBoxColumn
+    Friend WithEvents reponse3_offre As DataGridViewTextBoxColumn
+    Friend WithEvents date_buttoir_offre As DataGridViewTextBoxColumn
+    Friend WithEvents Doc_offre As DataGridViewImageColumn
+    Friend WithEvents Doc_Reponse As DataGridViewImageColumn
+End Class

@@ -1,0 +1,52 @@
+Partial Class SUIVIS_Lister
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents AperçuImpressionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImprimerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ParamètresImpressionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportExcelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportPdfToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AideToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CodesCouleursToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FermerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents bt_lister_suivis_export_pdf As System.Windows.Forms.Button
+    Friend WithEvents bt_lister_suivis_export_excel As System.Windows.Forms.Button
+    Friend WithEvents bt_modif_suivis_fermer As System.Windows.Forms.Button
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents PageSetupDialog1 As System.Windows.Forms.PageSetupDialog
+    Friend WithEvents PrintPreviewDialog1 As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Timer1 As Timer
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents numero_offre As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Origine As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents libelle_offre As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents nom_societe_offre As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents contact_offre As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents type_contact_offre As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents date_0_offre As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents rep_0_offre As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents relance1_offre As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents reponse1_offre As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents relance2_offre As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents reponse2_offre As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents date_buttoir_offre As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents doc_offre As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents Doc_Reponse As System.Windows.Forms.DataGridViewImageColumn
+End Class
