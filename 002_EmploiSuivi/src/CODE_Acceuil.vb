@@ -49,7 +49,7 @@ Public Class CODE_Acceuil
 
             ' The user's file lives in a folder named after the code, for example ABCD1234 gives
             ' <appdir>\files\ABCD1234\ABCD1234.fic.
-            nom_fichier = My.Application.Info.DirectoryPath & "\files\" & code_utilisateur.Text & "\" & code_utilisateur.Text & ".fic"
+            nom_fichier = My.Application.Info.DirectoryPath & "/files/" & code_utilisateur.Text & "/" & code_utilisateur.Text & ".fic"
 
             erreur = True
 
@@ -62,7 +62,7 @@ Public Class CODE_Acceuil
                 ' The path is relative to the current directory, not to the application folder
                 ' used above. The file is overwritten on each sign-in with the last code, and its
                 ' presence suppresses the first-use message in Code_Load.
-                FileOpen(1, "files\flag_code.fic", OpenMode.Output)
+                FileOpen(1, "files/flag_code.fic", OpenMode.Output)
                 Print(1, cde_Utl)
                 FileClose(1)
 
@@ -83,7 +83,7 @@ Public Class CODE_Acceuil
             Dim ligne As String = "Erreur dans le code : log_code_0   -   " + ex.ToString
 
             'Stocke la valeur ligne dans un fichier
-            FileOpen(1, "erreurs\log_code_0.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_code_0.txt", OpenMode.Output)
             Print(1, ligne)
             FileClose(1)
 
@@ -104,7 +104,7 @@ Public Class CODE_Acceuil
 
         Label3.Text = copyright
 
-        Dim programPath As String = My.Application.Info.DirectoryPath + "\erreurs\"
+        Dim programPath As String = My.Application.Info.DirectoryPath + "/erreurs/"
         If (Directory.Exists(programPath)) Then
             ' From here until the next On Error, any failure jumps to SortirAvecErreur, which
             ' shows the administrator-rights message and ends the process. This also covers
@@ -114,7 +114,7 @@ Public Class CODE_Acceuil
             For Each f As String In Directory.GetFiles(programPath)
                 File.Delete(f)
             Next
-            FileOpen(1, "erreurs\ATTENTION.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/ATTENTION.txt", OpenMode.Output)
             Print(1, line)
             FileClose(1)
         End If
@@ -212,7 +212,7 @@ SortirPasDeConnexion:
 
 
         ' The first-use hint appears only while no sign-in has yet written flag_code.fic.
-        If File.Exists("files\flag_code.fic") = False Then
+        If File.Exists("files/flag_code.fic") = False Then
             My.Computer.Audio.Play("sons\button-31.wav")
             MsgBox("INFORMATION:" + vbLf + "PREMIÈRE UTILISATION de EMPLOI Suivi :" + vbLf + "  Pour cette première utilisation, vous allez devoir" + vbLf + "  Cliquez sur le Bouton [Nouvel Utilisateur] afin de" + vbLf + "  Créer votre Nouveau Compte." + vbLf + " " + vbLf + "- A tout moment vous pouvez être aidé en cliquant sur le" + vbLf + "  petit bouton [Aide] dans le menu du haut.", MsgBoxStyle.OkOnly, "INFORMATION PREMIÈRE UTILISATION")
         End If
@@ -266,13 +266,13 @@ SortirAvecErreur2:
 
                 End If
 
-                nom_fichier = My.Application.Info.DirectoryPath & "\files\" & code_utilisateur.Text & "\" & code_utilisateur.Text & ".fic"
+                nom_fichier = My.Application.Info.DirectoryPath & "/files/" & code_utilisateur.Text & "/" & code_utilisateur.Text & ".fic"
 
                 erreur = True
                 If erreur = My.Computer.FileSystem.FileExists(nom_fichier) Then  ' Partie pour tester L'EXISTENCE du fichier "nom_fichier".
 
                     Dim cde_Utl As String = code_utilisateur.Text
-                    FileOpen(1, "files\flag_code.fic", OpenMode.Output)
+                    FileOpen(1, "files/flag_code.fic", OpenMode.Output)
                     Print(1, cde_Utl)
                     FileClose(1)
 
@@ -293,7 +293,7 @@ SortirAvecErreur2:
             Dim ligne As String = "Erreur dans le code : log_code_1   -   " + ex.ToString
 
             'Stocke la valeur ligne dans un fichier
-            FileOpen(1, "erreurs\log_code_1.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_code_1.txt", OpenMode.Output)
             Print(1, ligne)
             FileClose(1)
 

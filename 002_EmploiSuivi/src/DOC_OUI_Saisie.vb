@@ -175,7 +175,7 @@ Public Class DOC_OUI_Saisie
                 Dim img As Image
                 ' The image path is built from the application folder. The "files\", "sons\" and
                 ' "Aides\" paths are relative, so they depend on the current directory.
-                img = Image.FromFile(My.Application.Info.DirectoryPath + "\images\Rond_Rouge.png")
+                img = Image.FromFile(My.Application.Info.DirectoryPath + "/images/Rond_Rouge.png")
 
                 'Modif de l'image du Cercle - ROND_ROUGE dans Col 14 de la Ligne
                 OFFRES_Modifiers.DataGridView1.Rows(Ligne_doc).Cells(14).Value = img
@@ -204,7 +204,7 @@ Public Class DOC_OUI_Saisie
 
             'Modif de l'image du Cercle - ROND_VERT dans Col 14 de la Ligne
             Dim img As Image
-            img = Image.FromFile(My.Application.Info.DirectoryPath + "\images\Rond_Vert.png")
+            img = Image.FromFile(My.Application.Info.DirectoryPath + "/images/Rond_Vert.png")
             ' The green mark is set before the file is written, so it does not confirm that the
             ' write worked.
             OFFRES_Modifiers.DataGridView1.Rows(Ligne_doc).Cells(14).Value = img
@@ -223,7 +223,7 @@ Public Class DOC_OUI_Saisie
 
             ' The file is chosen by numero_code, not by numero_doc_offre, so every OUI record for
             ' that code builds up in one file.
-            nom_fichier = "files\" & numero_code & "\" & numero_code & "_OUI.fic"
+            nom_fichier = "files/" & numero_code & "/" & numero_code & "_OUI.fic"
             ' File number 1 is reused for each open in turn, so every FileOpen needs the matching
             ' FileClose before the next one. Input mode throws if the _OUI.fic file does not exist
             ' yet, and then nothing below runs.
@@ -278,7 +278,7 @@ Public Class DOC_OUI_Saisie
             flag_sauve = flag_sauve + 1
 
             ' The counter file is overwritten with the new total after each successful save.
-            nom_fichier = "files\" & numero_code & "\" & numero_code & "_flag_sauve.fic"
+            nom_fichier = "files/" & numero_code & "/" & numero_code & "_flag_sauve.fic"
             FileOpen(1, nom_fichier, OpenMode.Output)
             Print(1, flag_sauve)
             FileClose(1)
@@ -351,7 +351,7 @@ Public Class DOC_OUI_Saisie
                 'PAS DE COLLAGE / PAS de DOCUMENT ==> pas de sauvegarde
 
                 Dim img As Image
-                img = Image.FromFile(My.Application.Info.DirectoryPath + "\images\Rond_Rouge.png")
+                img = Image.FromFile(My.Application.Info.DirectoryPath + "/images/Rond_Rouge.png")
 
                 'Modif de l'image du Cercle - ROND_ROUGE dans Col 14 de la Ligne
                 OFFRES_Modifiers.DataGridView1.Rows(Ligne_doc).Cells(14).Value = img
@@ -380,7 +380,7 @@ Public Class DOC_OUI_Saisie
             Call flag_code_input()
 
             Dim img As Image
-            img = Image.FromFile(My.Application.Info.DirectoryPath + "\images\Rond_Vert.png")
+            img = Image.FromFile(My.Application.Info.DirectoryPath + "/images/Rond_Vert.png")
             OFFRES_Modifiers.DataGridView1.Rows(Ligne_doc).Cells(14).Value = img
 
             '----------------------------------------------------------------------------------------------------------------------------------------------------------------
@@ -395,7 +395,7 @@ Public Class DOC_OUI_Saisie
 
             fic_equiv_code = ""
 
-            nom_fichier = "files\" & numero_code & "\" & numero_code & "_OUI.fic"
+            nom_fichier = "files/" & numero_code & "/" & numero_code & "_OUI.fic"
             FileOpen(1, nom_fichier, OpenMode.Input)
             Do Until EOF(1)
 
@@ -441,7 +441,7 @@ Public Class DOC_OUI_Saisie
             'Compteur des sauvegardes pour le rappel de la Sauvegarde
             flag_sauve = flag_sauve + 1
 
-            nom_fichier = "files\" & numero_code & "\" & numero_code & "_flag_sauve.fic"
+            nom_fichier = "files/" & numero_code & "/" & numero_code & "_flag_sauve.fic"
             FileOpen(1, nom_fichier, OpenMode.Output)
             Print(1, flag_sauve)
             FileClose(1)

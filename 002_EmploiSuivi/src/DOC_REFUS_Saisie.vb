@@ -126,7 +126,7 @@ Public Class DOC_REFUS_Saisie
             End If
             If MsgBox("ATTENTION:" & Chr(10) & "- PAS de TEXTE COLLÉ / Fenêtre Texte VIDE:" & Chr(10) & "- Vous avez accepté de Mémoriser le Texte de la RÉPONSE [REFUS]." & Chr(10) & "  En Répondant ici par NON, vous ne sauverez pas ce Texte et" & Chr(10) & "  ne pourrez pas le consulter par la suite !" & Chr(10) & Chr(10) & "- Voulez-vous Coller le Texte de RÉPONSE [REFUS] ?",
                           MsgBoxStyle.YesNo, "ATTENTION") = MsgBoxResult.No Then
-                rondrouge = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                rondrouge = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                 ' Column 14 holds the status image: red when no text is kept, green after a save.
                 OFFRES_Modifiers.DataGridView1.Rows(Ligne_doc).Cells(14).Value = rondrouge
                 ' Initialise le fondu
@@ -139,12 +139,12 @@ Public Class DOC_REFUS_Saisie
                 My.Computer.Audio.Play("sons\Valider_Saisie.wav")
             End If
             Call flag_code_input()
-            rondvert = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Vert.png")
+            rondvert = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Vert.png")
             OFFRES_Modifiers.DataGridView1.Rows(Ligne_doc).Cells(14).Value = rondvert
             Dim ligne As String
             tout = ""
             ligne = ""
-            nom_fichier = "files\" & numero_code & "\" & numero_code & "_REFUS.fic"
+            nom_fichier = "files/" & numero_code & "/" & numero_code & "_REFUS.fic"
             ' The file must already exist, because opening it for Input fails on a missing file.
             ' The whole content is read back first, since OpenMode.Output truncates it on reopen.
             FileOpen(1, nom_fichier, OpenMode.Input)
@@ -170,7 +170,7 @@ Public Class DOC_REFUS_Saisie
             FileClose(1)
 
             flag_sauve = flag_sauve + 1
-            nom_fichier = "files\" & numero_code & "\" & numero_code & "_flag_sauve.fic"
+            nom_fichier = "files/" & numero_code & "/" & numero_code & "_flag_sauve.fic"
             ' Output mode replaces the counter file, so it holds only the latest value.
             FileOpen(1, nom_fichier, OpenMode.Output)
             Print(1, flag_sauve)
@@ -216,7 +216,7 @@ Public Class DOC_REFUS_Saisie
             End If
             If MsgBox("ATTENTION:" & Chr(10) & "- PAS de TEXTE COLLÉ / Fenêtre Texte VIDE:" & Chr(10) & "- Vous avez accepté de Mémoriser le Texte de la RÉPONSE [REFUS]." & Chr(10) & "  En Répondant ici par NON, vous ne sauverez pas ce Texte et" & Chr(10) & "  ne pourrez pas le consulter par la suite !" & Chr(10) & Chr(10) & "- Voulez-vous Coller le Texte de RÉPONSE [REFUS] ?",
                           MsgBoxStyle.YesNo, "ATTENTION") = MsgBoxResult.No Then
-                rondrouge = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                rondrouge = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                 OFFRES_Modifiers.DataGridView1.Rows(Ligne_doc).Cells(14).Value = rondrouge
                 ' Initialise le fondu
                 AnimateWindow(Me.Handle.ToInt32, 1000, winHide Or winBlend)
@@ -228,12 +228,12 @@ Public Class DOC_REFUS_Saisie
                 My.Computer.Audio.Play("sons\Valider_Saisie.wav")
             End If
             Call flag_code_input()
-            rondvert = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Vert.png")
+            rondvert = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Vert.png")
             OFFRES_Modifiers.DataGridView1.Rows(Ligne_doc).Cells(14).Value = rondvert
             Dim ligne As String
             tout = ""
             ligne = ""
-            nom_fichier = "files\" & numero_code & "\" & numero_code & "_REFUS.fic"
+            nom_fichier = "files/" & numero_code & "/" & numero_code & "_REFUS.fic"
             FileOpen(1, nom_fichier, OpenMode.Input)
             Do While Not EOF(1)
                 ligne = LineInput(1).ToString
@@ -253,7 +253,7 @@ Public Class DOC_REFUS_Saisie
             FileClose(1)
 
             flag_sauve = flag_sauve + 1
-            nom_fichier = "files\" & numero_code & "\" & numero_code & "_flag_sauve.fic"
+            nom_fichier = "files/" & numero_code & "/" & numero_code & "_flag_sauve.fic"
             FileOpen(1, nom_fichier, OpenMode.Output)
             Print(1, flag_sauve)
             FileClose(1)

@@ -31,31 +31,31 @@ Public Class Doc_Ajout
             ' handled; any other value closes the dialog without marking a row. Column 13 of that
             ' grid holds the saved/not-saved image.
             If flag_fenetre = 1 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                 OFFRES_Lister.DataGridView1.Rows(ppligne).Cells(13).Value = image2
             End If
             If flag_fenetre = 2 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                 OFFRES_Modifiers.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
             If flag_fenetre = 3 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                 Recherche_Offres_par_numero.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
             If flag_fenetre = 4 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                 SUIVIS_Lister.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
             If flag_fenetre = 5 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                 SUIVIS_Modifier.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
             If flag_fenetre = 6 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                 Relances_Lister.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
             If flag_fenetre = 7 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                 Relances_Modifier.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
 
@@ -81,31 +81,31 @@ Public Class Doc_Ajout
         ' Same quit path as the Fermer menu item: confirm, mark the row red, fade out, close.
         If reponse = vbYes Then
             If flag_fenetre = 1 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                 OFFRES_Lister.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
             If flag_fenetre = 2 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                 OFFRES_Modifiers.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
             If flag_fenetre = 3 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                 Recherche_Offres_par_numero.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
             If flag_fenetre = 4 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                 SUIVIS_Lister.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
             If flag_fenetre = 5 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                 SUIVIS_Modifier.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
             If flag_fenetre = 6 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                 Relances_Lister.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
             If flag_fenetre = 7 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                 Relances_Modifier.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
 
@@ -145,31 +145,31 @@ Public Class Doc_Ajout
             ' Yes keeps the dialog open so the user can paste.
             If reponse = vbNo Then
                 If flag_fenetre = 1 Then
-                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                     OFFRES_Lister.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
                 End If
                 If flag_fenetre = 2 Then
-                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                     OFFRES_Modifiers.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
                 End If
                 If flag_fenetre = 3 Then
-                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                     Recherche_Offres_par_numero.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
                 End If
                 If flag_fenetre = 4 Then
-                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                     SUIVIS_Lister.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
                 End If
                 If flag_fenetre = 5 Then
-                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                     SUIVIS_Modifier.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
                 End If
                 If flag_fenetre = 6 Then
-                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                     Relances_Lister.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
                 End If
                 If flag_fenetre = 7 Then
-                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                     Relances_Modifier.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
                 End If
 
@@ -185,31 +185,31 @@ Public Class Doc_Ajout
             If flag_fenetre = 1 Then
                 ' Image.FromFile keeps the PNG file locked for as long as the image object is
                 ' alive, and every call loads a new copy.
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Vert.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Vert.png")
                 OFFRES_Lister.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
             If flag_fenetre = 2 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Vert.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Vert.png")
                 OFFRES_Modifiers.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
             If flag_fenetre = 3 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Vert.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Vert.png")
                 Recherche_Offres_par_numero.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
             If flag_fenetre = 4 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Vert.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Vert.png")
                 SUIVIS_Lister.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
             If flag_fenetre = 5 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Vert.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Vert.png")
                 SUIVIS_Modifier.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
             If flag_fenetre = 6 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Vert.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Vert.png")
                 Relances_Lister.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
             If flag_fenetre = 7 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Vert.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Vert.png")
                 Relances_Modifier.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
 
@@ -220,7 +220,7 @@ Public Class Doc_Ajout
             Dim lu As String = ""
             ' These paths are relative, so they resolve against the process's current directory.
             ' The images and sounds are loaded from different bases.
-            nom_fichier = "files\" & numero_code & "\" & numero_code & "_Offre_Document.fic"
+            nom_fichier = "files/" & numero_code & "/" & numero_code & "_Offre_Document.fic"
             If System.IO.File.Exists(nom_fichier) = True Then
                 ' The whole document file is read into tout before it is reopened for Output,
                 ' because Output mode truncates the file. Reversing these steps would erase every
@@ -251,7 +251,7 @@ Public Class Doc_Ajout
             ' The save count is written back to its own file right away, so the count carries over
             ' to the next session.
             flag_sauve = flag_sauve + 1
-            nom_fichier = "files\" & numero_code & "\" & numero_code & "_flag_sauve.fic"
+            nom_fichier = "files/" & numero_code & "/" & numero_code & "_flag_sauve.fic"
             FileOpen(1, nom_fichier, OpenMode.Output)
             Print(1, flag_sauve)
             FileClose(1)
@@ -299,31 +299,31 @@ Public Class Doc_Ajout
             Dim reponse = MsgBox("ATTENTION:" + vbLf + "- PAS de TEXTE COLLÉ / Fenêtre Texte VIDE:" + vbLf + "- Vous avez accepté de Mémoriser le Texte Original de l'Offre." + vbLf + "  En Répondant ici par NON, vous ne sauverez pas ce Texte et" + vbLf + "  ne pourrez pas le consulter par la suite !" + vbLf + vbLf + "- Voulez-vous Coller le Texte Original de l'offre ?", MsgBoxStyle.YesNo, "ATTENTION")
             If reponse = vbNo Then
                 If flag_fenetre = 1 Then
-                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                     OFFRES_Lister.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
                 End If
                 If flag_fenetre = 2 Then
-                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                     OFFRES_Modifiers.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
                 End If
                 If flag_fenetre = 3 Then
-                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                     Recherche_Offres_par_numero.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
                 End If
                 If flag_fenetre = 4 Then
-                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                     SUIVIS_Lister.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
                 End If
                 If flag_fenetre = 5 Then
-                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                     SUIVIS_Modifier.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
                 End If
                 If flag_fenetre = 6 Then
-                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                     Relances_Lister.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
                 End If
                 If flag_fenetre = 7 Then
-                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+                    Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                     Relances_Modifier.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
                 End If
 
@@ -334,31 +334,31 @@ Public Class Doc_Ajout
             End If
         Else '-- Si le texte n'est pas vide ---------------------------------'
             If flag_fenetre = 1 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Vert.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Vert.png")
                 OFFRES_Lister.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
             If flag_fenetre = 2 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Vert.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Vert.png")
                 OFFRES_Modifiers.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
             If flag_fenetre = 3 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Vert.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Vert.png")
                 Recherche_Offres_par_numero.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
             If flag_fenetre = 4 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Vert.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Vert.png")
                 SUIVIS_Lister.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
             If flag_fenetre = 5 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Vert.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Vert.png")
                 SUIVIS_Modifier.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
             If flag_fenetre = 6 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Vert.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Vert.png")
                 Relances_Lister.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
             If flag_fenetre = 7 Then
-                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Vert.png")
+                Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Vert.png")
                 Relances_Modifier.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
 
@@ -366,7 +366,7 @@ Public Class Doc_Ajout
             tout = ""
 
             Dim lu As String = ""
-            nom_fichier = "files\" & numero_code & "\" & numero_code & "_Offre_Document.fic"
+            nom_fichier = "files/" & numero_code & "/" & numero_code & "_Offre_Document.fic"
             If System.IO.File.Exists(nom_fichier) = True Then
                 FileOpen(1, nom_fichier, OpenMode.Input)
                 Do While Not EOF(1)
@@ -388,7 +388,7 @@ Public Class Doc_Ajout
 
             flag_sauve = flag_sauve + 1
             ' The save count file is overwritten with a single value on each save.
-            nom_fichier = "files\" & numero_code & "\" & numero_code & "_flag_sauve.fic"
+            nom_fichier = "files/" & numero_code & "/" & numero_code & "_flag_sauve.fic"
             FileOpen(1, nom_fichier, OpenMode.Output)
             Print(1, flag_sauve)
             FileClose(1)

@@ -45,7 +45,7 @@ Public Class Doc_Saisie
             ' No marks the offer red in the main window and closes without saving. Yes leaves the
             ' dialog open so the text can still be pasted.
             If MsgBox("ATTENTION:" + vbLf + "- PAS de TEXTE COLLÉ / Fenêtre Texte VIDE:" + vbLf + "- Vous avez accepté de Mémoriser le Texte Original de l'Offre." + vbLf + "  En Répondant ici par NON, vous ne sauverez pas ce Texte et" + vbLf + "  ne pourrez pas le consulter par la suite !" + vbLf + vbLf + "- Voulez-vous Coller le Texte Original de l'offre ?", MsgBoxStyle.YesNo, "ATTENTION") = vbNo Then
-                Menu_Base.PictureBox2.Image = System.Drawing.Image.FromFile("images\Rond_Rouge.png")
+                Menu_Base.PictureBox2.Image = System.Drawing.Image.FromFile("images/Rond_Rouge.png")
                 Menu_Base.GroupBox2.Visible = True
                 Menu_Base.Button29.Visible = True
                 Menu_Base.Label111.Visible = True
@@ -60,7 +60,7 @@ Public Class Doc_Saisie
                 ' On continue ..
             End If
         Else
-            Menu_Base.PictureBox2.Image = System.Drawing.Image.FromFile("images\Rond_Vert.png")
+            Menu_Base.PictureBox2.Image = System.Drawing.Image.FromFile("images/Rond_Vert.png")
             Menu_Base.Button29.Visible = False
             Menu_Base.TextBox48.Text = "L'Ajout du Texte Original de l'Offre N° " + Menu_Base.numero_offre.Text + " apparaissant sur le Site a bien été Mémorisé."
             Menu_Base.GroupBox2.Visible = True
@@ -81,7 +81,7 @@ Public Class Doc_Saisie
             tout = ""
             a = ""
             ' Example: numero_code 42 gives "files\42\42_Offre_Document.fic".
-            nom_fichier = "files\" & numero_code & "\" & numero_code & "_Offre_Document.fic"
+            nom_fichier = "files/" & numero_code & "/" & numero_code & "_Offre_Document.fic"
 
             ' The document file must already exist here, because FileOpen in Input mode raises an
             ' error when it is missing.
@@ -149,7 +149,7 @@ Public Class Doc_Saisie
                 My.Computer.Audio.Play("sons\button-31.wav")
             End If
             If MsgBox("ATTENTION:" + vbLf + "- PAS de TEXTE COLLÉ / Fenêtre Texte VIDE:" + vbLf + "- Vous avez accepté de Mémoriser le Texte Original de l'Offre." + vbLf + "  En Répondant ici par NON, vous ne sauverez pas ce Texte et" + vbLf + "  ne pourrez pas le consulter par la suite !" + vbLf + vbLf + "- Voulez-vous Coller le Texte Original de l'offre ?", MsgBoxStyle.YesNo, "ATTENTION") = vbNo Then
-                Menu_Base.PictureBox2.Image = System.Drawing.Image.FromFile("images\Rond_Rouge.png")
+                Menu_Base.PictureBox2.Image = System.Drawing.Image.FromFile("images/Rond_Rouge.png")
                 Menu_Base.GroupBox2.Visible = True
                 Menu_Base.Button29.Visible = True
                 Menu_Base.Label111.Visible = True
@@ -163,7 +163,7 @@ Public Class Doc_Saisie
             End If
         Else
             ' Same as the Sauver button, except that this path writes the file itself.
-            Menu_Base.PictureBox2.Image = System.Drawing.Image.FromFile("images\Rond_Vert.png")
+            Menu_Base.PictureBox2.Image = System.Drawing.Image.FromFile("images/Rond_Vert.png")
             Menu_Base.Button29.Visible = False
             Menu_Base.TextBox48.Text = "L'Ajout du Texte Original de l'Offre N° " + Menu_Base.numero_offre.Text + " apparaissant sur le Site a bien été Mémorisé."
             Menu_Base.GroupBox2.Visible = True
@@ -181,7 +181,7 @@ Public Class Doc_Saisie
 
             tout = ""
             a = ""
-            nom_fichier = "files\" & numero_code & "\" & numero_code & "_Offre_Document.fic"
+            nom_fichier = "files/" & numero_code & "/" & numero_code & "_Offre_Document.fic"
             ' A missing file is accepted here: tout stays empty and Output mode creates the file
             ' with only the new block.
             If System.IO.File.Exists(nom_fichier) Then

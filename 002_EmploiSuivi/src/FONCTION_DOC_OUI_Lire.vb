@@ -2,7 +2,7 @@ Module FONCTION_DOC_OUI_Lire
     Public Function Lire_DOC_OUI()
         Try
 
-            nom_fichier = "files" & "\" & numero_code & "\" & numero_code & "_OUI.fic"
+            nom_fichier = "files" & "/" & numero_code & "/" & numero_code & "_OUI.fic"
 
             'Liste des documents
             i = -1
@@ -24,7 +24,7 @@ Module FONCTION_DOC_OUI_Lire
             End If
         Catch ex As Exception
             Dim e As String = "! Erreur dans le code : log_Fonction_Doc_Oui_Lire  !" + vbNewLine + vbNewLine + "Description :" + vbNewLine + ex.ToString
-            FileOpen(1, "erreurs\log_Fonction_offres_charger.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Fonction_offres_charger.txt", OpenMode.Output)
             Print(1, e)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

@@ -2,7 +2,7 @@ Module Fonction_DOC_REFUS_Lire
     Public Function Lire_DOC_REFUS()
         Try
 
-            nom_fichier = "files" & "\" & numero_code & "\" & numero_code & "_REFUS.fic"
+            nom_fichier = "files" & "/" & numero_code & "/" & numero_code & "_REFUS.fic"
 
             'Liste des documents
             i = -1
@@ -24,7 +24,7 @@ Module Fonction_DOC_REFUS_Lire
         Catch ex As Exception
             Dim e As String = "! Erreur dans le code : log_Fonction_Doc_Refus_Lire  !" + vbNewLine + vbNewLine + "Description :" + vbNewLine + ex.ToString
             ' Output mode overwrites the shared log file, so only the latest error is kept.
-            FileOpen(1, "erreurs\log_Fonction_offres_charger.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Fonction_offres_charger.txt", OpenMode.Output)
             Print(1, e)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

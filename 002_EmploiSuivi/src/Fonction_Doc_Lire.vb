@@ -2,7 +2,7 @@ Module Fonction_Doc_Lire
     Public Function Lire_Doc()
         Try
 
-            nom_fichier = "files" & "\" & numero_code & "\" & numero_code & "_Offre_Document.fic"
+            nom_fichier = "files" & "/" & numero_code & "/" & numero_code & "_Offre_Document.fic"
 
             i = -1
             cpt_doc = 0
@@ -23,7 +23,7 @@ Module Fonction_Doc_Lire
             End If
         Catch ex As Exception
             Dim e As String = "! Erreur dans le code : log_Fonction_Doc_Lire  !" + vbNewLine + vbNewLine + "Description :" + vbNewLine + ex.ToString
-            FileOpen(1, "erreurs\log_Fonction_offres_charger.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Fonction_offres_charger.txt", OpenMode.Output)
             Print(1, e)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

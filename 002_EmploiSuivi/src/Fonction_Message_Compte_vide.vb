@@ -34,7 +34,7 @@ Module Fonction_Message_Compte_vide
         Catch ex As Exception
 
             Dim erreur = "! Erreur dans le code : log_Message_Donnes_Vides !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString()
-            FileOpen(1, "erreurs\log_Message_Donnes_Vides_01.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Message_Donnes_Vides_01.txt", OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

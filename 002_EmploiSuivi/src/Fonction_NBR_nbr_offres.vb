@@ -9,13 +9,13 @@ Module Fonction_NBR_nbr_offres
         Try
             Dim XX As Integer
             Dim ligne As String = ""
-            FileOpen(1, "files\flag_code.fic", OpenMode.Input)
+            FileOpen(1, "files/flag_code.fic", OpenMode.Input)
             ' Only the first line is used. It names the folder and the prefix, so code A1 gives
             ' files\A1\A1_parametres.fic.
             ligne = LineInput(1)
             FileClose(1)
             numero_code = ligne
-            chemin_parametres = "files\" & numero_code & "\" & numero_code & "_parametres.fic"
+            chemin_parametres = "files/" & numero_code & "/" & numero_code & "_parametres.fic"
             nom_fichier = chemin_parametres
             FileOpen(1, nom_fichier, OpenMode.Input)
             Do While Not EOF(1)
@@ -29,7 +29,7 @@ Module Fonction_NBR_nbr_offres
             Dim cpt_lig As Integer = data(7)
             Dim affichage_ligne As Integer = data(8)
             If IO.File.Exists(nom_fichier) = False Then GoTo fin
-            chemin_offres = "files\" & numero_code & "\" & numero_code & "_offres.fic"
+            chemin_offres = "files/" & numero_code & "/" & numero_code & "_offres.fic"
             nom_fichier = chemin_offres
             cpt = 0
             ' This gives 0 lines → 0 (set below), 13 → 1, 14 → 2 and 28 → 3.
@@ -76,7 +76,7 @@ fin:        chargement_offres()
         Catch ex As Exception
             Dim aa As String
             aa = "! Erreur dans le code : log_Fonction_nbr_offres !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
-            FileOpen(1, "erreurs\log_Fonction_nbr_offres.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Fonction_nbr_offres.txt", OpenMode.Output)
             Print(1, aa)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

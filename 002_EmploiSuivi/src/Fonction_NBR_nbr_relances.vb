@@ -37,7 +37,7 @@ Module Fonction_NBR_nbr_relances
             ' lecture du fichier code  #
             '###########################
 
-            chemin_parametres = "files\" & numero_code & "\" & numero_code & "_parametres.fic"
+            chemin_parametres = "files/" & numero_code & "/" & numero_code & "_parametres.fic"
             nom_fichier = chemin_parametres
 
             ' The settings file sits under files\<numero_code>\. If it is missing, the open throws
@@ -290,7 +290,7 @@ Module Fonction_NBR_nbr_relances
 
 
             ' création et écriture du message d'erreur dans un fichier
-            FileOpen(1, "erreurs\log_Fonction_nbr_relances.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Fonction_nbr_relances.txt", OpenMode.Output)
             ' The log was opened in Output mode, so each error replaces the previous log and only
             ' the last error is kept.
             Print(1, message_err)

@@ -11,13 +11,13 @@ Module Fonction_NBR_nbr_societes
 
             Dim numero_societe_text As String = ""
 
-            FileOpen(1, "files\flag_code.fic", OpenMode.Input)
+            FileOpen(1, "files/flag_code.fic", OpenMode.Input)
             numero_societe_text = LineInput(1)
             FileClose(1)
 
             numero_code = numero_societe_text
 
-            chemin_societes = "files\" & numero_code & "\" & numero_code & "_societes.fic"
+            chemin_societes = "files/" & numero_code & "/" & numero_code & "_societes.fic"
 
             nom_fichier = chemin_societes
             cpt = 0
@@ -58,7 +58,7 @@ Module Fonction_NBR_nbr_societes
             Dim log_erreur As String = "! Erreur dans le code : log_Fonction_nbr_societes !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString()
 
             ' Output mode overwrites the previous log.
-            FileOpen(1, "erreurs\log_Fonction_nbr_societes.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Fonction_nbr_societes.txt", OpenMode.Output)
 
             Print(1, log_erreur)
 

@@ -26,7 +26,7 @@ Module Fonction_NBR_nbr_suivis
 
             ' Chargement des Parametres--------------------------------------------------------------------------
 
-            chemin_parametres = "files\" & numero_code & "\" & numero_code & "_parametres.fic"
+            chemin_parametres = "files/" & numero_code & "/" & numero_code & "_parametres.fic"
             nom_fichier = chemin_parametres
 
             ' récupération des données perso nom prenom numero plus le montant du suivi
@@ -309,7 +309,7 @@ ici_effectue_3:
         Catch ex As Exception
 
             Dim erreur = "! Erreur dans le code : log_Fonction_nbr_suivis !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString()
-            FileOpen(1, "erreurs\log_Fonction_nbr_societes.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Fonction_nbr_societes.txt", OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

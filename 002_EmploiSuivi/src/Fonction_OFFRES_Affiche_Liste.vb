@@ -474,7 +474,7 @@ Module Fonction_OFFRES_Affiche_Liste
             ' OpenMode.Output truncates the file, so it keeps only the latest error. The path is
             ' relative to the current directory; if the erreurs folder is missing, the exception
             ' raised inside this Catch leaves the function uncaught.
-            FileOpen(1, "erreurs\log_Fonction_Afficher_Liste.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Fonction_Afficher_Liste.txt", OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
 

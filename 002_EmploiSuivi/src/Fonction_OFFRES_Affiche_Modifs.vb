@@ -540,7 +540,7 @@ Module Fonction_OFFRES_Affiche_Modifs
             ' already be open. An exception raised inside this Catch is not handled and leaves the
             ' function.
             Dim texte As String = "! Erreur dans le code : log_Fonction_Afficher_Modifications  !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString()
-            FileOpen(1, "erreurs\log_Fonction_Afficher_Modifications.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Fonction_Afficher_Modifications.txt", OpenMode.Output)
             Print(1, texte)
             FileClose(1)
             ' Audio.Play with no mode plays in the background and returns at once, so the message

@@ -43,7 +43,7 @@ Module Fonction_OFFRES_Affiche_Suppr
         Dim erreur = "! Erreur dans le code : log_Fonction_Affiche_Suppr  !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString()
         ' OpenMode.Output truncates the log, keeping only the latest error; True is returned
         ' either way.
-        FileOpen(1, "erreurs\log_Fonction_Affiche_Suppr.txt", OpenMode.Output)
+        FileOpen(1, "erreurs/log_Fonction_Affiche_Suppr.txt", OpenMode.Output)
         Print(1, erreur)
         FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

@@ -826,7 +826,7 @@ Module Fonction_OFFRES_Lister_periode
             ' OpenMode.Output truncates the file, so the log holds only the latest error. The
             ' relative paths depend on the current directory, and the erreurs folder must exist or
             ' FileOpen throws from inside the Catch.
-            FileOpen(1, "erreurs\log_Fonction_Lister_Periode.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Fonction_Lister_Periode.txt", OpenMode.Output)
             Print(1, enr)
             FileClose(1)
             ' The sound file is also resolved against the current directory.

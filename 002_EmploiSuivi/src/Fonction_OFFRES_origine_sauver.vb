@@ -13,7 +13,7 @@ Module Fonction_OFFRES_origine_sauver
             description = "! Erreur dans le code : log_Fonction_origine_sauver  !" + vbCrLf + vbCrLf _
                         + "Description :" + vbCrLf + ex.ToString
             ' The log is overwritten on each error, so it keeps only the latest failure.
-            FileOpen(1, "erreurs\" + "log_Fonction_origine_sauver.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/" + "log_Fonction_origine_sauver.txt", OpenMode.Output)
             Print(1, description)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

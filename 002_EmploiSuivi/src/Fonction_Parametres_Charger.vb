@@ -17,7 +17,7 @@ Module Fonction_Parametres_Charger
 
             description = "! Erreur dans le code : log_Fonction_Parametres_Charger !" + vbCrLf + vbCrLf _
                         + "Description :" + vbCrLf + ex.ToString
-            FileOpen(1, "erreurs\" + "log_Fonction_Parametres_Charger.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/" + "log_Fonction_Parametres_Charger.txt", OpenMode.Output)
             Print(1, description)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

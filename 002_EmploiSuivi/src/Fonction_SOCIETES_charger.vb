@@ -23,7 +23,7 @@ Module Fonction_SOCIETES_charger
             Dim aa As String
             aa = "! Erreur dans le code : log_Fonction_societe_charger !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
             ' Output mode overwrites the log, so only the latest error is kept.
-            FileOpen(1, "erreurs\log_Fonction_societe_charger.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Fonction_societe_charger.txt", OpenMode.Output)
             Print(1, aa)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

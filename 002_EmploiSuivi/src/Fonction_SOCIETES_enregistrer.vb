@@ -12,7 +12,7 @@ Module Fonction_SOCIETES_enregistrer
         Catch ex As Exception
             Dim aa As String
             aa = "! Erreur dans le code : log_Fonction_societe_enregistrer !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
-            FileOpen(1, "erreurs\log_Fonction_societe_enregistrer.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Fonction_societe_enregistrer.txt", OpenMode.Output)
             Print(1, aa)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

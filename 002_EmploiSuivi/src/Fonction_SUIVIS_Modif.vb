@@ -376,7 +376,7 @@ Module Fonction_SUIVIS_Modif
 
             ' This is a relative path, resolved against the current working directory. The erreurs
             ' folder must exist, or FileOpen raises from inside the catch.
-            Dim chemin As String = "erreurs\log_Fonction_Lister_Modifier_Suivis.txt"
+            Dim chemin As String = "erreurs/log_Fonction_Lister_Modifier_Suivis.txt"
             Dim desc As String = "! Erreur dans le code : log_Fonction_Lister_Modifier_Suivis !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
 
             ' Output mode replaces the file, so only the latest error is kept. File number 1 is

@@ -6,7 +6,7 @@ Module Fonction_flag_code_lire
 
             ' Only the first line is read; it becomes numero_code, which names the account folder.
             ' On failure numero_code keeps its previous value.
-            FileOpen(1, "files\flag_code.fic", OpenMode.Input)
+            FileOpen(1, "files/flag_code.fic", OpenMode.Input)
             line = LineInput(1)
             FileClose(1)
             numero_code = line
@@ -15,7 +15,7 @@ Module Fonction_flag_code_lire
         Catch ex As Exception
 
             Dim erreur = "! Erreur dans le code : log_Fonction_flag_code !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString()
-            FileOpen(1, "erreurs\log_Fonction_flag_code.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Fonction_flag_code.txt", OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

@@ -15,7 +15,7 @@ Module Fonction_offres_charger
             cpt = i
         Catch ex As Exception
             Dim str1 As String = "! Erreur dans le code : log_Fonction_offres_charger !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
-            FileOpen(1, "erreurs\log_Fonction_offres_charger.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Fonction_offres_charger.txt", OpenMode.Output)
             Print(1, str1)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

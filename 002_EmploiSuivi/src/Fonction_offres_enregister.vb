@@ -11,7 +11,7 @@ Module Fonction_offres_enregister
         Catch ex As Exception
             Dim log_erreurs As String = "! Erreur dans le code : " & "log_Fonction_offres_enregistrer" & " !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
             ' Output mode overwrites, keeping only the latest error.
-            FileOpen(1, "erreurs" & "\" & "log_Fonction_offres_enregistrer.txt", OpenMode.Output)
+            FileOpen(1, "erreurs" & "/" & "log_Fonction_offres_enregistrer.txt", OpenMode.Output)
             Print(1, log_erreurs)
             FileClose(1)
 

@@ -25,25 +25,25 @@ Partial Public Class Menu_Base
                 ' backslash. Only the first five characters of the chosen item are compared. An
                 ' item matching no weekday leaves TextBox37 unchanged, and an item shorter than
                 ' five characters cannot match.
-                TextBox37.Text = My.Application.Info.DirectoryPath & "\" & "Backup" & "\" & numero_code & "\" & "lundi" & "\"
+                TextBox37.Text = My.Application.Info.DirectoryPath & "/" & "Backup" & "/" & numero_code & "/" & "lundi" & "/"
             End If
             If Mid(TextBox32.Text, 1, 5) = "Mardi" Then
-                TextBox37.Text = My.Application.Info.DirectoryPath & "\" & "Backup" & "\" & numero_code & "\" & "mardi" & "\"
+                TextBox37.Text = My.Application.Info.DirectoryPath & "/" & "Backup" & "/" & numero_code & "/" & "mardi" & "/"
             End If
             If Mid(TextBox32.Text, 1, 5) = "Mercr" Then
-                TextBox37.Text = My.Application.Info.DirectoryPath & "\" & "Backup" & "\" & numero_code & "\" & "mercredi" & "\"
+                TextBox37.Text = My.Application.Info.DirectoryPath & "/" & "Backup" & "/" & numero_code & "/" & "mercredi" & "/"
             End If
             If Mid(TextBox32.Text, 1, 5) = "Jeudi" Then
-                TextBox37.Text = My.Application.Info.DirectoryPath & "\" & "Backup" & "\" & numero_code & "\" & "jeudi" & "\"
+                TextBox37.Text = My.Application.Info.DirectoryPath & "/" & "Backup" & "/" & numero_code & "/" & "jeudi" & "/"
             End If
             If Mid(TextBox32.Text, 1, 5) = "Vendr" Then
-                TextBox37.Text = My.Application.Info.DirectoryPath & "\" & "Backup" & "\" & numero_code & "\" & "vendredi" & "\"
+                TextBox37.Text = My.Application.Info.DirectoryPath & "/" & "Backup" & "/" & numero_code & "/" & "vendredi" & "/"
             End If
             If Mid(TextBox32.Text, 1, 5) = "Samed" Then
-                TextBox37.Text = My.Application.Info.DirectoryPath & "\" & "Backup" & "\" & numero_code & "\" & "samedi" & "\"
+                TextBox37.Text = My.Application.Info.DirectoryPath & "/" & "Backup" & "/" & numero_code & "/" & "samedi" & "/"
             End If
             If Mid(TextBox32.Text, 1, 5) = "Diman" Then
-                TextBox37.Text = My.Application.Info.DirectoryPath & "\" & "Backup" & "\" & numero_code & "\" & "dimache" & "\"
+                TextBox37.Text = My.Application.Info.DirectoryPath & "/" & "Backup" & "/" & numero_code & "/" & "dimache" & "/"
             End If
 
         Catch ex As Exception
@@ -55,7 +55,7 @@ Partial Public Class Menu_Base
             ' OpenMode.Output truncates the file, so log_menu_37.txt only ever holds the latest
             ' error. The erreurs folder is resolved against the current working directory, not the
             ' program folder.
-            FileOpen(1, "erreurs\" & "log_menu_37" & ".txt", OpenMode.Output)
+            FileOpen(1, "erreurs/" & "log_menu_37" & ".txt", OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
 
@@ -398,7 +398,7 @@ Partial Public Class Menu_Base
 
             ' Each handler writes to its own log name, so errors from different buttons do not
             ' overwrite each other, only earlier errors from the same button.
-            FileOpen(1, "erreurs\" & "log_menu_38" & ".txt", OpenMode.Output)
+            FileOpen(1, "erreurs/" & "log_menu_38" & ".txt", OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
 
@@ -471,7 +471,7 @@ Partial Public Class Menu_Base
             erreur = "! Erreur dans le code : " & "log_menu_39" & " !" & vbNewLine & vbNewLine
             erreur &= "Description :" & vbNewLine & ex.ToString
 
-            FileOpen(1, "erreurs\" & "log_menu_39" & ".txt", OpenMode.Output)
+            FileOpen(1, "erreurs/" & "log_menu_39" & ".txt", OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
 
@@ -603,7 +603,7 @@ Partial Public Class Menu_Base
             erreur = "! Erreur dans le code : " & "log_menu_40" & " !" & vbNewLine & vbNewLine
             erreur &= "Description :" & vbNewLine & ex.ToString
 
-            FileOpen(1, "erreurs\" & "log_menu_40" & ".txt", OpenMode.Output)
+            FileOpen(1, "erreurs/" & "log_menu_40" & ".txt", OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
 
@@ -663,7 +663,7 @@ Partial Public Class Menu_Base
             erreur = "! Erreur dans le code : " & "log_menu_41" & " !" & vbNewLine & vbNewLine
             erreur &= "Description :" & vbNewLine & ex.ToString
 
-            FileOpen(1, "erreurs\" & "log_menu_41" & ".txt", OpenMode.Output)
+            FileOpen(1, "erreurs/" & "log_menu_41" & ".txt", OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
 

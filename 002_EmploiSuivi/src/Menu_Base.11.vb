@@ -43,15 +43,15 @@ Partial Public Class Menu_Base
         ' The list goes through a file so that ReadAllLines splits it into items. The path is
         ' relative to the working directory, so FileOpen fails if there is no export folder. The
         ' trailing vbCrLf in tout does not add an empty item.
-        nom_fichier = "export\listbox.fic"
+        nom_fichier = "export/listbox.fic"
         FileOpen(1, nom_fichier, OpenMode.Output)
         Print(1, tout)
         FileClose(1)
         List_Nom_Societes.Items.Clear()
         ' This encoding must match the one Print used to write the file, or accented names will
         ' not read back the same.
-        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export\listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
-        File.Delete("export\listbox.fic")
+        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        File.Delete("export/listbox.fic")
 
         ' trouve is also 0 when the company file is empty (cpt = -1), because then the loop never
         ' runs.
@@ -94,13 +94,13 @@ Partial Public Class Menu_Base
             i = i + 6
         End While
 
-        nom_fichier = "export\listbox.fic"
+        nom_fichier = "export/listbox.fic"
         FileOpen(1, nom_fichier, OpenMode.Output)
         Print(1, tout)
         FileClose(1)
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export\listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
-        File.Delete("export\listbox.fic")
+        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        File.Delete("export/listbox.fic")
 
         If trouve = 0 Then
             My.Computer.Audio.Play("sons\button-31.wav")
@@ -198,13 +198,13 @@ Partial Public Class Menu_Base
             i = i + 6
         End While
 
-        nom_fichier = "export\listbox.fic"
+        nom_fichier = "export/listbox.fic"
         FileOpen(1, nom_fichier, OpenMode.Output)
         Print(1, tout)
         FileClose(1)
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export\listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
-        File.Delete("export\listbox.fic")
+        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        File.Delete("export/listbox.fic")
 
         If trouve = 0 Then
             My.Computer.Audio.Play("sons\button-31.wav")
@@ -270,13 +270,13 @@ Partial Public Class Menu_Base
             i = i + 6
         End While
 
-        nom_fichier = "export\listbox.fic"
+        nom_fichier = "export/listbox.fic"
         FileOpen(1, nom_fichier, OpenMode.Output)
         Print(1, tout)
         FileClose(1)
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export\listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
-        File.Delete("export\listbox.fic")
+        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        File.Delete("export/listbox.fic")
 
         If trouve = 0 Then
             My.Computer.Audio.Play("sons\button-31.wav")
@@ -319,13 +319,13 @@ Partial Public Class Menu_Base
             i = i + 6
         End While
 
-        nom_fichier = "export\listbox.fic"
+        nom_fichier = "export/listbox.fic"
         FileOpen(1, nom_fichier, OpenMode.Output)
         Print(1, tout)
         FileClose(1)
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export\listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
-        File.Delete("export\listbox.fic")
+        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        File.Delete("export/listbox.fic")
 
         If trouve = 0 Then
             My.Computer.Audio.Play("sons\button-31.wav")
@@ -367,13 +367,13 @@ Partial Public Class Menu_Base
             i = i + 6
         End While
 
-        nom_fichier = "export\listbox.fic"
+        nom_fichier = "export/listbox.fic"
         FileOpen(1, nom_fichier, OpenMode.Output)
         Print(1, tout)
         FileClose(1)
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export\listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
-        File.Delete("export\listbox.fic")
+        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        File.Delete("export/listbox.fic")
 
         If trouve = 0 Then
             My.Computer.Audio.Play("sons\button-31.wav")
@@ -416,13 +416,13 @@ Partial Public Class Menu_Base
             i = i + 6
         End While
 
-        nom_fichier = "export\listbox.fic"
+        nom_fichier = "export/listbox.fic"
         FileOpen(1, nom_fichier, OpenMode.Output)
         Print(1, tout)
         FileClose(1)
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export\listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
-        File.Delete("export\listbox.fic")
+        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        File.Delete("export/listbox.fic")
 
         If trouve = 0 Then
             My.Computer.Audio.Play("sons\button-31.wav")

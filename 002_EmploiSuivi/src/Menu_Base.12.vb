@@ -67,7 +67,7 @@ Partial Public Class Menu_Base
         '
         '-------- écriture dans fichier provisoire -------
         '
-        nom_fichier = "export\listbox.fic"
+        nom_fichier = "export/listbox.fic"
         ' Output mode creates or truncates the file. File number 1 must not already be open, or
         ' FileOpen raises an error. The path is relative to the current working directory, so an
         ' export folder must exist there.
@@ -82,11 +82,11 @@ Partial Public Class Menu_Base
         ' terminator after the last name, so no blank entry is added. With no matches the file is
         ' empty and the list stays empty. The bytes are read as iso-8859-1, one byte per
         ' character.
-        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export\listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
         '
         '----- suppression du fichier provisoire -----
         '
-        System.IO.File.Delete("export\listbox.fic")
+        System.IO.File.Delete("export/listbox.fic")
         '
         '------- message d'information -----------
         '
@@ -155,7 +155,7 @@ Partial Public Class Menu_Base
         '
         '-------- écriture dans fichier provisoire -------
         '
-        nom_fichier = "export\listbox.fic"
+        nom_fichier = "export/listbox.fic"
         FileOpen(1, nom_fichier, OpenMode.Output)
         Print(1, tout)
         FileClose(1)
@@ -163,11 +163,11 @@ Partial Public Class Menu_Base
         '------- copie du fichier provisoire dans la listbox -----
         '
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export\listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
         '
         '----- suppression du fichier provisoire -----
         '
-        System.IO.File.Delete("export\listbox.fic")
+        System.IO.File.Delete("export/listbox.fic")
         '
         '------- message d'information -----------
         '
@@ -235,7 +235,7 @@ Partial Public Class Menu_Base
         '
         '-------- écriture dans fichier provisoire -------
         '
-        nom_fichier = "export\listbox.fic"
+        nom_fichier = "export/listbox.fic"
         FileOpen(1, nom_fichier, OpenMode.Output)
         Print(1, tout)
         FileClose(1)
@@ -243,11 +243,11 @@ Partial Public Class Menu_Base
         '------- copie du fichier provisoire dans la listbox -----
         '
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export\listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
         '
         '----- suppression du fichier provisoire -----
         '
-        System.IO.File.Delete("export\listbox.fic")
+        System.IO.File.Delete("export/listbox.fic")
         '
         '------- message d'information -----------
         '
@@ -313,7 +313,7 @@ Partial Public Class Menu_Base
         '
         '-------- écriture dans fichier provisoire -------
         '
-        nom_fichier = "export\listbox.fic"
+        nom_fichier = "export/listbox.fic"
         FileOpen(1, nom_fichier, OpenMode.Output)
         Print(1, tout)
         FileClose(1)
@@ -321,11 +321,11 @@ Partial Public Class Menu_Base
         '------- copie du fichier provisoire dans la listbox -----
         '
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export\listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
         '
         '----- suppression du fichier provisoire -----
         '
-        System.IO.File.Delete("export\listbox.fic")
+        System.IO.File.Delete("export/listbox.fic")
         '
         '------- message d'information -----------
         '
@@ -391,7 +391,7 @@ Partial Public Class Menu_Base
         '
         '-------- écriture dans fichier provisoire -------
         '
-        nom_fichier = "export\listbox.fic"
+        nom_fichier = "export/listbox.fic"
         FileOpen(1, nom_fichier, OpenMode.Output)
         Print(1, tout)
         FileClose(1)
@@ -399,11 +399,11 @@ Partial Public Class Menu_Base
         '------- copie du fichier provisoire dans la listbox -----
         '
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export\listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
         '
         '----- suppression du fichier provisoire -----
         '
-        System.IO.File.Delete("export\listbox.fic")
+        System.IO.File.Delete("export/listbox.fic")
         '
         '------- message d'information -----------
         '
@@ -470,7 +470,7 @@ Partial Public Class Menu_Base
         '
         '-------- écriture dans fichier provisoire -------
         '
-        nom_fichier = "export\listbox.fic"
+        nom_fichier = "export/listbox.fic"
         FileOpen(1, nom_fichier, OpenMode.Output)
         Print(1, tout)
         FileClose(1)
@@ -478,11 +478,11 @@ Partial Public Class Menu_Base
         '------- copie du fichier provisoire dans la listbox -----
         '
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export\listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
         '
         '----- suppression du fichier provisoire -----
         '
-        System.IO.File.Delete("export\listbox.fic")
+        System.IO.File.Delete("export/listbox.fic")
         '
         '------- message d'information -----------
         '
@@ -547,7 +547,7 @@ Partial Public Class Menu_Base
         '
         '-------- écriture dans fichier provisoire -------
         '
-        nom_fichier = "export\listbox.fic"
+        nom_fichier = "export/listbox.fic"
         FileOpen(1, nom_fichier, OpenMode.Output)
         Print(1, tout)
         FileClose(1)
@@ -555,11 +555,11 @@ Partial Public Class Menu_Base
         '------- copie du fichier provisoire dans la listbox -----
         '
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export\listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
         '
         '----- suppression du fichier provisoire -----
         '
-        System.IO.File.Delete("export\listbox.fic")
+        System.IO.File.Delete("export/listbox.fic")
         '
         '------- message d'information -----------
         '
@@ -625,7 +625,7 @@ Partial Public Class Menu_Base
         '
         '-------- écriture dans fichier provisoire -------
         '
-        nom_fichier = "export\listbox.fic"
+        nom_fichier = "export/listbox.fic"
         FileOpen(1, nom_fichier, OpenMode.Output)
         Print(1, tout)
         FileClose(1)
@@ -633,11 +633,11 @@ Partial Public Class Menu_Base
         '------- copie du fichier provisoire dans la listbox -----
         '
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export\listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
         '
         '----- suppression du fichier provisoire -----
         '
-        System.IO.File.Delete("export\listbox.fic")
+        System.IO.File.Delete("export/listbox.fic")
         '
         '------- message d'information -----------
         '

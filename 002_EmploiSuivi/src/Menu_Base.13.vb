@@ -457,7 +457,7 @@ Partial Public Class Menu_Base
             Dim erreur As String = "! Erreur dans le code : log_menu_42 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString()
             ' Output mode truncates the file, so the log holds only the latest error. File number
             ' 1 must not already be open here.
-            FileOpen(1, "erreurs\log_menu_42.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_menu_42.txt", OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -477,10 +477,10 @@ Partial Public Class Menu_Base
 
             son = 0
 
-            FileOpen(1, "files\" & numero_code & "\son.fic", OpenMode.Output)
+            FileOpen(1, "files/" & numero_code & "/son.fic", OpenMode.Output)
             Print(1, son)
             FileClose(1)
-            PictureBox3.Image = Image.FromFile("images\SON_OFF.jpg")
+            PictureBox3.Image = Image.FromFile("images/SON_OFF.jpg")
 
             ' This voice plays even though sound has just been turned off.
             My.Computer.Audio.Play("sons\Voix_Desactiver.wav")
@@ -490,10 +490,10 @@ Partial Public Class Menu_Base
 
                 son = 1
 
-                FileOpen(1, "files\" & numero_code & "\son.fic", OpenMode.Output)
+                FileOpen(1, "files/" & numero_code & "/son.fic", OpenMode.Output)
                 Print(1, son)
                 FileClose(1)
-                PictureBox3.Image = Image.FromFile("images\SON_ON.jpg")
+                PictureBox3.Image = Image.FromFile("images/SON_ON.jpg")
 
 
                 My.Computer.Audio.Play("sons\Voix_Activer.wav")
@@ -511,10 +511,10 @@ Partial Public Class Menu_Base
 
             son = 0
 
-            FileOpen(1, "files\" & numero_code & "\son.fic", OpenMode.Output)
+            FileOpen(1, "files/" & numero_code & "/son.fic", OpenMode.Output)
             Print(1, son)
             FileClose(1)
-            PictureBox3.Image = Image.FromFile("images\SON_OFF.jpg")
+            PictureBox3.Image = Image.FromFile("images/SON_OFF.jpg")
 
             My.Computer.Audio.Play("sons\Voix_Desactiver.wav")
 
@@ -523,10 +523,10 @@ Partial Public Class Menu_Base
 
                 son = 1
 
-                FileOpen(1, "files\" & numero_code & "\son.fic", OpenMode.Output)
+                FileOpen(1, "files/" & numero_code & "/son.fic", OpenMode.Output)
                 Print(1, son)
                 FileClose(1)
-                PictureBox3.Image = Image.FromFile("images\SON_ON.jpg")
+                PictureBox3.Image = Image.FromFile("images/SON_ON.jpg")
 
 
                 My.Computer.Audio.Play("sons\Voix_Activer.wav")

@@ -14,12 +14,6 @@ Partial Public Class Menu_Base
         InitializeComponent()
     End Sub
 
-    Public Property date_sauvegarde_mardi As Date
-    Public Property date_sauvegarde_jeudi As Date
-    Public Property date_sauvegarde_vendredi As Date
-    Public Property date_sauvegarde_samedi As Date
-    Public Property date_sauvegarde_dimanche As Date
-
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles bt_offres.Click
 
         Try
@@ -73,17 +67,17 @@ Partial Public Class Menu_Base
 
             ' The names take a round trip through a file, so that AddRange gets one item per line.
             ' The file is read back as ISO-8859-1 and deleted straight after.
-            nom_fichier = "files\listbox.fic"
+            nom_fichier = "files/listbox.fic"
             FileOpen(1, nom_fichier, OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
             Print(1, texte)                                             '<texte> à imprimer
             FileClose(1)
 
             nom_societe_offre.Items.Clear()                             'purge
 
-            nom_societe_offre.Items.AddRange(IO.File.ReadAllLines("files\listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+            nom_societe_offre.Items.AddRange(IO.File.ReadAllLines("files/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
 
             'Supprimer le fichier temporaire de la listbox
-            File.Delete("files\listbox.fic")
+            File.Delete("files/listbox.fic")
 
 
             'remplissage de combobox sites
@@ -138,7 +132,7 @@ Partial Public Class Menu_Base
             Dim log_menu_1 = "! Erreur dans le code : log_menu_1 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & (ex.ToString)
 
             ' Output mode replaces the file, so it only holds the most recent error.
-            FileOpen(2, "erreurs\log_menu_2.txt", OpenMode.Output, OpenAccess.Default, OpenShare.Default)
+            FileOpen(2, "erreurs/log_menu_2.txt", OpenMode.Output, OpenAccess.Default, OpenShare.Default)
             Print(2, log_menu_1)
             FileClose(2)
 
@@ -179,7 +173,7 @@ Partial Public Class Menu_Base
             ' Every path below is built from numero_code, so it must be set by this point.
             Call flag_code_input()
 
-            nom_fichier = "files\" & (numero_code) & "\" & (numero_code) & "_Offre_Document.fic"
+            nom_fichier = "files/" & (numero_code) & "/" & (numero_code) & "_Offre_Document.fic"
             ' Any missing per-user file is created here, so the reads that follow find one.
             If (System.IO.File.Exists(nom_fichier)) = False Then
 
@@ -191,7 +185,7 @@ Partial Public Class Menu_Base
 
             End If
 
-            nom_fichier = "files\" & (numero_code) & "\" & (numero_code) & "_OUI.fic"
+            nom_fichier = "files/" & (numero_code) & "/" & (numero_code) & "_OUI.fic"
             If (System.IO.File.Exists(nom_fichier)) = False Then
 
                 tout = "" '                                              'init tout pr maj du fichier
@@ -202,7 +196,7 @@ Partial Public Class Menu_Base
 
             End If
 
-            nom_fichier = "files\" & (numero_code) & "\" & (numero_code) & "_REFUS.fic"
+            nom_fichier = "files/" & (numero_code) & "/" & (numero_code) & "_REFUS.fic"
             If (System.IO.File.Exists(nom_fichier)) = False Then
 
                 tout = "" '                                              'init tout pr maj du fichier
@@ -215,7 +209,7 @@ Partial Public Class Menu_Base
 
             'Création du fichier SPONT.fic à 0 si inexistant
 
-            nom_fichier = "files\" & (numero_code) & "\" & (numero_code) & "_SPONT.fic"
+            nom_fichier = "files/" & (numero_code) & "/" & (numero_code) & "_SPONT.fic"
             If (System.IO.File.Exists(nom_fichier)) = False Then
 
                 ' SPONT and INCON start at "0" because they are read back as counters. The other
@@ -230,7 +224,7 @@ Partial Public Class Menu_Base
 
             'Création du fichier INCON.fic à 0 si inexistant
 
-            nom_fichier = "files\" & (numero_code) & "\" & (numero_code) & "_INCON.fic"
+            nom_fichier = "files/" & (numero_code) & "/" & (numero_code) & "_INCON.fic"
             If (System.IO.File.Exists(nom_fichier)) = False Then
 
                 tout = "0" '                                              'init tout pr maj du fichier
@@ -242,22 +236,22 @@ Partial Public Class Menu_Base
             End If
 
             'offres
-            chemin_offres = "files\" & (numero_code) & "\" & (numero_code) & "_offres.fic"
+            chemin_offres = "files/" & (numero_code) & "/" & (numero_code) & "_offres.fic"
 
             'Parametres
-            chemin_parametres = "files\" & (numero_code) & "\" & (numero_code) & "_parametres.fic"
+            chemin_parametres = "files/" & (numero_code) & "/" & (numero_code) & "_parametres.fic"
 
             'Societes
-            chemin_societes = "files\" & (numero_code) & "\" & (numero_code) & "_societes.fic"
+            chemin_societes = "files/" & (numero_code) & "/" & (numero_code) & "_societes.fic"
 
             'Sites
-            chemin_sites = "files\" & (numero_code) & "\" & (numero_code) & "_sites.fic"
+            chemin_sites = "files/" & (numero_code) & "/" & (numero_code) & "_sites.fic"
 
             'Métiers
-            chemin_metiers = "files\" & (numero_code) & "\" & (numero_code) & "_metiers.fic"
+            chemin_metiers = "files/" & (numero_code) & "/" & (numero_code) & "_metiers.fic"
 
             'Flag_Code
-            chemin_flag_code = "files\" & (numero_code) & "\" & (numero_code) & "_flag_code.fic"
+            chemin_flag_code = "files/" & (numero_code) & "/" & (numero_code) & "_flag_code.fic"
 
             Call chargement_offres()
 
@@ -303,8 +297,8 @@ Partial Public Class Menu_Base
             nom_menu.Text = data(1).ToUpper
             prenom_menu.Text = data(2)
 
-            If (System.IO.File.Exists("files\" & (mdp1.Text) & "\" & (mdp1.Text & "_parametres.fic"))) = True Then
-                File.Delete("files\" & (mdp1.Text) & "\" & (mdp1.Text & "_parametres.fic"))
+            If (System.IO.File.Exists("files/" & (mdp1.Text) & "/" & (mdp1.Text & "_parametres.fic"))) = True Then
+                File.Delete("files/" & (mdp1.Text) & "/" & (mdp1.Text & "_parametres.fic"))
             End If
 
             If (System.IO.File.Exists(chemin_offres)) = True Then
@@ -351,32 +345,32 @@ Partial Public Class Menu_Base
 
             'Demander l'état du flag_son
 
-            If (System.IO.File.Exists("files\" & numero_code & "\son.fic")) = False Then
+            If (System.IO.File.Exists("files/" & numero_code & "/son.fic")) = False Then
                 ' A missing sound file is created with 1, so sound starts on.
                 son = 1
-                FileOpen(1, "files\" & numero_code & "\son.fic", OpenMode.Output, OpenAccess.Default, OpenShare.Default)
+                FileOpen(1, "files/" & numero_code & "/son.fic", OpenMode.Output, OpenAccess.Default, OpenShare.Default)
                 Print(1, son)
                 FileClose(1)
             End If
 
-            FileOpen(1, "files\" & numero_code & "\son.fic", OpenMode.Input, OpenAccess.Default, OpenShare.Default)
+            FileOpen(1, "files/" & numero_code & "/son.fic", OpenMode.Input, OpenAccess.Default, OpenShare.Default)
             son = LineInput(1)
             FileClose(1)
 
             'affiche la bonne image 'SON_ON' OU 'SON_OFF'
 
             If son = 1 Then
-                PictureBox3.Image = Image.FromFile("images\SON_ON.jpg")
+                PictureBox3.Image = Image.FromFile("images/SON_ON.jpg")
             End If
             If son = 0 Then
-                PictureBox3.Image = Image.FromFile("images\SON_OFF.jpg")
+                PictureBox3.Image = Image.FromFile("images/SON_OFF.jpg")
             End If
 
             'Demander l'état du flag_sauve
 
             i = 0                                                       'init l'index à <0>
 
-            nom_fichier = "files\" & (numero_code) & "\" & (numero_code & "_flag_sauve.fic")
+            nom_fichier = "files/" & (numero_code) & "/" & (numero_code & "_flag_sauve.fic")
             FileOpen(1, nom_fichier, OpenMode.Input, OpenAccess.Default, OpenShare.Default)
 
             ' i is reused here to hold the text of the line. Val then reads its leading number,
@@ -395,7 +389,7 @@ Partial Public Class Menu_Base
 
                 'VIDER FICHIER flag_sauve.fic
 
-                nom_fichier = "files\" & (numero_code) & "\" & (numero_code) & "_flag_sauve.fic"
+                nom_fichier = "files/" & (numero_code) & "/" & (numero_code) & "_flag_sauve.fic"
 
                 FileOpen(1, nom_fichier, OpenMode.Output, OpenAccess.Default, OpenShare.Default)
                 Print(1, flag_sauve)                                    'ecriture du fichier de sauvegarde
@@ -424,7 +418,7 @@ Partial Public Class Menu_Base
 
             Dim log_menu_2 = "! Erreur dans le code : log_menu_2 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & (ex.ToString)
 
-            FileOpen(2, "erreurs\log_menu_2.txt", OpenMode.Output, OpenAccess.Default, OpenShare.Default)
+            FileOpen(2, "erreurs/log_menu_2.txt", OpenMode.Output, OpenAccess.Default, OpenShare.Default)
             Print(2, log_menu_2)
             FileClose(2)
 
@@ -502,7 +496,7 @@ Partial Public Class Menu_Base
 
 
         ' version.txt, in the program's folder, is read on every tick.
-        Dim filename As String = My.Application.Info.DirectoryPath & "\version.txt"
+        Dim filename As String = My.Application.Info.DirectoryPath & "/version.txt"
 
         FileOpen(1, filename, OpenMode.Input, OpenAccess.Default, OpenShare.Default)
         line = LineInput(1)                               '

@@ -230,7 +230,7 @@ Partial Public Class Menu_Base
             Dim fichier As String
             Dim erreur As String
             erreur = "! Erreur dans le code : log_menu_6 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString
-            fichier = "erreurs\log_menu_6.txt"
+            fichier = "erreurs/log_menu_6.txt"
             ' Output mode overwrites the file, so the log only keeps the latest failure of this
             ' handler. The path is relative to the working directory.
             FileOpen(1, fichier, OpenMode.Output)
@@ -486,7 +486,7 @@ Partial Public Class Menu_Base
             Dim fichier As String
             Dim erreur As String
             erreur = "! Erreur dans le code : log_menu_7 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString
-            fichier = "erreurs\log_menu_7.txt"
+            fichier = "erreurs/log_menu_7.txt"
             FileOpen(1, fichier, OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
@@ -868,7 +868,7 @@ Partial Public Class Menu_Base
                 tout = tout & ligne & vbCrLf
             Next
 
-            nom_fichier = "files\listbox.fic"
+            nom_fichier = "files/listbox.fic"
             FileOpen(1, nom_fichier, OpenMode.Output)
             ' tout already ends with vbCrLf and Print adds no line end, so ReadAllLines below
             ' yields no trailing empty item.
@@ -879,11 +879,11 @@ Partial Public Class Menu_Base
 
             nom_societe_offre.Items.Clear()
             ' The list is rebuilt through a temporary file that is deleted right after loading.
-            nom_societe_offre.Items.AddRange(System.IO.File.ReadAllLines("files\listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+            nom_societe_offre.Items.AddRange(System.IO.File.ReadAllLines("files/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
 
             '----on efface le fichier-------
 
-            File.Delete("files\listbox.fic")
+            File.Delete("files/listbox.fic")
 
 
             '--------MAJ DU COMPTEUR DE SOCIETES----
@@ -909,7 +909,7 @@ Partial Public Class Menu_Base
             Dim fichier As String
             Dim erreur As String
             erreur = "! Erreur dans le code : log_menu_9 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString
-            fichier = "erreurs\log_menu_9.txt"
+            fichier = "erreurs/log_menu_9.txt"
             FileOpen(1, fichier, OpenMode.Output)
             Print(1, erreur)
             FileClose(1)

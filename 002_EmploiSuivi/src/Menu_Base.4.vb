@@ -228,7 +228,7 @@ Line_1:
 
             ' OpenMode.Output truncates the file, so each log keeps only the latest error. The
             ' path is relative to the current directory.
-            FileOpen(1, "erreurs\log_menu_10.txt", OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
+            FileOpen(1, "erreurs/log_menu_10.txt", OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
 
             Print(1, texte_log_menu_10)
 
@@ -506,7 +506,7 @@ Fin:
 
             texte_log_menu_11 = "! Erreur dans le code : log_menu_11 !" + vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString()
 
-            FileOpen(1, "erreurs\log_menu_11.txt", OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
+            FileOpen(1, "erreurs/log_menu_11.txt", OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
 
             Print(1, texte_log_menu_11)
 
@@ -716,7 +716,7 @@ Trop_Tot:
 
                 GB_DATE.Visible = True
 
-                PictureBox2.Image = Image.FromFile("images\Rond_Rouge.png")
+                PictureBox2.Image = Image.FromFile("images/Rond_Rouge.png")
 
                 TextBox48.Text = "* Voulez-vous Ajouter à cette Offre N° " + numero_offre.Text + " le Texte Orignal de cette Offre trouvée sur Site par Copier / Coller ?" + vbLf + "(Facultatif)"
 
@@ -738,7 +738,7 @@ Trop_Tot:
 
             texte_log_menu_12 = "! Erreur dans le code : log_menu_12 !" + vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString()
 
-            FileOpen(1, "erreurs\log_menu_12.txt", OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
+            FileOpen(1, "erreurs/log_menu_12.txt", OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
 
             Print(1, texte_log_menu_12)
 
@@ -842,7 +842,7 @@ Trop_Tot:
             Label23.Visible = True
             Label22.Visible = True
 
-            PictureBox2.Image = Image.FromFile("images\Rond_Rouge.png")
+            PictureBox2.Image = Image.FromFile("images/Rond_Rouge.png")
 
             TextBox48.Text = "* Voulez-vous Ajouter à cette Offre N° " + numero_offre.Text + " le Texte Orignal de cette Offre trouvée sur Site par Copier / Coller ?" + vbLf + "(Facultatif)"
 
@@ -866,7 +866,7 @@ Trop_Tot:
 
             texte_log_menu_13 = "! Erreur dans le code : log_menu_13 !" + vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString()
 
-            FileOpen(1, "erreurs\log_menu_13.txt", OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
+            FileOpen(1, "erreurs/log_menu_13.txt", OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
 
             Print(1, texte_log_menu_13)
 

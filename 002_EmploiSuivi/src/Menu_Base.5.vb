@@ -479,7 +479,7 @@ suite:
 
             Call sauver_offres()
 
-            PictureBox2.Image = Image.FromFile("images\Rond_Rouge.png")
+            PictureBox2.Image = Image.FromFile("images/Rond_Rouge.png")
             PictureBox2.Visible = False
 
             TextBox48.Text = "* Voulez-vous Ajouter à cette Offre le Texte Orignal de cette Offre trouvée sur Site par Copier / Coller ?" & vbLf & "(Facultatif)"
@@ -499,7 +499,7 @@ suite:
             ' MAJ du fic flag_sauve
             '********************************
 
-            nom_fichier = "files\" & numero_code & "\" & numero_code & "_flag_sauve.fic"
+            nom_fichier = "files/" & numero_code & "/" & numero_code & "_flag_sauve.fic"
 
             FileOpen(1, nom_fichier, OpenMode.Output)
             Print(1, flag_sauve)
@@ -563,15 +563,15 @@ suite:
 
             ' The selected lines pass through this temporary file. It is read back as ISO-8859-1
             ' and deleted right away.
-            nom_fichier = "export\listbox.fic"
+            nom_fichier = "export/listbox.fic"
 
             FileOpen(1, nom_fichier, OpenMode.Output)
             Print(1, tout)
             FileClose(1)
 
             nom_societe_offre.Items.Clear()
-            nom_societe_offre.Items.AddRange(File.ReadAllLines("export\listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
-            System.IO.File.Delete("export\listbox.fic")
+            nom_societe_offre.Items.AddRange(File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+            System.IO.File.Delete("export/listbox.fic")
 
             '-----------------------------------------------------------------
             '07/08/20 - Recharge List box des sites avec affichage cyrillique
@@ -651,7 +651,7 @@ suite:
         Catch ex As Exception
 
             Dim errDesc7 As String = ex.ToString()
-            Dim fichierlog7 As String = "erreurs\log_menu_14.txt"
+            Dim fichierlog7 As String = "erreurs/log_menu_14.txt"
             Dim out7 As String = "! Erreur dans le code : log_menu_14 !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & errDesc7
 
             ' Output mode overwrites the log, so only the last error is kept.

@@ -24,25 +24,25 @@ Partial Public Class Menu_Base
             If dayname = "lundi" Then
                 ' Each weekday has its own folder under the account code, so a backup overwrites
                 ' only the one from the same weekday. That keeps up to seven backups.
-                TextBox26.Text = My.Application.Info.DirectoryPath + "\Backup\" + numero_code + "\lundi"
+                TextBox26.Text = My.Application.Info.DirectoryPath + "/Backup/" + numero_code + "/lundi"
             End If
             If dayname = "mardi" Then
-                TextBox26.Text = My.Application.Info.DirectoryPath + "\Backup\" + numero_code + "\mardi"
+                TextBox26.Text = My.Application.Info.DirectoryPath + "/Backup/" + numero_code + "/mardi"
             End If
             If dayname = "mercredi" Then
-                TextBox26.Text = My.Application.Info.DirectoryPath + "\Backup\" + numero_code + "\mercredi"
+                TextBox26.Text = My.Application.Info.DirectoryPath + "/Backup/" + numero_code + "/mercredi"
             End If
             If dayname = "jeudi" Then
-                TextBox26.Text = My.Application.Info.DirectoryPath + "\Backup\" + numero_code + "\jeudi"
+                TextBox26.Text = My.Application.Info.DirectoryPath + "/Backup/" + numero_code + "/jeudi"
             End If
             If dayname = "vendredi" Then
-                TextBox26.Text = My.Application.Info.DirectoryPath + "\Backup\" + numero_code + "\vendredi"
+                TextBox26.Text = My.Application.Info.DirectoryPath + "/Backup/" + numero_code + "/vendredi"
             End If
             If dayname = "samedi" Then
-                TextBox26.Text = My.Application.Info.DirectoryPath + "\Backup\" + numero_code + "\samedi"
+                TextBox26.Text = My.Application.Info.DirectoryPath + "/Backup/" + numero_code + "/samedi"
             End If
             If dayname = "dimanche" Then
-                TextBox26.Text = My.Application.Info.DirectoryPath + "\Backup\" + numero_code + "\dimanche"
+                TextBox26.Text = My.Application.Info.DirectoryPath + "/Backup/" + numero_code + "/dimanche"
             End If
 
             vide_saisies()
@@ -57,7 +57,7 @@ Partial Public Class Menu_Base
             ' File number 1 is shared by every handler here, and Output mode truncates the file.
             ' Each log therefore holds only the last error for that code. The path is relative to
             ' the current directory.
-            FileOpen(1, "erreurs\log_menu_15.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_menu_15.txt", OpenMode.Output)
             Print(1, messageErreur)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -90,7 +90,7 @@ Partial Public Class Menu_Base
             FBD.Dispose()
         Catch ex As Exception
             Dim messageErreur As String = "! Erreur dans le code : log_menu_16 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString
-            FileOpen(1, "erreurs\log_menu_16.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_menu_16.txt", OpenMode.Output)
             Print(1, messageErreur)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -103,7 +103,7 @@ Partial Public Class Menu_Base
     ''' </summary>
     Private Sub Panel5_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel_Sauvegarde.Paint
         Try
-            Dim directory As String = My.Application.Info.DirectoryPath + "\files\"
+            Dim directory As String = My.Application.Info.DirectoryPath + "/files/"
 
             'Verif si code actif
             Dim fichier_code As String = directory + "flag_code.fic"
@@ -120,7 +120,7 @@ Partial Public Class Menu_Base
 
         Catch ex As Exception
             Dim messageErreur As String = "! Erreur dans le code : log_menu_17 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString
-            FileOpen(1, "erreurs\log_menu_17.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_menu_17.txt", OpenMode.Output)
             Print(1, messageErreur)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -153,13 +153,13 @@ Partial Public Class Menu_Base
 
                 ' Source is this account's own folder. The trailing backslash on the destination
                 ' lets file names be appended directly.
-                myString = My.Application.Info.DirectoryPath + "\files\" + numero_code + "\"
-                destination = TextBox26.Text + "\"
+                myString = My.Application.Info.DirectoryPath + "/files/" + numero_code + "/"
+                destination = TextBox26.Text + "/"
             End If
 
             ' Relative path, resolved against the current directory rather than the application
             ' folder used just above. The method exits silently when the flag is absent.
-            If File.Exists("files\flag_code.fic") Then
+            If File.Exists("files/flag_code.fic") Then
             Else
                 Exit Sub
             End If
@@ -197,7 +197,7 @@ Partial Public Class Menu_Base
             flag_sauve = 0
             ' Relative to the current directory. The flag is rewritten as 0 so the blinking
             ' reminder stops until new data is added.
-            nom_fichier = "files\" + numero_code + "\" + numero_code + "_flag_sauve.fic"
+            nom_fichier = "files/" + numero_code + "/" + numero_code + "_flag_sauve.fic"
             FileOpen(1, nom_fichier, OpenMode.Output)
             Print(1, flag_sauve)
             FileClose(1)
@@ -220,7 +220,7 @@ Partial Public Class Menu_Base
 
         Catch ex As Exception
             Dim messageErreur As String = "! Erreur dans le code : log_menu_18 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString
-            FileOpen(1, "erreurs\log_menu_18.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_menu_18.txt", OpenMode.Output)
             Print(1, messageErreur)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -236,7 +236,7 @@ Partial Public Class Menu_Base
             TextBox37.BackColor = Color.White
 
             ' Restore target is this account's data folder under the application directory.
-            TextBox27.Text = My.Application.Info.DirectoryPath + "\files\" + numero_code + "\"
+            TextBox27.Text = My.Application.Info.DirectoryPath + "/files/" + numero_code + "/"
 
             MenuStrip5.Renderer = New MenuRendererDark
 
@@ -249,25 +249,25 @@ Partial Public Class Menu_Base
             ' Preselects today's weekday folder as the source, even when that folder holds no
             ' backup.
             If dayname = "lundi" Then
-                TextBox37.Text = My.Application.Info.DirectoryPath + "\Backup\" + numero_code + "\lundi\"
+                TextBox37.Text = My.Application.Info.DirectoryPath + "/Backup/" + numero_code + "/lundi/"
             End If
             If dayname = "mardi" Then
-                TextBox37.Text = My.Application.Info.DirectoryPath + "\Backup\" + numero_code + "\mardi\"
+                TextBox37.Text = My.Application.Info.DirectoryPath + "/Backup/" + numero_code + "/mardi/"
             End If
             If dayname = "mercredi" Then
-                TextBox37.Text = My.Application.Info.DirectoryPath + "\Backup\" + numero_code + "\mercredi\"
+                TextBox37.Text = My.Application.Info.DirectoryPath + "/Backup/" + numero_code + "/mercredi/"
             End If
             If dayname = "jeudi" Then
-                TextBox37.Text = My.Application.Info.DirectoryPath + "\Backup\" + numero_code + "\jeudi\"
+                TextBox37.Text = My.Application.Info.DirectoryPath + "/Backup/" + numero_code + "/jeudi/"
             End If
             If dayname = "vendredi" Then
-                TextBox37.Text = My.Application.Info.DirectoryPath + "\Backup\" + numero_code + "\vendredi\"
+                TextBox37.Text = My.Application.Info.DirectoryPath + "/Backup/" + numero_code + "/vendredi/"
             End If
             If dayname = "samedi" Then
-                TextBox37.Text = My.Application.Info.DirectoryPath + "\Backup\" + numero_code + "\samedi\"
+                TextBox37.Text = My.Application.Info.DirectoryPath + "/Backup/" + numero_code + "/samedi/"
             End If
             If dayname = "dimanche" Then
-                TextBox37.Text = My.Application.Info.DirectoryPath + "\Backup\" + numero_code + "\dimanche\"
+                TextBox37.Text = My.Application.Info.DirectoryPath + "/Backup/" + numero_code + "/dimanche/"
             End If
 
             Dim lundi As String
@@ -284,7 +284,7 @@ Partial Public Class Menu_Base
             ' A weekday counts as a saved backup only if it contains the account's "<code>.fic"
             ' file. The path is relative to the current directory; "backup" and "Backup" name the
             ' same folder on Windows.
-            If System.IO.File.Exists("backup\" & numero_code & "\lundi\" + numero_code + ".fic") Then
+            If System.IO.File.Exists("backup/" & numero_code & "/lundi/" + numero_code + ".fic") Then
                 verifDossier += 1
 
                 'lecture de la date
@@ -292,7 +292,7 @@ Partial Public Class Menu_Base
                 today = Now()
                 ' This value is overwritten by the date read from the file below.
                 today = today.ToString("dd/MM/yyyy")
-                nom_fichier = "Backup\" + numero_code + "\lundi\" + "date_sauvegarde.fic"
+                nom_fichier = "Backup/" + numero_code + "/lundi/" + "date_sauvegarde.fic"
 
                 ' If the backup folder lacks date_sauvegarde.fic, FileOpen throws and the whole
                 ' list ends in the log_menu_19 handler.
@@ -307,14 +307,14 @@ Partial Public Class Menu_Base
                 ListBox4.Items.Add(lundi.ToString())
             End If
 
-            If System.IO.File.Exists("backup\" & numero_code & "\mardi\" + numero_code + ".fic") Then
+            If System.IO.File.Exists("backup/" & numero_code & "/mardi/" + numero_code + ".fic") Then
                 verifDossier += 1
 
                 'lecture de la date
                 Dim today As Date
                 today = Now()
                 today = today.ToString("dd/MM/yyyy")
-                nom_fichier = "Backup\" + numero_code + "\mardi\" + "date_sauvegarde.fic"
+                nom_fichier = "Backup/" + numero_code + "/mardi/" + "date_sauvegarde.fic"
 
                 FileOpen(1, nom_fichier, OpenMode.Input)
                 today = LineInput(1)
@@ -324,14 +324,14 @@ Partial Public Class Menu_Base
                 ListBox4.Items.Add(mardi.ToString())
             End If
 
-            If System.IO.File.Exists("backup\" & numero_code & "\mercredi\" + numero_code + ".fic") Then
+            If System.IO.File.Exists("backup/" & numero_code & "/mercredi/" + numero_code + ".fic") Then
                 verifDossier += 1
 
                 'lecture de la date
                 Dim today As Date
                 today = Now()
                 today = today.ToString("dd/MM/yyyy")
-                nom_fichier = "Backup\" + numero_code + "\mercredi\" + "date_sauvegarde.fic"
+                nom_fichier = "Backup/" + numero_code + "/mercredi/" + "date_sauvegarde.fic"
 
                 FileOpen(1, nom_fichier, OpenMode.Input)
                 today = LineInput(1)
@@ -341,14 +341,14 @@ Partial Public Class Menu_Base
                 ListBox4.Items.Add(mercredi.ToString())
             End If
 
-            If System.IO.File.Exists("backup\" & numero_code & "\jeudi\" + numero_code + ".fic") Then
+            If System.IO.File.Exists("backup/" & numero_code & "/jeudi/" + numero_code + ".fic") Then
                 verifDossier += 1
 
                 'lecture de la date
                 Dim today As Date
                 today = Now()
                 today = today.ToString("dd/MM/yyyy")
-                nom_fichier = "Backup\" + numero_code + "\jeudi\" + "date_sauvegarde.fic"
+                nom_fichier = "Backup/" + numero_code + "/jeudi/" + "date_sauvegarde.fic"
 
                 FileOpen(1, nom_fichier, OpenMode.Input)
                 today = LineInput(1)
@@ -358,14 +358,14 @@ Partial Public Class Menu_Base
                 ListBox4.Items.Add(jeudi.ToString())
             End If
 
-            If System.IO.File.Exists("backup\" & numero_code & "\vendredi\" + numero_code + ".fic") Then
+            If System.IO.File.Exists("backup/" & numero_code & "/vendredi/" + numero_code + ".fic") Then
                 verifDossier += 1
 
                 'lecture de la date
                 Dim today As Date
                 today = Now()
                 today = today.ToString("dd/MM/yyyy")
-                nom_fichier = "Backup\" + numero_code + "\vendredi\" + "date_sauvegarde.fic"
+                nom_fichier = "Backup/" + numero_code + "/vendredi/" + "date_sauvegarde.fic"
 
                 FileOpen(1, nom_fichier, OpenMode.Input)
                 today = LineInput(1)
@@ -375,14 +375,14 @@ Partial Public Class Menu_Base
                 ListBox4.Items.Add(vendredi.ToString())
             End If
 
-            If System.IO.File.Exists("backup\" & numero_code & "\samedi\" + numero_code + ".fic") Then
+            If System.IO.File.Exists("backup/" & numero_code & "/samedi/" + numero_code + ".fic") Then
                 verifDossier += 1
 
                 'lecture de la date
                 Dim today As Date
                 today = Now()
                 today = today.ToString("dd/MM/yyyy")
-                nom_fichier = "Backup\" + numero_code + "\samedi\" + "date_sauvegarde.fic"
+                nom_fichier = "Backup/" + numero_code + "/samedi/" + "date_sauvegarde.fic"
 
                 FileOpen(1, nom_fichier, OpenMode.Input)
                 today = LineInput(1)
@@ -392,14 +392,14 @@ Partial Public Class Menu_Base
                 ListBox4.Items.Add(samedi.ToString())
             End If
 
-            If System.IO.File.Exists("backup\" & numero_code & "\dimanche\" + numero_code + ".fic") Then
+            If System.IO.File.Exists("backup/" & numero_code & "/dimanche/" + numero_code + ".fic") Then
                 verifDossier += 1
 
                 'lecture de la date
                 Dim today As Date
                 today = Now()
                 today = today.ToString("dd/MM/yyyy")
-                nom_fichier = "Backup\" + numero_code + "\dimanche\" + "date_sauvegarde.fic"
+                nom_fichier = "Backup/" + numero_code + "/dimanche/" + "date_sauvegarde.fic"
 
                 FileOpen(1, nom_fichier, OpenMode.Input)
                 today = LineInput(1)
@@ -428,7 +428,7 @@ Partial Public Class Menu_Base
 
         Catch ex As Exception
             Dim messageErreur As String = "! Erreur dans le code : log_menu_19 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString
-            FileOpen(1, "erreurs\log_menu_19.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_menu_19.txt", OpenMode.Output)
             Print(1, messageErreur)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -454,7 +454,7 @@ Partial Public Class Menu_Base
             FBD.Dispose()
         Catch ex As Exception
             Dim messageErreur As String = "! Erreur dans le code : log_menu_20 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString
-            FileOpen(1, "erreurs\log_menu_20.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_menu_20.txt", OpenMode.Output)
             Print(1, messageErreur)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -490,7 +490,7 @@ Partial Public Class Menu_Base
             End If
 
             'verif si dossier contient le flag code
-            If System.IO.File.Exists("files\flag_code.fic") Then
+            If System.IO.File.Exists("files/flag_code.fic") Then
             Else
                 If son = 1 Then
                     My.Computer.Audio.Play("sons\Attention.wav")
@@ -507,7 +507,7 @@ Partial Public Class Menu_Base
 
         Catch ex As Exception
             Dim messageErreur As String = "! Erreur dans le code : log_menu_21 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString
-            FileOpen(1, "erreurs\log_menu_21.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_menu_21.txt", OpenMode.Output)
             Print(1, messageErreur)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

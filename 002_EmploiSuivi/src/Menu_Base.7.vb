@@ -106,7 +106,7 @@ Partial Public Class Menu_Base
             ' OpenMode.Output overwrites the file, so each handler's log keeps only its latest
             ' error. The path is relative to the working directory, and each handler writes its
             ' own log_menu_NN file.
-            FileOpen(1, "erreurs\log_menu_22.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_menu_22.txt", OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
 
@@ -172,7 +172,7 @@ Partial Public Class Menu_Base
                                    + vbNewLine + "Description :" _
                                    + vbNewLine + ex.ToString()
 
-            FileOpen(1, "erreurs\log_menu_23.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_menu_23.txt", OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
 
@@ -235,7 +235,7 @@ Partial Public Class Menu_Base
                                    + vbNewLine + "Description :" _
                                    + vbNewLine + ex.ToString()
 
-            FileOpen(1, "erreurs\log_menu_24.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_menu_24.txt", OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
 
@@ -282,7 +282,7 @@ Partial Public Class Menu_Base
                                    + vbNewLine + "Description :" _
                                    + vbNewLine + ex.ToString()
 
-            FileOpen(1, "erreurs\log_menu_25.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_menu_25.txt", OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
 
@@ -325,7 +325,7 @@ Partial Public Class Menu_Base
                                    + vbNewLine + "Description :" _
                                    + vbNewLine + ex.ToString()
 
-            FileOpen(1, "erreurs\log_menu_26.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_menu_26.txt", OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
 
@@ -380,7 +380,7 @@ Partial Public Class Menu_Base
                                    + vbNewLine + "Description :" _
                                    + vbNewLine + ex.ToString()
 
-            FileOpen(1, "erreurs\log_menu_27.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_menu_27.txt", OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
 

@@ -51,7 +51,7 @@ Partial Public Class Menu_Base
             ' OpenMode.Output truncates the file, so each log keeps only the most recent error.
             ' File number 1 is shared with the other handlers.
             Dim texte_erreur As String = "! Erreur dans le code : log_menu_29 !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString()
-            FileOpen(1, "erreurs\log_menu_29.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_menu_29.txt", OpenMode.Output)
             Print(1, texte_erreur)
             FileClose(1)
 
@@ -99,7 +99,7 @@ Partial Public Class Menu_Base
 
 
                 Dim Folder_del As String
-                Folder_del = My.Application.Info.DirectoryPath & "\files\" & numero_code & "\"
+                Folder_del = My.Application.Info.DirectoryPath & "/files/" & numero_code & "/"
                 If Directory.Exists(Folder_del) Then
 
                     ' Only the files directly inside the folder are removed before the
@@ -115,8 +115,8 @@ Partial Public Class Menu_Base
                 ' The existence check uses a path relative to the current directory, but the
                 ' deletion uses the application folder. The two agree only when the process runs
                 ' from its own folder. A weekday folder without numero_code.fic is left untouched.
-                If File.Exists("backup\" & numero_code & "\lundi\" & numero_code & ".fic") Then
-                    Folder_del = My.Application.Info.DirectoryPath & "\Backup\" & numero_code & "\lundi\"
+                If File.Exists("backup/" & numero_code & "/lundi/" & numero_code & ".fic") Then
+                    Folder_del = My.Application.Info.DirectoryPath & "/Backup/" & numero_code & "/lundi/"
                     If Directory.Exists(Folder_del) Then
 
                         For Each neD As String In Directory.GetFiles(Folder_del)
@@ -126,8 +126,8 @@ Partial Public Class Menu_Base
                     End If
                 End If
 
-                If File.Exists("backup\" & numero_code & "\mardi\" & numero_code & ".fic") Then
-                    Folder_del = My.Application.Info.DirectoryPath & "\Backup\" & numero_code & "\mardi\"
+                If File.Exists("backup/" & numero_code & "/mardi/" & numero_code & ".fic") Then
+                    Folder_del = My.Application.Info.DirectoryPath & "/Backup/" & numero_code & "/mardi/"
                     If Directory.Exists(Folder_del) Then
 
                         For Each neD As String In Directory.GetFiles(Folder_del)
@@ -137,8 +137,8 @@ Partial Public Class Menu_Base
                     End If
                 End If
 
-                If File.Exists("backup\" & numero_code & "\mercredi\" & numero_code & ".fic") Then
-                    Folder_del = My.Application.Info.DirectoryPath & "\Backup\" & numero_code & "\mercredi\"
+                If File.Exists("backup/" & numero_code & "/mercredi/" & numero_code & ".fic") Then
+                    Folder_del = My.Application.Info.DirectoryPath & "/Backup/" & numero_code & "/mercredi/"
                     If Directory.Exists(Folder_del) Then
 
                         For Each neD As String In Directory.GetFiles(Folder_del)
@@ -148,8 +148,8 @@ Partial Public Class Menu_Base
                     End If
                 End If
 
-                If File.Exists("backup\" & numero_code & "\jeudi\" & numero_code & ".fic") Then
-                    Folder_del = My.Application.Info.DirectoryPath & "\Backup\" & numero_code & "\jeudi\"
+                If File.Exists("backup/" & numero_code & "/jeudi/" & numero_code & ".fic") Then
+                    Folder_del = My.Application.Info.DirectoryPath & "/Backup/" & numero_code & "/jeudi/"
                     If Directory.Exists(Folder_del) Then
 
                         For Each neD As String In Directory.GetFiles(Folder_del)
@@ -158,8 +158,8 @@ Partial Public Class Menu_Base
                         Directory.Delete(Folder_del)
                     End If
                 End If
-                If File.Exists("backup\" & numero_code & "\vendredi\" & numero_code & ".fic") Then
-                    Folder_del = My.Application.Info.DirectoryPath & "\Backup\" & numero_code & "\vendredi\"
+                If File.Exists("backup/" & numero_code & "/vendredi/" & numero_code & ".fic") Then
+                    Folder_del = My.Application.Info.DirectoryPath & "/Backup/" & numero_code & "/vendredi/"
                     If Directory.Exists(Folder_del) Then
 
                         For Each neD As String In Directory.GetFiles(Folder_del)
@@ -168,8 +168,8 @@ Partial Public Class Menu_Base
                         Directory.Delete(Folder_del)
                     End If
                 End If
-                If File.Exists("backup\" & numero_code & "\samedi\" & numero_code & ".fic") Then
-                    Folder_del = My.Application.Info.DirectoryPath & "\Backup\" & numero_code & "\samedi\"
+                If File.Exists("backup/" & numero_code & "/samedi/" & numero_code & ".fic") Then
+                    Folder_del = My.Application.Info.DirectoryPath & "/Backup/" & numero_code & "/samedi/"
                     If Directory.Exists(Folder_del) Then
 
                         For Each neD As String In Directory.GetFiles(Folder_del)
@@ -178,8 +178,8 @@ Partial Public Class Menu_Base
                         Directory.Delete(Folder_del)
                     End If
                 End If
-                If File.Exists("backup\" & numero_code & "\dimanche\" & numero_code & ".fic") Then
-                    Folder_del = My.Application.Info.DirectoryPath & "\Backup\" & numero_code & "\dimanche\"
+                If File.Exists("backup/" & numero_code & "/dimanche/" & numero_code & ".fic") Then
+                    Folder_del = My.Application.Info.DirectoryPath & "/Backup/" & numero_code & "/dimanche/"
                     If Directory.Exists(Folder_del) Then
 
                         For Each neD As String In Directory.GetFiles(Folder_del)
@@ -189,7 +189,7 @@ Partial Public Class Menu_Base
                     End If
                 End If
 
-                Folder_del = My.Application.Info.DirectoryPath & "\Backup\" & numero_code
+                Folder_del = My.Application.Info.DirectoryPath & "/Backup/" & numero_code
                 ' This Delete is not recursive, so any weekday folder still present makes it
                 ' throw. A weekday folder stays when its .fic file was not found above. A missing
                 ' Backup\numero_code folder also makes it throw, and End is then never reached.
@@ -211,7 +211,7 @@ Partial Public Class Menu_Base
 
         Catch ex As System.Exception
             Dim texte_erreur As String = "! Erreur dans le code : log_menu_30 !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString()
-            FileOpen(1, "erreurs\log_menu_30.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_menu_30.txt", OpenMode.Output)
             Print(1, texte_erreur)
             FileClose(1)
 
@@ -382,7 +382,7 @@ Partial Public Class Menu_Base
             Label130.Visible = False
         Catch ex As System.Exception
             Dim texte_erreur As String = "! Erreur dans le code : log_menu_31 !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString()
-            FileOpen(1, "erreurs\log_cmenu_31.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_cmenu_31.txt", OpenMode.Output)
             Print(1, texte_erreur)
             FileClose(1)
 
@@ -490,14 +490,14 @@ Partial Public Class Menu_Base
                 ' The list is written to a temporary file and read back with ReadAllLines, so each
                 ' CR LF appended above becomes one list entry. The file is read as ISO-8859-1 and
                 ' deleted right after loading.
-                nom_fichier = "files\listbox.fic"
+                nom_fichier = "files/listbox.fic"
                 FileOpen(1, nom_fichier, OpenMode.Output)
                 Print(1, tout)
                 FileClose(1)
 
                 ListBox1.Items.Clear()
-                ListBox1.Items.AddRange(IO.File.ReadAllLines("files\listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
-                IO.File.Delete("files\listbox.fic")
+                ListBox1.Items.AddRange(IO.File.ReadAllLines("files/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+                IO.File.Delete("files/listbox.fic")
 
                 ' The menu and the offers panel are hidden before the animation runs and the
                 ' search panel is shown.
@@ -511,7 +511,7 @@ Partial Public Class Menu_Base
             End If
         Catch ex As System.Exception
             Dim texte_erreur As String = "! Erreur dans le code : log_menu_32 !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString()
-            FileOpen(1, "erreurs\log_menu_32.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_menu_32.txt", OpenMode.Output)
             Print(1, texte_erreur)
             FileClose(1)
 

@@ -165,7 +165,7 @@ Partial Public Class Menu_Base
             Next
 
             'GOSUB fin_ecriture
-            nom_fichier = "files\listbox" & ".fic"
+            nom_fichier = "files/listbox" & ".fic"
             ' The list goes through a temporary file that is read back and deleted just below.
             ' This path has to match the literal passed to ReadAllLines and File.Delete.
             FileOpen(1, nom_fichier, OpenMode.Output)
@@ -173,10 +173,10 @@ Partial Public Class Menu_Base
             FileClose(1)
             'Pour Liste Box 2 !!!'
             ListBox2.Items.Clear()
-            ListBox2.Items.AddRange(File.ReadAllLines("files\listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1"))) ' Lie la listbox2 au fichier des origines'
+            ListBox2.Items.AddRange(File.ReadAllLines("files/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1"))) ' Lie la listbox2 au fichier des origines'
             ' If an exception is raised between FileOpen and this line, the file stays on disk.
             ' The next search opens it in Output mode and overwrites it.
-            File.Delete("files\listbox.fic")
+            File.Delete("files/listbox.fic")
 
             'GOSUB hide_panel
             hide_panel()
@@ -198,7 +198,7 @@ Partial Public Class Menu_Base
             ' this handler.
             Dim err1 = "! Erreur dans le code : log_menu_33 !" + vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString()
 
-            FileOpen(1, "erreurs\log_menu_33.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_menu_33.txt", OpenMode.Output)
             Print(1, err1)
             FileClose(1)
 
@@ -329,14 +329,14 @@ Partial Public Class Menu_Base
             Next
 
             'GOSUB fin_ecriture
-            nom_fichier = "files\listbox" & ".fic"
+            nom_fichier = "files/listbox" & ".fic"
             FileOpen(1, nom_fichier, OpenMode.Output)
             Print(1, tout)
             FileClose(1)
             'Pour Liste Box 3 !!!'
             ListBox3.Items.Clear()
-            ListBox3.Items.AddRange(File.ReadAllLines("files\listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1"))) ' Lie la listbox3 au fichier des sociétés'
-            File.Delete("files\listbox.fic")
+            ListBox3.Items.AddRange(File.ReadAllLines("files/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1"))) ' Lie la listbox3 au fichier des sociétés'
+            File.Delete("files/listbox.fic")
 
             'GOSUB hide_panel
             hide_panel()
@@ -357,7 +357,7 @@ Partial Public Class Menu_Base
             ' Output mode overwrites the file, so only the latest société search error is kept.
             Dim err1 = "! Erreur dans le code : log_menu_34 !" + vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString()
 
-            FileOpen(1, "erreurs\log_menu_34.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_menu_34.txt", OpenMode.Output)
             Print(1, err1)
             FileClose(1)
 
@@ -495,14 +495,14 @@ Partial Public Class Menu_Base
             Next
 
             'GOSUB fin_ecriture
-            nom_fichier = "files\listbox" & ".fic"
+            nom_fichier = "files/listbox" & ".fic"
             FileOpen(1, nom_fichier, OpenMode.Output)
             Print(1, tout)
             FileClose(1)
             'Pour Liste Box 5 !!!'
             ListBox5.Items.Clear()
-            ListBox5.Items.AddRange(File.ReadAllLines("files\listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1"))) ' Lie la listbox5 au fichier des dates'
-            File.Delete("files\listbox.fic")
+            ListBox5.Items.AddRange(File.ReadAllLines("files/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1"))) ' Lie la listbox5 au fichier des dates'
+            File.Delete("files/listbox.fic")
 
             'GOSUB hide_panel
             hide_panel()
@@ -522,7 +522,7 @@ Partial Public Class Menu_Base
             ' Output mode overwrites the file, so only the latest date search error is kept.
             Dim err1 = "! Erreur dans le code : log_menu_35 !" + vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString()
 
-            FileOpen(1, "erreurs\log_menu_35.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_menu_35.txt", OpenMode.Output)
             Print(1, err1)
             FileClose(1)
 
@@ -1046,7 +1046,7 @@ Partial Public Class Menu_Base
             ' Output mode overwrites the file, so only the latest folder selection error is kept.
             Dim err1 = "! Erreur dans le code : log_menu_36 !" + vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString()
 
-            FileOpen(1, "erreurs\log_menu_36.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_menu_36.txt", OpenMode.Output)
             Print(1, err1)
             FileClose(1)
 

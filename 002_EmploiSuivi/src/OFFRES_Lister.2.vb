@@ -146,8 +146,8 @@ Partial Public Class OFFRES_Lister
             Lire_Doc()
 
             '****************************************************
-            Dim w As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
-            Dim w_o As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Vert.png")
+            Dim w As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
+            Dim w_o As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Vert.png")
 
             j = -1
             With Me.DataGridView1
@@ -174,7 +174,7 @@ Partial Public Class OFFRES_Lister
             '*****************************************************
             '*Colonne 14********************************************
             '*******************************************************
-            Dim doc_oui As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Croix.png")
+            Dim doc_oui As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Croix.png")
             j = -1
             With Me.DataGridView1
                 For i = 0 To cpt
@@ -244,7 +244,7 @@ Partial Public Class OFFRES_Lister
             Dim description_erreur As String = "! Erreur dans le code : log_Lister_Offres_01 !" + vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
             ' OpenMode.Output truncates the file, so only the last error is kept. The path is
             ' relative to the current directory, not the program folder.
-            FileOpen(1, "erreurs\log_Lister_Offres_01.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Lister_Offres_01.txt", OpenMode.Output)
             Print(1, description_erreur)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -382,8 +382,8 @@ Partial Public Class OFFRES_Lister
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_lister_offres_fermer.Click
         ' The Excel and PDF exports are deleted when the list is closed, if present.
-        If IO.File.Exists(My.Application.Info.DirectoryPath + "\export\Export_Excel.xlsx") = True Then IO.File.Delete(My.Application.Info.DirectoryPath + "\export\Export_Excel.xlsx")
-        If IO.File.Exists(My.Application.Info.DirectoryPath + "\export\Export_Pdf.pdf") = True Then IO.File.Delete(My.Application.Info.DirectoryPath + "\export\Export_Pdf.pdf")
+        If IO.File.Exists(My.Application.Info.DirectoryPath + "/export/Export_Excel.xlsx") = True Then IO.File.Delete(My.Application.Info.DirectoryPath + "/export/Export_Excel.xlsx")
+        If IO.File.Exists(My.Application.Info.DirectoryPath + "/export/Export_Pdf.pdf") = True Then IO.File.Delete(My.Application.Info.DirectoryPath + "/export/Export_Pdf.pdf")
         AnimateWindow(Me.Handle.ToInt32(), 1000, winHide Or winBlend)
         Me.Close()
 

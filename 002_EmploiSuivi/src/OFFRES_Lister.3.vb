@@ -196,7 +196,7 @@ Partial Public Class OFFRES_Lister
             ' After the row loop, k is RowCount + 1, so the legend starts at row RowCount + 5, two
             ' rows below the last data row. For example, 5 rows fill rows 4 to 8 and the legend
             ' sits at row 10. The image is 150 by 80 points, placed 1 point from the left edge.
-            oSheet.Shapes.AddPicture(My.Application.Info.DirectoryPath & "\images\code_couleur_legende.jpg", True, True, 1, pos_top, 150, 80)
+            oSheet.Shapes.AddPicture(My.Application.Info.DirectoryPath & "/images/code_couleur_legende.jpg", True, True, 1, pos_top, 150, 80)
             ' This Excel instance is used only for InchesToPoints, where 0.5 inch equals 36
             ' points.
             Dim xlApp As New Microsoft.Office.Interop.Excel.Application()
@@ -238,7 +238,7 @@ Partial Public Class OFFRES_Lister
             Dim essai As String = "! Erreur dans le code : log_Lister_Offres_02 !" + vbNewLine + vbNewLine + "Description :" + vbNewLine + ex.ToString
             ' File number 1 in Output mode overwrites the log on each error. The erreurs folder
             ' must already exist under the current directory.
-            FileOpen(1, "erreurs\log_Lister_Offres_02.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Lister_Offres_02.txt", OpenMode.Output)
             Print(1, essai)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

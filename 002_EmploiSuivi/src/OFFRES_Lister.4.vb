@@ -5,10 +5,6 @@ Imports System.IO
 Partial Public Class OFFRES_Lister
     Inherits System.Windows.Forms.Form
 
-    Private Declare Function AnimateWindow Lib "user32" _
-       (ByVal hwnd As Integer, ByVal dwTime As Integer,
-        ByVal dwFlags As Integer) As Boolean
-
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles bt_lister_offres_export_pdf.Click
         'Button4 = bt_lister_offres_export_pdf
         Try
@@ -143,7 +139,7 @@ Partial Public Class OFFRES_Lister
             Dim dossier As String
 
             'Dossier "export" pour sauvegarder le fichier pdf
-            dossier = My.Application.Info.DirectoryPath + "\export\"
+            dossier = My.Application.Info.DirectoryPath + "/export/"
             'Création du répertoire export/ s'il n'existe pas
             If Not Directory.Exists(dossier) Then
                 Directory.CreateDirectory(dossier)
@@ -168,7 +164,7 @@ Partial Public Class OFFRES_Lister
                 doc.Add(dTable_offres)
 
                 'image légende
-                Dim image_legende As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance("images\code_couleur_legende.jpg")
+                Dim image_legende As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance("images/code_couleur_legende.jpg")
                 image_legende.ScalePercent(50)
                 ' ScaleToFit sets the final size in place of the 50 percent scale and keeps the
                 ' ratio, so a 1000 x 500 image ends at 250 x 125.
@@ -212,7 +208,7 @@ Partial Public Class OFFRES_Lister
             ' OpenMode.Output replaces the previous log, so the file keeps only the last error.
             ' The relative path resolves against the current directory, not the application
             ' folder.
-            FileOpen(1, "erreurs\log_Lister_Offres_03.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Lister_Offres_03.txt", OpenMode.Output)
             Print(1, message_erreur)
             FileClose(1)
 
@@ -252,7 +248,7 @@ Partial Public Class OFFRES_Lister
         Catch ex As Exception
             Dim message_erreur As String
             message_erreur = "! Erreur dans le code : log_Lister_Offres_04 !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
-            FileOpen(1, "erreurs\log_Lister_Offres_04.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Lister_Offres_04.txt", OpenMode.Output)
             Print(1, message_erreur)
             FileClose(1)
 
@@ -296,7 +292,7 @@ Partial Public Class OFFRES_Lister
         Catch ex As Exception
             Dim message_erreur As String
             message_erreur = "! Erreur dans le code : log_Lister_Offres_05 !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
-            FileOpen(1, "erreurs\log_Lister_Offres_05.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Lister_Offres_05.txt", OpenMode.Output)
             Print(1, message_erreur)
             FileClose(1)
 
@@ -322,12 +318,12 @@ Partial Public Class OFFRES_Lister
     Private Sub FermerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FermerToolStripMenuItem.Click
         ' Removes both export files on closing. There is no Try here, so a Delete that throws, for
         ' example while the PDF is open in a viewer, keeps the form from closing.
-        If IO.File.Exists(My.Application.Info.DirectoryPath & "\export\Export_Excel.xlsx") Then
-            IO.File.Delete(My.Application.Info.DirectoryPath & "\export\Export_Excel.xlsx")
+        If IO.File.Exists(My.Application.Info.DirectoryPath & "/export/Export_Excel.xlsx") Then
+            IO.File.Delete(My.Application.Info.DirectoryPath & "/export/Export_Excel.xlsx")
         End If
 
-        If IO.File.Exists(My.Application.Info.DirectoryPath & "\export\Export_Pdf.pdf") Then
-            IO.File.Delete(My.Application.Info.DirectoryPath & "\export\Export_Pdf.pdf")
+        If IO.File.Exists(My.Application.Info.DirectoryPath & "/export/Export_Pdf.pdf") Then
+            IO.File.Delete(My.Application.Info.DirectoryPath & "/export/Export_Pdf.pdf")
         End If
 
         ' The window animates for 1000 ms, and AnimateWindow returns only once the animation ends,

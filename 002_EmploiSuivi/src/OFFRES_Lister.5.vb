@@ -255,7 +255,7 @@ suivant2:
             position_haut = oSheet.Cells(z + 1 + 3, 5).Top
             ' The arguments after the path are link to file, save with document, then left, top,
             ' width and height in points.
-            oSheet.Shapes.AddPicture(My.Application.Info.DirectoryPath + "\images\code_couleur_legende.jpg",
+            oSheet.Shapes.AddPicture(My.Application.Info.DirectoryPath + "/images/code_couleur_legende.jpg",
                 True, True, 1, position_haut, 150, 80)
 
             ' ++++++++++++++++++++++++
@@ -318,7 +318,7 @@ suivant2:
             Dim texte As String = "! Erreur dans le code : log_Lister_Offres_06 !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
             ' Output mode truncates the file, so the log keeps only the latest error, and file
             ' number 1 must not already be open.
-            FileOpen(1, "erreurs\log_Lister_Offres_06.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Lister_Offres_06.txt", OpenMode.Output)
 
             Print(1, texte)
 

@@ -102,7 +102,7 @@ Partial Public Class OFFRES_Lister
             Next
 
             'Exports
-            Dim savefilepath As String = My.Application.Info.DirectoryPath & "\export\"
+            Dim savefilepath As String = My.Application.Info.DirectoryPath & "/export/"
             ' Check if the directory exist
             If Not System.IO.Directory.Exists(savefilepath) Then
                 ' Create the directory.
@@ -122,7 +122,7 @@ Partial Public Class OFFRES_Lister
                 doc.Add(table)
 
                 'Add Image Code couleur
-                Dim img As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance("images\code_couleur_legende.jpg")
+                Dim img As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance("images/code_couleur_legende.jpg")
                 ' ScaleToFit sets the final size within 250 by 250 points, keeping the aspect
                 ' ratio. The path is relative to the current directory, not the export folder.
                 img.ScalePercent(50)
@@ -152,7 +152,7 @@ Partial Public Class OFFRES_Lister
             Dim error_msg As String = "! Erreur dans le code : log_Lister_Offres_07 !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
 
             ' OpenMode.Output truncates the file, so the log keeps only the last error.
-            FileOpen(1, "erreurs\log_Lister_Offres_07.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Lister_Offres_07.txt", OpenMode.Output)
             Print(1, error_msg)
             FileClose(1)
 

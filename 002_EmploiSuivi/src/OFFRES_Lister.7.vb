@@ -2,7 +2,6 @@ Imports System
 Partial Public Class OFFRES_Lister
     Inherits System.Windows.Forms.Form
 
-    Private Declare Function AnimateWindow Lib "user32" (ByVal hwnd As Integer, ByVal dwTime As Integer, ByVal dwFlags As Integer) As Boolean
 
 
     ''' <summary>
@@ -644,7 +643,7 @@ Partial Public Class OFFRES_Lister
             ' OpenMode.Output truncates the file, so each caught error replaces the previous log
             ' and only the latest one remains. File number 1 is fixed and is closed right after
             ' printing.
-            FileSystem.FileOpen(1, "erreurs\log_Lister_Offres_08.txt", OpenMode.Output)
+            FileSystem.FileOpen(1, "erreurs/log_Lister_Offres_08.txt", OpenMode.Output)
             Print(1, resultat)
             FileSystem.FileClose(1)
 

@@ -255,8 +255,8 @@ Partial Class OFFRES_Modifiers
             Lire_Doc()
             ' Image.FromFile throws if the file is missing, which aborts the load through the
             ' Catch. One Image instance is shared by every cell that shows it.
-            Dim monImage As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
-            Dim monImage_2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Vert.png")
+            Dim monImage As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
+            Dim monImage_2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Vert.png")
             ligne = -1
             ' Every offer starts with a red dot in column 13. It turns green only when its number
             ' appears in the document list.
@@ -274,7 +274,7 @@ Partial Class OFFRES_Modifiers
                 Next j
             Next
 
-            Dim monImage_3 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Croix.png")
+            Dim monImage_3 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Croix.png")
             ligne = -1
             For i = 0 To cpt Step 13
                 ligne = ligne + 1
@@ -336,7 +336,7 @@ Partial Class OFFRES_Modifiers
             ' The path is relative, so it resolves against the current directory, not the
             ' application folder used for the images. OpenMode.Output replaces the previous log,
             ' and file number 1 must not already be open.
-            FileOpen(1, "erreurs\log_Modifier_Offres_01.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Modifier_Offres_01.txt", OpenMode.Output)
             Print(1, err)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

@@ -3,7 +3,6 @@ Imports System.IO
 Partial Public Class OFFRES_Modifiers
     Inherits System.Windows.Forms.Form
 
-    Private Declare Function AnimateWindow Lib "user32" (ByVal hwnd As Integer, ByVal dwTime As Integer, ByVal dwFlags As Integer) As Boolean
 
     Private Sub DataGridView1_CellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridView1.CellMouseDown
 
@@ -277,7 +276,7 @@ Partial Public Class OFFRES_Modifiers
         Catch ex As Exception
             Dim toto = "! Erreur dans le code : log_Modifier_Offres_02 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString
             ' Output mode overwrites the log, so only the latest error of this kind is kept.
-            FileOpen(1, "erreurs\log_Modifier_Offres_02.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Modifier_Offres_02.txt", OpenMode.Output)
             Print(1, toto)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -440,7 +439,7 @@ Partial Public Class OFFRES_Modifiers
             flag_sauve = flag_sauve + 1
 
             ' The save counter is stored per code, in that code's folder under files.
-            fichier1 = "files\" & numero_code & "\" & numero_code & "_flag_sauve.fic"
+            fichier1 = "files/" & numero_code & "/" & numero_code & "_flag_sauve.fic"
             FileOpen(1, fichier1, OpenMode.Output)
             Print(1, flag_sauve)
             FileClose(1)
@@ -521,7 +520,7 @@ Partial Public Class OFFRES_Modifiers
         Catch ex As Exception
 
             Dim toto = "! Erreur dans le code : log_Modifier_Offres_03 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString
-            FileOpen(1, "erreurs\log_Modifier_Offres_03.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Modifier_Offres_03.txt", OpenMode.Output)
             Print(1, toto)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

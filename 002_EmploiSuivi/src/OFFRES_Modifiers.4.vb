@@ -597,7 +597,7 @@ Jusqu_a_9:
             Dim erreur2 As String = "! Erreur dans le code : log_Modifier_Offres_04 !" & vbCrLf & vbCrLf &
             "Description :" & vbCrLf & ex.ToString
             ' write to file error log
-            FileOpen(1, "erreurs\log_Modifier_Offres_04.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Modifier_Offres_04.txt", OpenMode.Output)
             Print(1, erreur2)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

@@ -314,7 +314,7 @@ Partial Public Class OFFRES_Modifiers
 
             ' OpenMode.Output overwrites the log, so only the last error from this handler is
             ' kept. The path is relative to the working directory.
-            FileOpen(1, "erreurs\log_Modifier_Offres_05.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Modifier_Offres_05.txt", OpenMode.Output)
             Print(1, filestr)
             FileClose(1)
 
@@ -454,7 +454,7 @@ Partial Public Class OFFRES_Modifiers
         For i = 0 To cpt_doc_oui
             If data_doc(i) <> "/" Then tout = tout & data_doc(i).ToString & vbNewLine
         Next
-        nom_fichier = "files\" & numero_code & "\" & numero_code & "_OUI.fic"
+        nom_fichier = "files/" & numero_code & "/" & numero_code & "_OUI.fic"
         ' OpenMode.Output truncates the file, so the file ends up holding exactly the entries
         ' kept. With no match, the file is rewritten with the same content.
         FileOpen(1, (nom_fichier), OpenMode.Output)
@@ -482,7 +482,7 @@ Partial Public Class OFFRES_Modifiers
         For i = 0 To cpt_doc_refus
             If data_doc(i) <> "/" Then tout = tout & data_doc(i).ToString & vbNewLine
         Next
-        nom_fichier = "files\" & numero_code & "\" & numero_code & "_REFUS.fic"
+        nom_fichier = "files/" & numero_code & "/" & numero_code & "_REFUS.fic"
         FileOpen(1, (nom_fichier), OpenMode.Output)
         Print(1, (tout)) 'Texte à écrire dans le fichier.
         FileClose(1)

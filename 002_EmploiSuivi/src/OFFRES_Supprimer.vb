@@ -93,7 +93,7 @@ fin_doc:
             If data_doc(i) <> "/" Then tout = tout & data_doc(i).ToString & vbNewLine
         Next
 
-        nom_fichier = "files\" & numero_code & "\" & numero_code & "_Offre_Document.fic"
+        nom_fichier = "files/" & numero_code & "/" & numero_code & "_Offre_Document.fic"
         ' OpenMode.Output truncates the file, so the file is replaced by tout.
         FileOpen(01, nom_fichier, OpenMode.Output)
         Print(1, tout)
@@ -121,7 +121,7 @@ fin_doc_oui:
             If data_doc(i) <> "/" Then tout = tout & data_doc(i).ToString & vbNewLine
         Next
 
-        nom_fichier = "files\" & numero_code & "\" & numero_code & "_OUI.fic"
+        nom_fichier = "files/" & numero_code & "/" & numero_code & "_OUI.fic"
         FileOpen(01, nom_fichier, OpenMode.Output)
         Print(1, tout)
         FileClose(01)
@@ -148,7 +148,7 @@ fin_doc_refus:
             If data_doc(i) <> "/" Then tout = tout & data_doc(i).ToString & vbNewLine
         Next
 
-        nom_fichier = "files\" & numero_code & "\" & numero_code & "_REFUS.fic"
+        nom_fichier = "files/" & numero_code & "/" & numero_code & "_REFUS.fic"
         FileOpen(01, nom_fichier, OpenMode.Output)
         Print(1, tout)
         FileClose(01)
@@ -186,7 +186,7 @@ fin_doc_refus:
         ' The counter is written back to its file after each deletion. The backup reminder below
         ' appears only when it equals exactly 5.
         flag_sauve += 1
-        nom_fichier = "files\" & numero_code & "\" & numero_code & "_flag_sauve.fic"
+        nom_fichier = "files/" & numero_code & "/" & numero_code & "_flag_sauve.fic"
         FileOpen(01, nom_fichier, OpenMode.Output)
         Print(1, flag_sauve)
         FileClose(01)
@@ -309,7 +309,7 @@ fin_doc_refus:
             ' OpenMode.Output overwrites the log, so only the last error of this kind is kept.
             Dim erreur_texte As String = "! Erreur dans le code : log_Supprimer_Offres_01 !" & vbNewLine & vbNewLine
             erreur_texte = erreur_texte & "Description :" & vbNewLine & ex.ToString
-            Dim nom_fichier As String = "erreurs\log_Supprimer_Offres_01.txt"
+            Dim nom_fichier As String = "erreurs/log_Supprimer_Offres_01.txt"
             FileOpen(1, nom_fichier, OpenMode.Output)
             Print(1, erreur_texte)
             FileClose(1)

@@ -497,7 +497,7 @@ Public Class Relances_Infos
             ' OpenMode.Output truncates the file, so the log keeps only the latest error. File
             ' number 1 is also used by the other handlers.
             Dim ligne_erreur As String = "! Erreur dans le code : " & "log_Relances_Infos_01" & " !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString
-            FileOpen(1, "erreurs\log_Relances_Infos_01.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Relances_Infos_01.txt", OpenMode.Output)
             Print(1, ligne_erreur)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -509,14 +509,14 @@ Public Class Relances_Infos
     Private Sub bt_fermer_relances_infos_Click(sender As Object, e As EventArgs) Handles bt_fermer_relances_infos.Click
         ' File.Delete does nothing when the file is absent. The path is relative to the current
         ' directory.
-        Call File.Delete("export\" & "Vos_Relances.pdf")        ' Je supprime le fichier si il existe
+        Call File.Delete("export/" & "Vos_Relances.pdf")        ' Je supprime le fichier si il existe
         Me.Close()
         ' The form is closed first, then the default instance of Relances_Modifier is shown.
         Relances_Modifier.Show()
     End Sub
 
     Private Sub FermerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FermerToolStripMenuItem.Click
-        Call File.Delete("export\" & "Vos_Relances.pdf")        ' Je supprime le fichier si il existe
+        Call File.Delete("export/" & "Vos_Relances.pdf")        ' Je supprime le fichier si il existe
         Me.Close()
         Relances_Modifier.Show()
     End Sub
@@ -524,7 +524,7 @@ Public Class Relances_Infos
     Private Sub ImprimerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ImprimerToolStripMenuItem.Click
         ' DEBUT SAUVEARDE DES DONNEES
 
-        nom_fichier = "export\" & "infos_relances.txt"
+        nom_fichier = "export/" & "infos_relances.txt"
         ' The text is written to a temporary file so it can be read back line by line for
         ' printing.
         FileOpen(1, nom_fichier, OpenMode.Output)
@@ -532,7 +532,7 @@ Public Class Relances_Infos
         FileClose(1)
         ' FIN SAUVEGARDE DES DONNEES
 
-        streamToPrint = New StreamReader("export\" & "infos_relances.txt", System.Text.Encoding.Default)
+        streamToPrint = New StreamReader("export/" & "infos_relances.txt", System.Text.Encoding.Default)
 
         ' Try/Finally with no Catch: an exception here leaves the handler, but the reader is still
         ' closed.
@@ -549,7 +549,7 @@ Public Class Relances_Infos
         End Try
 
         ' Must come after streamToPrint.Close, otherwise the file is still held open.
-        Call File.Delete("export\" & "infos_relances.txt")            ' Je supprime le fichier si il existe
+        Call File.Delete("export/" & "infos_relances.txt")            ' Je supprime le fichier si il existe
 
         ' The completion sound depends on son = 1, but button-31.wav always plays.
         If son = 1 Then
@@ -613,7 +613,7 @@ Public Class Relances_Infos
             ' The exception is logged, and HasMorePages keeps its default of False, so printing
             ' stops after this page.
             Dim ligne_erreur As String = "Erreur dans le code : " & "log_Relances_Infos_02" & "   -   " & ex.ToString
-            FileOpen(1, "erreurs\log_Relances_Infos_02.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Relances_Infos_02.txt", OpenMode.Output)
             Print(1, ligne_erreur)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -634,7 +634,7 @@ Public Class Relances_Infos
             ProgressBar1.Style = ProgressBarStyle.Continuous
             ProgressBar1.Visible = True
 
-            nom_fichier = "export\" & "infos_relances.txt"
+            nom_fichier = "export/" & "infos_relances.txt"
             FileOpen(1, nom_fichier, OpenMode.Output)
             Print(1, ligne_info)
             FileClose(1)
@@ -644,7 +644,7 @@ Public Class Relances_Infos
             Dim ligne As String
             ' Encoding.Default is the system ANSI code page, the same setting the print path uses
             ' to read this file.
-            Dim lecteur As TextReader = New StreamReader("export\" & "infos_relances.txt", System.Text.Encoding.Default)
+            Dim lecteur As TextReader = New StreamReader("export/" & "infos_relances.txt", System.Text.Encoding.Default)
             Dim compteur_lecteur = 0
             Dim document As New PdfSharp.Pdf.PdfDocument()
             document.Info.Title = "Text File to PDF"
@@ -669,7 +669,7 @@ Public Class Relances_Infos
 
             ProgressBar1.PerformStep()
 
-            Dim chemin_pdf As String = "export\" & "Vos_Relances.pdf"
+            Dim chemin_pdf As String = "export/" & "Vos_Relances.pdf"
             ' Save overwrites any earlier Vos_Relances.pdf. The Catch is taken if the file is
             ' still open in a viewer.
             document.Save(chemin_pdf)
@@ -679,7 +679,7 @@ Public Class Relances_Infos
             ' Process.Start with a file path opens it in the program associated with .pdf.
             Process.Start(chemin_pdf)                       ' Ouvre le fichier PDF une fois creé.
             ' Must come after lecteur.Close, which releases the text file.
-            Call File.Delete("export\" & "infos_relances.txt")            ' Je supprime le fichier si il existe
+            Call File.Delete("export/" & "infos_relances.txt")            ' Je supprime le fichier si il existe
 
             TextBox2.Visible = False
             Menu_Base.Label89.Text = "! " & "EXPORT RÉUSSI" & " !"
@@ -690,7 +690,7 @@ Public Class Relances_Infos
 
         Catch ex As Exception
             Dim ligne_erreur As String = "Erreur dans le code : " & "log_Relances_Infos_03" & "   -   " & ex.ToString
-            FileOpen(1, "erreurs\log_Relances_Infos_03.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Relances_Infos_03.txt", OpenMode.Output)
             Print(1, ligne_erreur)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -712,7 +712,7 @@ Public Class Relances_Infos
             ProgressBar1.Style = ProgressBarStyle.Continuous
             ProgressBar1.Visible = True
 
-            nom_fichier = "export\" & "infos_relances.txt"
+            nom_fichier = "export/" & "infos_relances.txt"
             FileOpen(1, nom_fichier, OpenMode.Output)
             Print(1, ligne_info)
             FileClose(1)
@@ -720,7 +720,7 @@ Public Class Relances_Infos
             ProgressBar1.PerformStep()
 
             Dim ligne As String
-            Dim lecteur As TextReader = New StreamReader("export\" & "infos_relances.txt", System.Text.Encoding.Default)
+            Dim lecteur As TextReader = New StreamReader("export/" & "infos_relances.txt", System.Text.Encoding.Default)
             Dim compteur_lecteur = 0
             Dim document As New PdfSharp.Pdf.PdfDocument()
             document.Info.Title = "Text File to PDF"
@@ -742,13 +742,13 @@ Public Class Relances_Infos
 
             ProgressBar1.PerformStep()
 
-            Dim chemin_pdf As String = "export\" & "Vos_Relances.pdf"
+            Dim chemin_pdf As String = "export/" & "Vos_Relances.pdf"
             document.Save(chemin_pdf)
             lecteur.Close()
             lecteur = Nothing
             ProgressBar1.PerformStep()
             Process.Start(chemin_pdf)                       ' Ouvre le fichier PDF une fois creé.
-            Call File.Delete("export\" & "infos_relances.txt")            ' Je supprime le fichier si il existe
+            Call File.Delete("export/" & "infos_relances.txt")            ' Je supprime le fichier si il existe
 
             TextBox2.Visible = False
             If son = 1 Then
@@ -762,7 +762,7 @@ Public Class Relances_Infos
 
         Catch ex As Exception
             Dim ligne_erreur As String = "Erreur dans le code : " & "log_Relances_Infos_04" & "   -   " & ex.ToString
-            FileOpen(1, "erreurs\log_Relances_Infos_04.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Relances_Infos_04.txt", OpenMode.Output)
             Print(1, ligne_erreur)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

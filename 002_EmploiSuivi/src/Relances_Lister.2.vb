@@ -690,12 +690,12 @@ Partial Public Class Relances_Lister
             Lire_Doc()
 
             ' chargement de l'image déjà utilisée pour remettre dans le tableau
-            Dim img_doc = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
+            Dim img_doc = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
 
             ' Image.FromFile throws if the file is missing, which sends the load to the Catch
             ' block after the grid is already filled. The file stays locked while the image is
             ' alive.
-            Dim img_doc_recup = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Vert.png")
+            Dim img_doc_recup = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Vert.png")
 
             For i = 0 To cpt_date - 1
                 ' Every listed row starts with the red icon. The next loop switches it to green
@@ -714,7 +714,7 @@ Partial Public Class Relances_Lister
             Next
 
             'afficher une croix dans doc_reponse
-            Dim img_doc_reponse = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Croix.png")
+            Dim img_doc_reponse = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Croix.png")
             For i = 0 To cpt_date - 1
                 ' Column 14 defaults to the cross icon. Only rows that pass the colour tests below
                 ' change it.
@@ -780,7 +780,7 @@ Partial Public Class Relances_Lister
             ' This path is relative to the current directory, unlike the images, which are read
             ' from the application folder. OpenMode.Output replaces the file, so only the latest
             ' error is kept. File number 1 must not already be open, or FileOpen throws.
-            FileOpen(1, "erreurs\log_Relances_Lister_01.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Relances_Lister_01.txt", OpenMode.Output)
             Print(1, message)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

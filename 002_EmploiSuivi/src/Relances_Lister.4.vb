@@ -3,7 +3,6 @@ Imports System.IO
 Partial Public Class Relances_Lister
     Inherits System.Windows.Forms.Form
 
-    Private Declare Function AnimateWindow Lib "user32" (ByVal hwnd As Integer, ByVal dwTime As Integer, ByVal dwFlags As Integer) As Boolean
 
     ''' <summary>
     ''' This handler runs on every cell click in the grid. It blocks edits to fixed, dated and
@@ -555,7 +554,7 @@ Partial Public Class Relances_Lister
             msg_err = "! Erreur dans le code : log_Relances_Lister_02 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString
             ' OpenMode.Output truncates the file, so the log keeps only the latest error. The path
             ' is relative, so it is resolved against the current directory.
-            FileOpen(1, "erreurs\log_Relances_Lister_08.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Relances_Lister_08.txt", OpenMode.Output)
             Print(1, msg_err)
             FileClose(1)
 
@@ -570,14 +569,14 @@ Partial Public Class Relances_Lister
 
         ' Supprimer les docs exportés.
 
-        If File.Exists(My.Application.Info.DirectoryPath & "\export" & "\Export_Excel.xlsx") Then
+        If File.Exists(My.Application.Info.DirectoryPath & "/export" & "/Export_Excel.xlsx") Then
             ' The exported spreadsheet and PDF are deleted when the window closes. Each file is
             ' checked first, so a missing file is simply skipped.
-            File.Delete(My.Application.Info.DirectoryPath & "\export" & "\Export_Excel.xlsx")
+            File.Delete(My.Application.Info.DirectoryPath & "/export" & "/Export_Excel.xlsx")
         End If
 
-        If File.Exists(My.Application.Info.DirectoryPath & "\export" & "\Export_Pdf.pdf") Then
-            File.Delete(My.Application.Info.DirectoryPath & "\export" & "\Export_Pdf.pdf")
+        If File.Exists(My.Application.Info.DirectoryPath & "/export" & "/Export_Pdf.pdf") Then
+            File.Delete(My.Application.Info.DirectoryPath & "/export" & "/Export_Pdf.pdf")
         End If
 
         ' AnimateWindow runs for 1000 ms with the flags from winHide and winBlend before Close is

@@ -110,7 +110,7 @@ Partial Public Class Relances_Lister
 
             '   création fichier pdf
 
-            Dim chemin_fichier As String = My.Application.Info.DirectoryPath & "\export\"
+            Dim chemin_fichier As String = My.Application.Info.DirectoryPath & "/export/"
             If Directory.Exists(chemin_fichier) = False Then
                 Directory.CreateDirectory(chemin_fichier)
             End If
@@ -132,7 +132,7 @@ Partial Public Class Relances_Lister
 
                 '   Légende des couleurs
 
-                Dim image_bas As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance("images\code_couleur_legende.jpg")
+                Dim image_bas As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance("images/code_couleur_legende.jpg")
                 image_bas.ScalePercent(50)
                 ' ScaleToFit overrides the 50% scaling, fitting the image within 250 × 250 points
                 ' while keeping its aspect ratio.
@@ -170,7 +170,7 @@ Partial Public Class Relances_Lister
             Dim message As String
             message = "! Erreur dans le code : log_Relances_Lister_03 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString
             ' OpenMode.Output replaces the log, so only the latest error is kept.
-            FileOpen(1, "erreurs\log_Relances_Lister_02.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Relances_Lister_02.txt", OpenMode.Output)
             Print(1, message)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

@@ -208,7 +208,7 @@ Partial Public Class Relances_Lister
             ' here and the legend goes at row RowCount + 5, one empty row below the last data row
             ' (RowCount + 3). With no rows it lands on row 5.
             Dim balise_top As Single = Feuille.Cells(numero_offre + 1 + 3, 5).Top
-            Feuille.Shapes.AddPicture(My.Application.Info.DirectoryPath & "\images\code_couleur_legende.jpg", True, True, 1, balise_top, 150, 80)
+            Feuille.Shapes.AddPicture(My.Application.Info.DirectoryPath & "/images/code_couleur_legende.jpg", True, True, 1, balise_top, 150, 80)
 
             ' This second instance is only used for InchesToPoints, e.g. 0.5 inch gives 36 points.
             Dim app_printing As New Excel.Application
@@ -254,7 +254,7 @@ Partial Public Class Relances_Lister
         Catch ex As Exception
             Dim Resultat = "! Erreur dans le code : log_Relances_Lister_04 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString
             ' Output mode overwrites the file, so only the latest error is kept.
-            FileOpen(1, "erreurs\log_Relances_Lister_03.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Relances_Lister_03.txt", OpenMode.Output)
             Print(1, Resultat)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

@@ -21,7 +21,6 @@ Imports System.Drawing
 Partial Public Class Relances_Lister
     Inherits System.Windows.Forms.Form
 
-    Private Declare Function AnimateWindow Lib "user32" (ByVal hwnd As Integer, ByVal dwTime As Integer, ByVal dwFlags As Integer) As Boolean
 
     Private Sub Relances_Lister_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed 'fermeture avec fondu
         ' AnimateWindow blocks for the 1000 ms of the animation.
@@ -59,7 +58,7 @@ Partial Public Class Relances_Lister
             Dim message_erreur_log As String = "Erreur dans le code : log_Relances_Lister_04   -   " & ex.ToString
             ' OpenMode.Output overwrites the file, so the log holds only the last error of this
             ' handler, under a path relative to the current directory.
-            FileOpen(1, "erreurs\log_Relances_Lister_04.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Relances_Lister_04.txt", OpenMode.Output)
             Print(1, message_erreur_log)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -98,7 +97,7 @@ Partial Public Class Relances_Lister
         Catch ex As Exception
             Dim message_erreur_log As String = "! Erreur dans le code : log_Relances_Lister_05 !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
             ' Each handler writes to its own log file, 05 here and 04 for the preview.
-            FileOpen(1, "erreurs\log_Relances_Lister_05.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Relances_Lister_05.txt", OpenMode.Output)
             Print(1, message_erreur_log)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

@@ -320,7 +320,7 @@ Partial Public Class Relances_Lister
 
             ' The picture path is built from the application folder, so it does not depend on the
             ' current directory.
-            Feuille.Shapes.AddPicture(My.Application.Info.DirectoryPath & "\images\code_couleur_legende.jpg", True, True, 1, y, 150, 80)
+            Feuille.Shapes.AddPicture(My.Application.Info.DirectoryPath & "/images/code_couleur_legende.jpg", True, True, 1, y, 150, 80)
 
 
             Dim objApp As New Microsoft.Office.Interop.Excel.Application()
@@ -391,7 +391,7 @@ Partial Public Class Relances_Lister
             Dim mes As String = "! Erreur dans le code : log_Relances_Lister_06 !" + _
                   vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString()
             ' OpenMode.Output replaces any earlier log, so only the last error is kept.
-            FileOpen(1, "erreurs\log_Relances_Lister_06.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Relances_Lister_06.txt", OpenMode.Output)
             Print(1, mes)
             FileClose(1)
 

@@ -144,7 +144,7 @@ Partial Public Class Relances_Lister
             Next
 
             '==================> CHEMIN DU FICHIER PDF EXPORTE <========================= 
-            Dim path As String = My.Application.Info.DirectoryPath & "\export\"
+            Dim path As String = My.Application.Info.DirectoryPath & "/export/"
 
             If Not Directory.Exists(path) Then
                 Directory.CreateDirectory(path)
@@ -170,7 +170,7 @@ Partial Public Class Relances_Lister
                 doc.Add(table) 'AFFICHER MODIF TABLE
 
                 '==================> CODE COULEUR <========================= 
-                Dim logo As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance("images\code_couleur_legende.jpg")
+                Dim logo As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance("images/code_couleur_legende.jpg")
 
                 '-> POUR LE TAILLER A LA DIMENSION SOUHAITEE
                 logo.ScalePercent(50.0F) 'ZOOM LOGO EN %
@@ -217,7 +217,7 @@ Partial Public Class Relances_Lister
             ' paths for logs, sounds, images and help resolve against the current directory, not
             ' the application folder used for the export, so they point to the same place only
             ' when the program runs from its own folder.
-            FileOpen(1, "erreurs\log_Relances_Lister_07.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Relances_Lister_07.txt", OpenMode.Output)
             Print(1, texte_erreurs)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

@@ -649,8 +649,8 @@ Public Class Relances_Modifier
             ' Every O.Doc cell first gets the red dot, then offers found in data_doc get the green
             ' one; the order matters. The images are loaded from the application folder, while the
             ' sounds and logs use relative paths that follow the current directory.
-            Dim img As Image = Image.FromFile(My.Application.Info.DirectoryPath + "\images\Rond_Rouge.png")           ' Le Point Rouge qui est le petit logo par defaut dans la colonne Document.
-            Dim r_icon As Image = Image.FromFile(My.Application.Info.DirectoryPath + "\images\Rond_Vert.png")         ' Le Point Vert qui indique un Document présent.
+            Dim img As Image = Image.FromFile(My.Application.Info.DirectoryPath + "/images/Rond_Rouge.png")           ' Le Point Rouge qui est le petit logo par defaut dans la colonne Document.
+            Dim r_icon As Image = Image.FromFile(My.Application.Info.DirectoryPath + "/images/Rond_Vert.png")         ' Le Point Vert qui indique un Document présent.
             For Row = 0 To Col - 1
                 DataGridView1.Rows(Row).Cells(13).Value = img
             Next
@@ -665,7 +665,7 @@ Public Class Relances_Modifier
                 Next
             Next
             '- CROIX ROUGE pour documents REPONDUS -
-            Dim img_croix As Image = Image.FromFile(My.Application.Info.DirectoryPath + "\images\Rond_Croix.png")           ' La Croix qui est le petit logo par defaut dans la colonne Réponse.
+            Dim img_croix As Image = Image.FromFile(My.Application.Info.DirectoryPath + "/images/Rond_Croix.png")           ' La Croix qui est le petit logo par defaut dans la colonne Réponse.
             ' Column 14 starts with the cross on every row. Only the OUI and REFUS passes below
             ' replace it with a dot.
             For Row = 0 To Col - 1
@@ -718,7 +718,7 @@ Public Class Relances_Modifier
             ' OpenMode.Output overwrites the log, so only the last Load error is kept. The path is
             ' relative to the current directory.
             Dim Foutre As String = ("! Erreur dans le code : log_Relances_Modifier_01 !" + vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString)
-            FileOpen(1, "erreurs\log_Relances_Modifier_01.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Relances_Modifier_01.txt", OpenMode.Output)
             Print(1, Foutre)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -950,7 +950,7 @@ Public Class Relances_Modifier
             flag_sauve = flag_sauve + 1                                                                 ' Incrémentation du flag_sauve.
             ' With numero_code "123" the counter file is files\123\123_flag_sauve.fic, relative to
             ' the current directory.
-            nom_fichier1 = "files\" + numero_code + "\" + numero_code + "_flag_sauve" + ".fic"         ' Créer le chemin du fichier compteur de sauvegardes.
+            nom_fichier1 = "files/" + numero_code + "/" + numero_code + "_flag_sauve" + ".fic"         ' Créer le chemin du fichier compteur de sauvegardes.
             FileOpen(1, nom_fichier1, OpenMode.Output)
             Print(1, flag_sauve)                                                                        ' Ecriture du flag_sauve dans fichier prévu à cet effet.
             FileClose(1)
@@ -1014,7 +1014,7 @@ Public Class Relances_Modifier
 
         Catch ex As Exception
             Dim Foutre As String = ("! Erreur dans le code : log_Relances_Modifier_02 !" + vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString)
-            FileOpen(1, "erreurs\log_Relances_Modifier_02.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Relances_Modifier_02.txt", OpenMode.Output)
             Print(1, Foutre)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -1528,7 +1528,7 @@ Public Class Relances_Modifier
             '---------------------------------- FIN DES CAS...... 
         Catch ex As Exception
             Dim Foutre As String = ("! Erreur dans le code : log_Relances_Modifier_03 !" + vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString)
-            FileOpen(1, "erreurs\log_Relances_Modifier_03.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Relances_Modifier_03.txt", OpenMode.Output)
             Print(1, Foutre)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

@@ -39,7 +39,7 @@ Public Class SOCIETES_Libelle_modifier
             Dim strings As String = ex.ToString
 
             ' Output mode overwrites the log, so only the latest error is kept.
-            FileOpen(1, "erreurs\log_Libelle_modifier_01.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Libelle_modifier_01.txt", OpenMode.Output)
             Print(1, strings)
             FileClose(1)
 
@@ -157,7 +157,7 @@ fin:
                                     & "Description :" & vbNewLine _
                                     & ex.ToString
 
-            FileOpen(1, "erreurs\log_Libelle_modifier_02.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Libelle_modifier_02.txt", OpenMode.Output)
             Print(1, strings)
             FileClose(1)
 

@@ -91,7 +91,7 @@ Public Class SOCIETES_Lister
             ' Each handler writes its own numbered log under erreurs\, a path relative to the
             ' current directory. OpenMode.Output replaces the previous log with that number.
             Dim msg As String = "! Erreur dans le code : log_Societe_Lister_01 !" + vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString
-            FileOpen(1, "erreurs\log_Societe_Lister_01.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Societe_Lister_01.txt", OpenMode.Output)
             Print(1, msg)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -148,11 +148,11 @@ Public Class SOCIETES_Lister
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles bt_lister_offres_fermer.Click
         ' Export files left in the export folder are deleted when this form closes, so a user who
         ' wants to keep an exported copy must save it elsewhere.
-        If System.IO.File.Exists(My.Application.Info.DirectoryPath & "\export\Export_Excel.xlsx") Then
-            System.IO.File.Delete(My.Application.Info.DirectoryPath & "\export\Export_Excel.xlsx")
+        If System.IO.File.Exists(My.Application.Info.DirectoryPath & "/export/Export_Excel.xlsx") Then
+            System.IO.File.Delete(My.Application.Info.DirectoryPath & "/export/Export_Excel.xlsx")
         End If
-        If System.IO.File.Exists(My.Application.Info.DirectoryPath & "\export\Export_Pdf.pdf") Then
-            System.IO.File.Delete(My.Application.Info.DirectoryPath & "\export\Export_Pdf.pdf")
+        If System.IO.File.Exists(My.Application.Info.DirectoryPath & "/export/Export_Pdf.pdf") Then
+            System.IO.File.Delete(My.Application.Info.DirectoryPath & "/export/Export_Pdf.pdf")
         End If
         ' The form fades out over 1000 ms before Close is called.
         AnimateWindow(Me.Handle.ToInt32, 1000, winHide Or winBlend)
@@ -219,7 +219,7 @@ Public Class SOCIETES_Lister
             MsgBox("Erreur:" & vbLf & "- Vous ne pouvez pas Modifier cette Cellule:" & vbLf & "  Vous devez faire les Modifications de Sociétés" & vbLf & "  dans [Sociétés] puis [Modifier Sociétés]." & vbLf & vbLf & "- Veuillez Recommencer...")
         Catch ex As Exception
             Dim msg As String = "! Erreur dans le code : log_Societe_Lister_02 !" + vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString
-            FileOpen(1, "erreurs\log_Societe_Lister_02.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Societe_Lister_02.txt", OpenMode.Output)
             Print(1, msg)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -371,7 +371,7 @@ Public Class SOCIETES_Lister
             ProgressBar1.Visible = False
         Catch ex As Exception
             Dim msg As String = "! Erreur dans le code : log_Societe_Lister_03 !" + vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString
-            FileOpen(1, "erreurs\log_Societe_Lister_03.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Societe_Lister_03.txt", OpenMode.Output)
             Print(1, msg)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -439,7 +439,7 @@ Public Class SOCIETES_Lister
                 Next
                 ProgressBar1.PerformStep()
             Next
-            Dim sDirectory As String = My.Application.Info.DirectoryPath + "\export\"
+            Dim sDirectory As String = My.Application.Info.DirectoryPath + "/export/"
             If Not Directory.Exists(sDirectory) Then
                 Directory.CreateDirectory(sDirectory)
             End If
@@ -473,7 +473,7 @@ Public Class SOCIETES_Lister
             ProgressBar1.Visible = False
         Catch ex As Exception
             Dim msg As String = "! Erreur dans le code : log_Societe_Lister_04 !" + vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString
-            FileOpen(1, "erreurs\log_Societe_Lister_04.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Societe_Lister_04.txt", OpenMode.Output)
             Print(1, msg)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -509,7 +509,7 @@ Public Class SOCIETES_Lister
             MenuStrip1.Visible = True
         Catch ex As Exception
             Dim msg As String = "! Erreur dans le code : log_Societe_Lister_05 !" + vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString
-            FileOpen(1, "erreurs\log_Societe_Lister_05.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Societe_Lister_05.txt", OpenMode.Output)
             Print(1, msg)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -544,7 +544,7 @@ Public Class SOCIETES_Lister
             sauve_reussie_clignotement()
         Catch ex As Exception
             Dim msg As String = "! Erreur dans le code : log_Societe_Lister_06 !" + vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString
-            FileOpen(1, "erreurs\log_Societe_Lister_06.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Societe_Lister_06.txt", OpenMode.Output)
             Print(1, msg)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -700,7 +700,7 @@ Public Class SOCIETES_Lister
             ProgressBar1.Visible = False
         Catch ex As Exception
             Dim msg As String = "! Erreur dans le code : log_Societe_Lister_07 !" + vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString
-            FileOpen(1, "erreurs\log_Societe_Lister_07.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Societe_Lister_07.txt", OpenMode.Output)
             Print(1, msg)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -759,7 +759,7 @@ Public Class SOCIETES_Lister
                 Next
                 ProgressBar1.PerformStep()
             Next
-            Dim sDirectory As String = My.Application.Info.DirectoryPath + "\export\"
+            Dim sDirectory As String = My.Application.Info.DirectoryPath + "/export/"
             If Not Directory.Exists(sDirectory) Then
                 Directory.CreateDirectory(sDirectory)
             End If
@@ -788,7 +788,7 @@ Public Class SOCIETES_Lister
             ProgressBar1.Visible = False
         Catch ex As Exception
             Dim msg As String = "! Erreur dans le code : log_Societe_Lister_08 !" + vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString
-            FileOpen(1, "erreurs\log_Societe_Lister_08.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Societe_Lister_08.txt", OpenMode.Output)
             Print(1, msg)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

@@ -40,7 +40,7 @@ Public Class SOCIETES_Origine_modifier
                 & ex.ToString
 
             ' OpenMode.Output replaces any earlier log, so only the last error is kept.
-            FileOpen(1, "erreurs\log_Origine_modifier_01.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Origine_modifier_01.txt", OpenMode.Output)
             Print(1, log)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -127,7 +127,7 @@ derop:
 
             Dim log As String = ex.ToString
 
-            FileOpen(1, "erreurs\log_Origine_modifier_02.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Origine_modifier_02.txt", OpenMode.Output)
             Print(1, log)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

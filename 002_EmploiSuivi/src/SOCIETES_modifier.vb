@@ -158,7 +158,7 @@ Public Class SOCIETES_modifier
         Catch ex As Exception
             Dim Quel_erreur As String = "! Erreur dans le code : log_societe_modifier_01 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString()
             ' OpenMode.Output overwrites the file, so only the latest error of this kind is kept.
-            FileOpen(1, "erreurs\log_societe_modifier_01.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_societe_modifier_01.txt", OpenMode.Output)
             Print(1, Quel_erreur)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -363,7 +363,7 @@ Public Class SOCIETES_modifier
 
             ' The save counter is stored per code under files\, and the file is overwritten each
             ' time.
-            nom_fichier = "files\" + numero_code + "\" + numero_code + "_flag_sauve.fic"
+            nom_fichier = "files/" + numero_code + "/" + numero_code + "_flag_sauve.fic"
             FileOpen(1, nom_fichier, OpenMode.Output)
             Print(1, flag_sauve)
             FileClose(1)
@@ -395,7 +395,7 @@ Public Class SOCIETES_modifier
 
         Catch ex As Exception
             Dim Quel_erreur As String = "! Erreur dans le code : log_societe_modifier_02 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString()
-            FileOpen(1, "erreurs\log_societe_modifier_02.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_societe_modifier_02.txt", OpenMode.Output)
             Print(1, Quel_erreur)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -488,7 +488,7 @@ Public Class SOCIETES_modifier
 
         Catch ex As Exception
             Dim Quel_erreur As String = "! Erreur dans le code : log_societe_modifier_03 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString()
-            FileOpen(1, "erreurs\log_Modifier_Societes_03.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Modifier_Societes_03.txt", OpenMode.Output)
             Print(1, Quel_erreur)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

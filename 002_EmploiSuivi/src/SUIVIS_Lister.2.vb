@@ -159,14 +159,14 @@ Partial Public Class SUIVIS_Lister
     Private Sub FermerToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles FermerToolStripMenuItem.Click
 
         ' Suppression du Fichier Export_Pdf.pdf & Export_Excel.xlsx
-        If System.IO.File.Exists(My.Application.Info.DirectoryPath + "\export\Export_Excel.xlsx") = True Then
+        If System.IO.File.Exists(My.Application.Info.DirectoryPath + "/export/Export_Excel.xlsx") = True Then
             ' The same cleanup runs in the button handler below, so a change to these file names
             ' must be made in both. AnimateWindow returns only after its 1000 ms animation, so
             ' Close runs after the fade.
-            System.IO.File.Delete(My.Application.Info.DirectoryPath + "\export\Export_Excel.xlsx")
+            System.IO.File.Delete(My.Application.Info.DirectoryPath + "/export/Export_Excel.xlsx")
         End If
-        If System.IO.File.Exists(My.Application.Info.DirectoryPath + "\export\Export_Pdf.pdf") = True Then
-            System.IO.File.Delete(My.Application.Info.DirectoryPath + "\export\Export_Pdf.pdf")
+        If System.IO.File.Exists(My.Application.Info.DirectoryPath + "/export/Export_Pdf.pdf") = True Then
+            System.IO.File.Delete(My.Application.Info.DirectoryPath + "/export/Export_Pdf.pdf")
         End If
 
         'Animation
@@ -180,11 +180,11 @@ Partial Public Class SUIVIS_Lister
     Private Sub bt_lister_offres_fermer_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bt_modif_suivis_fermer.Click
 
         ' Suppression du Fichier Export_Pdf.pdf & Export_Excel.xlsx
-        If System.IO.File.Exists(My.Application.Info.DirectoryPath + "\export\Export_Excel.xlsx") = True Then
-            System.IO.File.Delete(My.Application.Info.DirectoryPath + "\export\Export_Excel.xlsx")
+        If System.IO.File.Exists(My.Application.Info.DirectoryPath + "/export/Export_Excel.xlsx") = True Then
+            System.IO.File.Delete(My.Application.Info.DirectoryPath + "/export/Export_Excel.xlsx")
         End If
-        If System.IO.File.Exists(My.Application.Info.DirectoryPath + "\export\Export_Pdf.pdf") = True Then
-            System.IO.File.Delete(My.Application.Info.DirectoryPath + "\export\Export_Pdf.pdf")
+        If System.IO.File.Exists(My.Application.Info.DirectoryPath + "/export/Export_Pdf.pdf") = True Then
+            System.IO.File.Delete(My.Application.Info.DirectoryPath + "/export/Export_Pdf.pdf")
         End If
 
         'Animation
@@ -312,7 +312,7 @@ Partial Public Class SUIVIS_Lister
                 ProgressBar1.PerformStep()
             Next
 
-            Dim SaveFilePath As String = My.Application.Info.DirectoryPath + "\export\"
+            Dim SaveFilePath As String = My.Application.Info.DirectoryPath + "/export/"
 
             ' Verifier si le dossier "export" existe. Si il n'existe pas, le créer.
             If Not System.IO.Directory.Exists(SaveFilePath) Then
@@ -335,7 +335,7 @@ Partial Public Class SUIVIS_Lister
                 pdfDoc.Add(pdftable)
 
                 ' Ajout Page Informations en Image 100%
-                Dim image_legende = iTextSharp.text.Image.GetInstance("images\code_couleur_legende.jpg")
+                Dim image_legende = iTextSharp.text.Image.GetInstance("images/code_couleur_legende.jpg")
                 ' ScaleToFit sets the final size, fitting within 250 by 250 points with the ratio
                 ' kept. A 1000 by 500 image ends at 250 by 125.
                 image_legende.ScalePercent(50)
@@ -383,7 +383,7 @@ Partial Public Class SUIVIS_Lister
             ' This path, like the sounds and the legend image, is relative to the current
             ' directory, not to the application folder used for the export. OpenMode.Output
             ' truncates, so only the latest error is kept.
-            FileOpen(1, "erreurs\log_Lister_Suivis_02.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Lister_Suivis_02.txt", OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
 

@@ -211,7 +211,7 @@ Partial Public Class SUIVIS_Lister
             Bottom = CSng(xlsheet.Cells(j + 1 + 3, 5).Top)
             ' The legend image is read from the images folder beside the executable and placed at
             ' the left edge, 150 by 80 points.
-            xlsheet.Shapes.AddPicture(My.Application.Info.DirectoryPath & "\images\code_couleur_legende.jpg", True, True, 1, Bottom, 150, 80)
+            xlsheet.Shapes.AddPicture(My.Application.Info.DirectoryPath & "/images/code_couleur_legende.jpg", True, True, 1, Bottom, 150, 80)
 
             ' This Excel instance is used only for InchesToPoints. For example, 0.5 inch is 36
             ' points.
@@ -255,7 +255,7 @@ Partial Public Class SUIVIS_Lister
             Dim message_erreur As String = "! Erreur dans le code : log_Lister_Suivis_03 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString
             ' Output mode replaces the previous log each time. The path is relative to the current
             ' directory, so the erreurs folder must exist, or FileOpen throws out of this Catch.
-            FileOpen(1, "erreurs\log_Lister_Suivis_03.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Lister_Suivis_03.txt", OpenMode.Output)
             Print(1, message_erreur)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

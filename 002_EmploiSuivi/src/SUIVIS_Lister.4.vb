@@ -41,7 +41,7 @@ Partial Public Class SUIVIS_Lister
 
             ' OpenMode.Output replaces the file each time, so only the last error from the preview
             ' is kept.
-            FileOpen(1, "erreurs\log_Lister_Suivis_04.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Lister_Suivis_04.txt", OpenMode.Output)
             Print(1, result)
             FileClose(1)
 
@@ -85,7 +85,7 @@ Partial Public Class SUIVIS_Lister
             Dim result As String = "! " & "Erreur dans le code : log_Lister_Suivis_05" & " !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString()
 
             ' OpenMode.Output replaces the file each time, so only the last print error is kept.
-            FileOpen(1, "erreurs\log_Lister_Suivis_05.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Lister_Suivis_05.txt", OpenMode.Output)
             Print(1, result)
             FileClose(1)
 

@@ -202,7 +202,7 @@ Partial Public Class SUIVIS_Lister
             HautCellules = xlfeuille.Cells(ii + 1 + 3, 5).Top
             ' The picture is linked and also saved in the workbook. It is placed 1 point from the
             ' left and is 150 by 80 points.
-            xlfeuille.Shapes.AddPicture(My.Application.Info.DirectoryPath & "\images\code_couleur_legende.jpg", True, True, 1, HautCellules, 150, 80)
+            xlfeuille.Shapes.AddPicture(My.Application.Info.DirectoryPath & "/images/code_couleur_legende.jpg", True, True, 1, HautCellules, 150, 80)
 
             ' This instance is used only for InchesToPoints, for example 0.5 inch = 36 points.
             Dim xlAppli As New Microsoft.Office.Interop.Excel.Application
@@ -243,7 +243,7 @@ Partial Public Class SUIVIS_Lister
             Dim ecrire As String = "! Erreur dans le code : log_Lister_Suivis_06 !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
             ' OpenMode.Output overwrites the file, so only the last error is kept. The path is
             ' relative to the current directory.
-            FileOpen(1, "erreurs\log_Lister_Suivis_06.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Lister_Suivis_06.txt", OpenMode.Output)
             Print(1, ecrire)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

@@ -92,7 +92,7 @@ Partial Public Class SUIVIS_Lister
             Next
             ''créer un dossier Export (code pas très beau)
             Dim folderPath As String
-            folderPath = My.Application.Info.DirectoryPath & "\export\"
+            folderPath = My.Application.Info.DirectoryPath & "/export/"
             If Not System.IO.Directory.Exists(folderPath) Then
                 System.IO.Directory.CreateDirectory(folderPath)
             End If
@@ -110,7 +110,7 @@ Partial Public Class SUIVIS_Lister
                 pdfdoc.Add(table) ''le tableau
                 ' Relative paths here and below resolve against the current directory, while the
                 ' export folder uses the application directory.
-                Dim imageEntete As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance("images\code_couleur_legende.jpg")
+                Dim imageEntete As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance("images/code_couleur_legende.jpg")
                 imageEntete.ScalePercent(50.0F) '' Scale by 50% of the original size
                 ' ScaleToFit sets the final size, within 250 x 250 points with the ratio kept.
                 imageEntete.ScaleToFit(250.0F, 250.0F) ''limitation de la taille
@@ -140,7 +140,7 @@ Partial Public Class SUIVIS_Lister
             'message d'erreur
             Error_Rapport = "! Erreur dans le code : log_Lister_Suivis_07 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString
             'fichier texte temporaire qui servira au moment de l'envoi automatique des informations autres sur le probleme en complement de ce rapport d'erreur
-            FileOpen(1, "erreurs\log_Lister_Suivis_07.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Lister_Suivis_07.txt", OpenMode.Output)
             Print(1, Error_Rapport)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav", AudioPlayMode.Background)

@@ -349,7 +349,7 @@ Partial Public Class SUIVIS_Lister
             ' OpenMode.Output replaces the log file, so only the latest error is kept. Like the
             ' sound file, the path is relative to the working directory.
             Dim result As String = "! Erreur dans le code : log_Lister_Suivis_08 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString()
-            FileOpen(1, "erreurs\log_Lister_Suivis_08.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Lister_Suivis_08.txt", OpenMode.Output)
             Print(1, result)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

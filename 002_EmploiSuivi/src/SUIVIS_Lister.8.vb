@@ -191,7 +191,7 @@ Partial Public Class SUIVIS_Lister
             ' FLAG INCRÉMENTER SAUVER
             flag_sauve = flag_sauve + 1
             ' SAUVER FLAG_SAUVE
-            chemin_sauve = "files\" & numero_code & "\" & numero_code & "_flag_sauve" & ".fic"
+            chemin_sauve = "files/" & numero_code & "/" & numero_code & "_flag_sauve" & ".fic"
             ' OpenMode.Output replaces the file, so it only ever holds the latest counter.
             ' numero_code must already name an existing folder under "files".
             FileOpen(1, chemin_sauve, OpenMode.Output)
@@ -213,7 +213,7 @@ Partial Public Class SUIVIS_Lister
 
             Dim variable_erreur As String = "! Erreur dans le code : log_Lister_Suivis_09 !" + vbNewLine + vbNewLine + "Description :" + vbNewLine + ex.ToString
             ' The log file is overwritten, so only the most recent error of this kind is kept.
-            FileOpen(1, "erreurs\log_Lister_Suivis_09.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Lister_Suivis_09.txt", OpenMode.Output)
             Print(1, variable_erreur)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")

@@ -311,8 +311,8 @@ Partial Public Class SUIVIS_Lister
             ' Paths are built from the application folder, so the images load whatever the current
             ' directory is. A missing file throws and ends in the Catch block. Each icon is loaded
             ' once, and the same Image is shared by all cells.
-            Dim Diso = Image.FromFile(My.Application.Info.DirectoryPath + "\images\Rond_Rouge.png")
-            Dim Diso2 = Image.FromFile(My.Application.Info.DirectoryPath + "\images\Rond_Vert.png")
+            Dim Diso = Image.FromFile(My.Application.Info.DirectoryPath + "/images/Rond_Rouge.png")
+            Dim Diso2 = Image.FromFile(My.Application.Info.DirectoryPath + "/images/Rond_Vert.png")
             ' Every listed row first gets the red icon in cell 13. It turns green only when cell 0
             ' equals one of data_doc(0) to data_doc(cpt_doc). With no listed row, ii is -1 and
             ' these loops do nothing.
@@ -331,7 +331,7 @@ Partial Public Class SUIVIS_Lister
             '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
             '''''''''''''''''''''''''''''''''''''''doc_reponse_refus'''''''''''''''''''''''''''''''''''''''''''''
 
-            Dim Diso_rep = Image.FromFile(My.Application.Info.DirectoryPath + "\images\Rond_Croix.png")
+            Dim Diso_rep = Image.FromFile(My.Application.Info.DirectoryPath + "/images/Rond_Croix.png")
             ' Cell 14 starts with the cross icon; the two color checks below may replace it.
             For i = 0 To ii
                 DataGridView1.Rows(i).Cells(14).Value = Diso_rep
@@ -390,7 +390,7 @@ Partial Public Class SUIVIS_Lister
             Dim DESCRIPTION_CODE As String = "! Erreur dans le code : log_Lister_Suivis_01 !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
             ' OpenMode.Output replaces the file, so the log keeps only the last error. These
             ' relative paths, unlike the image paths, resolve against the current directory.
-            FileOpen(1, "erreurs\log_Lister_Suivis_01.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Lister_Suivis_01.txt", OpenMode.Output)
             Print(1, DESCRIPTION_CODE)
             FileClose(1)
             ' Audio.Play returns while the sound is still playing, so erreur() runs without

@@ -395,8 +395,8 @@ Public Class SUIVIS_Modifier
             Fonction_Doc_Lire.Lire_Doc()
             ' vert holds Rond_Rouge.png and rouge holds Rond_Vert.png. Every later use follows the
             ' image, not the variable name.
-            Dim vert As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Rouge.png")
-            Dim rouge As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Vert.png")
+            Dim vert As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
+            Dim rouge As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Vert.png")
             ' k is the index of the last inserted row, so the loop covers exactly the rows shown.
             For x As Integer = 0 To k
                 DataGridView1.Rows(x).Cells(13).Value = vert
@@ -413,7 +413,7 @@ Public Class SUIVIS_Modifier
                 Next
             Next
             '== Icône DOC_REPONSE pour Tous sans selectionner
-            Dim croix As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\Rond_Croix.png")
+            Dim croix As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Croix.png")
 
             For i = 0 To k
                 DataGridView1.Rows(i).Cells(14).Value = croix
@@ -470,7 +470,7 @@ Public Class SUIVIS_Modifier
             Dim description As String = "! Erreur dans le code : log_Modifier_Suivis_01 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString
             ' OpenMode.Output truncates the file, so it keeps only the last error. The path is
             ' relative to the current directory.
-            FileOpen(1, "erreurs\log_Modifier_Suivis_01.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Modifier_Suivis_01.txt", OpenMode.Output)
             Print(1, description)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -927,7 +927,7 @@ DataGridView1.Rows(e.RowIndex).Cells(11).Value = "REFUS" Then
         Catch ex As Exception
 
             Dim description As String = "! Erreur dans le code : log_Modifier_Suivis_02 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString
-            FileOpen(1, "erreurs\log_RModifier_Suivis_02.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_RModifier_Suivis_02.txt", OpenMode.Output)
             Print(1, description)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
@@ -1058,7 +1058,7 @@ DataGridView1.Rows(e.RowIndex).Cells(11).Value = "REFUS" Then
             flag_sauve = flag_sauve + 1
             ' The save counter is kept in files\<code>\<code>_flag_sauve.fic, where numero_code
             ' comes from flag_code_input.
-            chemin = "files\" & numero_code & "\" & numero_code & "_flag_sauve.fic"
+            chemin = "files/" & numero_code & "/" & numero_code & "_flag_sauve.fic"
             FileOpen(1, chemin, OpenMode.Output)
             Print(1, flag_sauve)
             FileClose(1)
@@ -1128,7 +1128,7 @@ DataGridView1.Rows(e.RowIndex).Cells(11).Value = "REFUS" Then
         Catch ex As Exception
 
             Dim description As String = "! Erreur dans le code : log_Modifier_Suivis_03 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString
-            FileOpen(1, "erreurs\log_Modifier_Suivis_03.txt", OpenMode.Output)
+            FileOpen(1, "erreurs/log_Modifier_Suivis_03.txt", OpenMode.Output)
             Print(1, description)
             FileClose(1)
             My.Computer.Audio.Play("sons\679.wav")
