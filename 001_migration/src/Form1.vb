@@ -36,7 +36,7 @@ Public Class Form1
         Dim Dossier_destinaire As String
         Dim Icodat As String = ""
 
-        Dossier_destinaire = "C:\EMPLOI Suivi\"
+        Dossier_destinaire = My.Settings.Dossier_Installation & "/"
 
         Dossier_Migrer = Me.TextBox26.Text
 
@@ -71,26 +71,26 @@ Public Class Form1
         Dim path2 As String = Dossier_Migrer
         If System.IO.Directory.Exists(path2) Then
 
-            Dossier_Migrer = "C:\EMPLOI Suivi\files"
+            Dossier_Migrer = My.Settings.Dossier_Installation & "/files"
 
-            ' C:\EMPLOI Suivi\files must already exist, or DeleteDirectory throws before anything
+            ' <Dossier_Installation>/files must already exist, or DeleteDirectory throws before anything
             ' is copied. Clearing it first means the copy leaves no stale files behind.
             My.Computer.FileSystem.DeleteDirectory(Dossier_Migrer, Microsoft.VisualBasic.FileIO.DeleteDirectoryOption.DeleteAllContents)
 
-            Dossier_destinaire = "C:\EMPLOI Suivi\files"
-            Dossier_Migrer = Me.TextBox26.Text + "\files\"
+            Dossier_destinaire = My.Settings.Dossier_Installation & "/files"
+            Dossier_Migrer = Me.TextBox26.Text + "/files/"
 
             My.Computer.FileSystem.CopyDirectory(Dossier_Migrer, Dossier_destinaire, True)
 
 
-            Dossier_Migrer = "C:\EMPLOI Suivi\Backup"
+            Dossier_Migrer = My.Settings.Dossier_Installation & "/Backup"
 
             ' The Backup folder must also already exist at the destination. It is cleared for the
             ' same reason as files.
             My.Computer.FileSystem.DeleteDirectory(Dossier_Migrer, Microsoft.VisualBasic.FileIO.DeleteDirectoryOption.DeleteAllContents)
 
-            Dossier_destinaire = "C:\EMPLOI Suivi\Backup"
-            Dossier_Migrer = Me.TextBox26.Text + "\Backup\"
+            Dossier_destinaire = My.Settings.Dossier_Installation & "/Backup"
+            Dossier_Migrer = Me.TextBox26.Text + "/Backup/"
 
             My.Computer.FileSystem.CopyDirectory(Dossier_Migrer, Dossier_destinaire, True)
 
