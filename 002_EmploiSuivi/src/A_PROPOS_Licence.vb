@@ -47,7 +47,7 @@ Public Class A_PROPOS_Licence
         ' MouseMove fires on every movement over the button, so flagson lets the sound play once
         ' per hover; MouseLeave resets it to 0.
         If (flagson = 0) Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.BackColor = Color.Green

@@ -31,7 +31,7 @@ Public Class CODE_Acceuil
             erreur = ((Len(code_utilisateur.Text) <> 8) Or (code_utilisateur.Text = ""))
 
             If erreur = True Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" + vbLf + "- Sur la Saisie du CODE UTILISATEUR (Vide ou Trop Court ou Trop Long)." + vbLf + vbLf + "- Veuillez recommencer...")
 
                 ' Clearing the text fires code_utilisateur_TextChanged, which resets the colour
@@ -87,7 +87,7 @@ Public Class CODE_Acceuil
             Print(1, ligne)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Call Message_Erreur.erreur()
 
         End Try
@@ -178,7 +178,7 @@ Public Class CODE_Acceuil
             ' Pas de Mise à jour disponible SORTIR
         Else
             If version_actuelle <> version_derniere Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 reponse = MsgBox("Une Nouvelle Version est Disponible:" + vbLf + "Votre Version: " + version_actuelle + vbLf + "Nouvelle Version: " + version_derniere, MsgBoxStyle.YesNo, "EMPLOI_Suivi - Nouvelle Version Disponible")
             End If
             If reponse = MsgBoxResult.No Then
@@ -213,14 +213,14 @@ SortirPasDeConnexion:
 
         ' The first-use hint appears only while no sign-in has yet written flag_code.fic.
         If File.Exists("files/flag_code.fic") = False Then
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
             MsgBox("INFORMATION:" + vbLf + "PREMIÈRE UTILISATION de EMPLOI Suivi :" + vbLf + "  Pour cette première utilisation, vous allez devoir" + vbLf + "  Cliquez sur le Bouton [Nouvel Utilisateur] afin de" + vbLf + "  Créer votre Nouveau Compte." + vbLf + " " + vbLf + "- A tout moment vous pouvez être aidé en cliquant sur le" + vbLf + "  petit bouton [Aide] dans le menu du haut.", MsgBoxStyle.OkOnly, "INFORMATION PREMIÈRE UTILISATION")
         End If
 
         Exit Sub
 
 SortirAvecErreur:
-        My.Computer.Audio.Play("sons\button-31.wav")
+        My.Computer.Audio.Play("sons/button-31.wav")
         MsgBox("INFORMATION:" + vbLf + "- Sur ce PC, Vous devez :" + vbLf + "    Lancer EMPLOI Suivi en Mode Administration." + vbLf + "    Vous n'avez pas tous les droits d'accès au Dossier: C:\" + vbLf + " " + vbLf + "- Pour lancer EMPLOI Suivi en mode adminitration:" + vbLf + " " + vbLf + "    1] CLic Droit sur l'icone EMPLOI Suivi sur le bureau." + vbLf + "    2] Exécuter en tant qu'Administrateur." + vbLf + "       ou" + vbLf + "    1] CLic Droit sur l'icone EMPLOI Suivi sur le bureau." + vbLf + "    2] Propriétés." + vbLf + "    3] Onglet Compatibilité." + vbLf + "    4] Cochez: Exécutez ce programme en tant qu'Administrateur." + vbLf + "    5] Cliquez sur OK", MsgBoxStyle.OkOnly, "ERREUR: PROBLÈME d'ADMINISTRATION")
         End
 SortirAvecErreur2:
@@ -255,7 +255,7 @@ SortirAvecErreur2:
                 erreur = ((Len(code_utilisateur.Text) <> 8) Or (code_utilisateur.Text = ""))
 
                 If erreur = True Then
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
                     MessageBox.Show("Erreur:" + vbLf + "- Sur la Saisie du CODE UTILISATEUR (Vide ou Trop Court ou Trop Long)." + vbLf + vbLf + "- Veuillez recommencer...")
 
                     code_utilisateur.Text = ""
@@ -297,7 +297,7 @@ SortirAvecErreur2:
             Print(1, ligne)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Call Message_Erreur.erreur()
 
         End Try
@@ -346,7 +346,7 @@ SortirAvecErreur2:
         ' MouseMove fires repeatedly while hovering. flagson, shared by the three help labels,
         ' keeps the sound to once per hover until MouseLeave resets it.
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
 
@@ -368,7 +368,7 @@ SortirAvecErreur2:
         AIDE.RichTextBox1.Text = "- Cliquez ici, Si vous déjà Enregistré" + vbLf + "- Entrez votre CODE UTILISATEUR (8 caractères Alphanumériques - Caractères spéciaux)."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
 
@@ -391,7 +391,7 @@ SortirAvecErreur2:
         AIDE.RichTextBox1.Text = "- Pour Voir et Découvrir EMPLOI Suivi, Utilisez le CODE UTILISATEUR suivant : admin123."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
 

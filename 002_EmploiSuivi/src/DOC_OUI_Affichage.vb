@@ -32,7 +32,7 @@ Partial Public Class DOC_OUI_Affichage
         bt_Fermer.Visible = True        '  Ré-Autorise la Fermeture de la Fenêtre en cours.
         MenuStrip1.Visible = True
         If (son = 1) Then
-            My.Computer.Audio.Play("sons\Impression_terminee.wav")
+            My.Computer.Audio.Play("sons/Impression_terminee.wav")
         End If
         Menu_Base.Label89.Text = "! IMPRESSION RÉUSSIE !"
         duree = 8

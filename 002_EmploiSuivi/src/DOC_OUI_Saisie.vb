@@ -24,13 +24,13 @@ Public Class DOC_OUI_Saisie
 
         ' When son is not 1, a short click sound still plays.
         If son = 1 Then
-            My.Computer.Audio.Play("sons\Attention.wav")
+            My.Computer.Audio.Play("sons/Attention.wav")
             ' Audio.Play returns at once, so this sleep lets the clip finish before the dialog
             ' opens. The window does not respond for these 4 seconds.
             System.Threading.Thread.Sleep(4000)
 
         Else
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
 
         End If
 
@@ -63,11 +63,11 @@ Public Class DOC_OUI_Saisie
     Private Sub bt_fermer_Click(sender As Object, e As EventArgs) Handles bt_fermer.Click
 
         If son = 1 Then
-            My.Computer.Audio.Play("sons\Attention.wav")
+            My.Computer.Audio.Play("sons/Attention.wav")
             System.Threading.Thread.Sleep(4000)
 
         Else
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
 
         End If
 
@@ -160,9 +160,9 @@ Public Class DOC_OUI_Saisie
         If TextBox1.Text = "" Then
 
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Attention.wav")
+                My.Computer.Audio.Play("sons/Attention.wav")
             Else
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
 
             End If
 
@@ -193,7 +193,7 @@ Public Class DOC_OUI_Saisie
 
 
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Valider_Saisie.wav")
+                My.Computer.Audio.Play("sons/Valider_Saisie.wav")
             End If
 
 
@@ -284,7 +284,7 @@ Public Class DOC_OUI_Saisie
             FileClose(1)
 
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Texte_Offre_enregistre.wav")
+                My.Computer.Audio.Play("sons/Texte_Offre_enregistre.wav")
                 System.Threading.Thread.Sleep(4000)
 
             End If
@@ -301,7 +301,7 @@ Public Class DOC_OUI_Saisie
                 ' The reminder runs only when the counter is exactly 5. Later saves give no
                 ' reminder unless flag_sauve is reset.
                 If son = 1 Then
-                    My.Computer.Audio.Play("sons\Sauvegarde_Generale.wav")
+                    My.Computer.Audio.Play("sons/Sauvegarde_Generale.wav")
 
                 End If
 
@@ -340,9 +340,9 @@ Public Class DOC_OUI_Saisie
         If TextBox1.Text = "" Then
 
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Attention.wav")
+                My.Computer.Audio.Play("sons/Attention.wav")
             Else
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
 
             End If
 
@@ -371,7 +371,7 @@ Public Class DOC_OUI_Saisie
 
 
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Valider_Saisie.wav")
+                My.Computer.Audio.Play("sons/Valider_Saisie.wav")
             End If
 
 
@@ -448,7 +448,7 @@ Public Class DOC_OUI_Saisie
 
 
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Texte_Offre_enregistre.wav")
+                My.Computer.Audio.Play("sons/Texte_Offre_enregistre.wav")
                 System.Threading.Thread.Sleep(4000)
 
             End If
@@ -461,7 +461,7 @@ Public Class DOC_OUI_Saisie
             If flag_sauve = 5 Then
 
                 If son = 1 Then
-                    My.Computer.Audio.Play("sons\Sauvegarde_Generale.wav")
+                    My.Computer.Audio.Play("sons/Sauvegarde_Generale.wav")
 
                 End If
 

@@ -83,7 +83,7 @@ Public Class DOC_REFUS_Affichage
         MenuStrip1.Visible = True
 
         If (son = 1) Then
-            My.Computer.Audio.Play("sons\Impression_terminee.wav")
+            My.Computer.Audio.Play("sons/Impression_terminee.wav")
         End If
 
         Menu_Base.Label89.Text = "! IMPRESSION RÉUSSIE !"

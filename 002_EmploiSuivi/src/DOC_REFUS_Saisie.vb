@@ -16,12 +16,12 @@ Public Class DOC_REFUS_Saisie
     Private Sub FermerToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles FermerToolStripMenuItem1.Click
 
         If son = 1 Then
-            My.Computer.Audio.Play("sons\Attention.wav")
+            My.Computer.Audio.Play("sons/Attention.wav")
             ' Audio.Play returns at once, so the pause lets the sound play before the modal box
             ' appears. The UI is frozen for those 4 seconds.
             System.Threading.Thread.Sleep(4000)
         Else
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
         End If
         If MsgBox("ATTENTION:" & Chr(10) & "- QUIITER sans SAUVEGARDE:" & Chr(10) & "- Si vous quitter maintenant et si vous avez Collé le texte de l'offre," & Chr(10) & "  celui-ci ne sera pas Sauvegardé !" & Chr(10) & Chr(10) & "- Voulez-vous QUITTER ?",
                       MsgBoxStyle.YesNo, "ATTENTION") = MsgBoxResult.Yes Then
@@ -41,10 +41,10 @@ Public Class DOC_REFUS_Saisie
     Private Sub bt_fermer_Click(sender As Object, e As EventArgs) Handles bt_fermer.Click
 
         If son = 1 Then
-            My.Computer.Audio.Play("sons\Attention.wav")
+            My.Computer.Audio.Play("sons/Attention.wav")
             System.Threading.Thread.Sleep(4000)
         Else
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
         End If
         If MsgBox("ATTENTION:" & Chr(10) & "- QUIITER sans SAUVEGARDE:" & Chr(10) & "- Si vous quitter maintenant et si vous avez Collé le texte de l'offre," & Chr(10) & "  celui-ci ne sera pas Sauvegardé !" & Chr(10) & Chr(10) & "- Voulez-vous QUITTER ?",
                       MsgBoxStyle.YesNo, "ATTENTION") = MsgBoxResult.Yes Then
@@ -120,9 +120,9 @@ Public Class DOC_REFUS_Saisie
         ' Only an empty string counts as no text; whitespace alone goes through the save path.
         If TextBox1.Text = "" Then
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Attention.wav")
+                My.Computer.Audio.Play("sons/Attention.wav")
             Else
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
             End If
             If MsgBox("ATTENTION:" & Chr(10) & "- PAS de TEXTE COLLÉ / Fenêtre Texte VIDE:" & Chr(10) & "- Vous avez accepté de Mémoriser le Texte de la RÉPONSE [REFUS]." & Chr(10) & "  En Répondant ici par NON, vous ne sauverez pas ce Texte et" & Chr(10) & "  ne pourrez pas le consulter par la suite !" & Chr(10) & Chr(10) & "- Voulez-vous Coller le Texte de RÉPONSE [REFUS] ?",
                           MsgBoxStyle.YesNo, "ATTENTION") = MsgBoxResult.No Then
@@ -136,7 +136,7 @@ Public Class DOC_REFUS_Saisie
             End If
         Else
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Valider_Saisie.wav")
+                My.Computer.Audio.Play("sons/Valider_Saisie.wav")
             End If
             Call flag_code_input()
             rondvert = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Vert.png")
@@ -177,7 +177,7 @@ Public Class DOC_REFUS_Saisie
             FileClose(1)
 
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Texte_Offre_enregistre.wav")
+                My.Computer.Audio.Play("sons/Texte_Offre_enregistre.wav")
                 System.Threading.Thread.Sleep(4000)
             End If
 
@@ -188,7 +188,7 @@ Public Class DOC_REFUS_Saisie
             ' 5 without a new reminder.
             If flag_sauve = 5 Then
                 If son = 1 Then
-                    My.Computer.Audio.Play("sons\Sauvegarde_Generale.wav")
+                    My.Computer.Audio.Play("sons/Sauvegarde_Generale.wav")
                 End If
 
                 Menu_Base.Label88.Text = "Pensez à effectuer une Sauvegarde"
@@ -210,9 +210,9 @@ Public Class DOC_REFUS_Saisie
 
         If TextBox1.Text = "" Then
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Attention.wav")
+                My.Computer.Audio.Play("sons/Attention.wav")
             Else
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
             End If
             If MsgBox("ATTENTION:" & Chr(10) & "- PAS de TEXTE COLLÉ / Fenêtre Texte VIDE:" & Chr(10) & "- Vous avez accepté de Mémoriser le Texte de la RÉPONSE [REFUS]." & Chr(10) & "  En Répondant ici par NON, vous ne sauverez pas ce Texte et" & Chr(10) & "  ne pourrez pas le consulter par la suite !" & Chr(10) & Chr(10) & "- Voulez-vous Coller le Texte de RÉPONSE [REFUS] ?",
                           MsgBoxStyle.YesNo, "ATTENTION") = MsgBoxResult.No Then
@@ -225,7 +225,7 @@ Public Class DOC_REFUS_Saisie
             End If
         Else
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Valider_Saisie.wav")
+                My.Computer.Audio.Play("sons/Valider_Saisie.wav")
             End If
             Call flag_code_input()
             rondvert = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Vert.png")
@@ -259,7 +259,7 @@ Public Class DOC_REFUS_Saisie
             FileClose(1)
 
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Texte_Offre_enregistre.wav")
+                My.Computer.Audio.Play("sons/Texte_Offre_enregistre.wav")
                 System.Threading.Thread.Sleep(4000)
             End If
 
@@ -268,7 +268,7 @@ Public Class DOC_REFUS_Saisie
             Call sauve_reussie_clignotement()
             If flag_sauve = 5 Then
                 If son = 1 Then
-                    My.Computer.Audio.Play("sons\Sauvegarde_Generale.wav")
+                    My.Computer.Audio.Play("sons/Sauvegarde_Generale.wav")
                 End If
 
                 Menu_Base.Label88.Text = "Pensez à effectuer une Sauvegarde"

@@ -15,13 +15,13 @@ Public Class Doc_Ajout
 
     Private Sub FermerToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles FermerToolStripMenuItem1.Click
         If son = 1 Then
-            My.Computer.Audio.Play("sons\Attention.wav")
+            My.Computer.Audio.Play("sons/Attention.wav")
             ' My.Computer.Audio.Play returns at once and plays in the background. The 4-second
             ' pause lets the warning sound finish before the message box appears, but the window
             ' stays frozen during that time.
             System.Threading.Thread.Sleep(4000)
         Else
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
         End If
         Dim reponse = MsgBox("ATTENTION:" + vbLf + "- QUIITER sans SAUVEGARDE:" + vbLf + "- Si vous quitter maintenant et que vous avez Collé le texte de l'offre," + vbLf + "  celui-ci ne sera pas Sauvegardé !" + vbLf + vbLf + "- Voulez-vous QUITTER ?", MsgBoxStyle.YesNo, "ATTENTION")
         ' Quitting marks the row red even if text was pasted, because nothing is written to the
@@ -72,10 +72,10 @@ Public Class Doc_Ajout
     End Sub
     Private Sub bt_fermer_Click(sender As Object, e As EventArgs) Handles bt_fermer.Click
         If son = 1 Then
-            My.Computer.Audio.Play("sons\Attention.wav")
+            My.Computer.Audio.Play("sons/Attention.wav")
             System.Threading.Thread.Sleep(4000)
         Else
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
         End If
         Dim reponse = MsgBox("ATTENTION:" + vbLf + "- QUIITER sans SAUVEGARDE:" + vbLf + "- Si vous quitter maintenant et que vous avez Collé le texte de l'offre," + vbLf + "  celui-ci ne sera pas Sauvegardé !" + vbLf + vbLf + "- Voulez-vous QUITTER ?", MsgBoxStyle.YesNo, "ATTENTION")
         ' Same quit path as the Fermer menu item: confirm, mark the row red, fade out, close.
@@ -136,9 +136,9 @@ Public Class Doc_Ajout
         ' record.
         If TextBox1.Text = "" Then
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Attention.wav")
+                My.Computer.Audio.Play("sons/Attention.wav")
             Else
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
             End If
             Dim reponse = MsgBox("ATTENTION:" + vbLf + "- PAS de TEXTE COLLÉ / Fenêtre Texte VIDE:" + vbLf + "- Vous avez accepté de Mémoriser le Texte Original de l'Offre." + vbLf + "  En Répondant ici par NON, vous ne sauverez pas ce Texte et" + vbLf + "  ne pourrez pas le consulter par la suite !" + vbLf + vbLf + "- Voulez-vous Coller le Texte Original de l'offre ?", MsgBoxStyle.YesNo, "ATTENTION")
             ' Answering No gives up on saving: the row turns red and the dialog closes. Answering
@@ -258,7 +258,7 @@ Public Class Doc_Ajout
 
 
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Texte_Offre_enregistre.wav")
+                My.Computer.Audio.Play("sons/Texte_Offre_enregistre.wav")
 
                 System.Threading.Thread.Sleep(4000)
             End If
@@ -271,7 +271,7 @@ Public Class Doc_Ajout
             ' shows the reminder, and the 6th shows nothing again.
             If flag_sauve = 5 Then
                 If son = 1 Then
-                    My.Computer.Audio.Play("sons\Sauvegarde_Generale.wav")
+                    My.Computer.Audio.Play("sons/Sauvegarde_Generale.wav")
                 End If
                 Menu_Base.Label88.Text = "Pensez à effectuer une Sauvegarde"
                 message_sauve_clignotement()
@@ -292,9 +292,9 @@ Public Class Doc_Ajout
     Private Sub FermerToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles FermerToolStripMenuItem.Click
         If TextBox1.Text = "" Then
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Attention.wav")
+                My.Computer.Audio.Play("sons/Attention.wav")
             Else
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
             End If
             Dim reponse = MsgBox("ATTENTION:" + vbLf + "- PAS de TEXTE COLLÉ / Fenêtre Texte VIDE:" + vbLf + "- Vous avez accepté de Mémoriser le Texte Original de l'Offre." + vbLf + "  En Répondant ici par NON, vous ne sauverez pas ce Texte et" + vbLf + "  ne pourrez pas le consulter par la suite !" + vbLf + vbLf + "- Voulez-vous Coller le Texte Original de l'offre ?", MsgBoxStyle.YesNo, "ATTENTION")
             If reponse = vbNo Then
@@ -393,7 +393,7 @@ Public Class Doc_Ajout
             Print(1, flag_sauve)
             FileClose(1)
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Texte_Offre_enregistre.wav")
+                My.Computer.Audio.Play("sons/Texte_Offre_enregistre.wav")
                 System.Threading.Thread.Sleep(4000)
             End If
             Menu_Base.Label89.Text = "! SAUVEGARDE RÉUSSIE !"
@@ -401,7 +401,7 @@ Public Class Doc_Ajout
             sauve_reussie_clignotement()
             If flag_sauve = 5 Then
                 If son = 1 Then
-                    My.Computer.Audio.Play("sons\Sauvegarde_Generale.wav")
+                    My.Computer.Audio.Play("sons/Sauvegarde_Generale.wav")
                 End If
                 Menu_Base.Label88.Text = "Pensez à effectuer une Sauvegarde"
                 message_sauve_clignotement()

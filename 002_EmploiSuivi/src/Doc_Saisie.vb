@@ -38,9 +38,9 @@ Public Class Doc_Saisie
         Dim a As String
         If Me.TextBox1.Text = "" Then
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Attention.wav")
+                My.Computer.Audio.Play("sons/Attention.wav")
             Else
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
             End If
             ' No marks the offer red in the main window and closes without saving. Yes leaves the
             ' dialog open so the text can still be pasted.
@@ -70,7 +70,7 @@ Public Class Doc_Saisie
             Menu_Base.PictureBox2.Visible = True
             Menu_Base.TextBox48.Visible = True
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Valider_Saisie.wav")
+                My.Computer.Audio.Play("sons/Valider_Saisie.wav")
             End If
 
             Call label110_clignotement()
@@ -144,9 +144,9 @@ Public Class Doc_Saisie
         Dim a As String
         If Me.TextBox1.Text = "" Then
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Attention.wav")
+                My.Computer.Audio.Play("sons/Attention.wav")
             Else
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
             End If
             If MsgBox("ATTENTION:" + vbLf + "- PAS de TEXTE COLLÉ / Fenêtre Texte VIDE:" + vbLf + "- Vous avez accepté de Mémoriser le Texte Original de l'Offre." + vbLf + "  En Répondant ici par NON, vous ne sauverez pas ce Texte et" + vbLf + "  ne pourrez pas le consulter par la suite !" + vbLf + vbLf + "- Voulez-vous Coller le Texte Original de l'offre ?", MsgBoxStyle.YesNo, "ATTENTION") = vbNo Then
                 Menu_Base.PictureBox2.Image = System.Drawing.Image.FromFile("images/Rond_Rouge.png")
@@ -173,7 +173,7 @@ Public Class Doc_Saisie
             Menu_Base.PictureBox2.Visible = True
             Menu_Base.TextBox48.Visible = True
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Valider_Saisie.wav")
+                My.Computer.Audio.Play("sons/Valider_Saisie.wav")
             End If
 
             Call label110_clignotement()
@@ -213,12 +213,12 @@ Public Class Doc_Saisie
 
     Private Sub bt_fermer_Click(sender As Object, e As EventArgs) Handles bt_fermer.Click
         If son = 1 Then
-            My.Computer.Audio.Play("sons\Attention.wav")
+            My.Computer.Audio.Play("sons/Attention.wav")
             ' Audio.Play returns at once. The 4 second sleep blocks the window so the warning
             ' sound plays before the message box, and only when son = 1.
             System.Threading.Thread.Sleep(4000)
         Else
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
         End If
         ' Yes closes without writing anything. Only Label110 in the main window is shown and made
         ' to blink.
@@ -234,10 +234,10 @@ Public Class Doc_Saisie
 
     Private Sub FermerToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles FermerToolStripMenuItem1.Click
         If son = 1 Then
-            My.Computer.Audio.Play("sons\Attention.wav")
+            My.Computer.Audio.Play("sons/Attention.wav")
             System.Threading.Thread.Sleep(4000)
         Else
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
         End If
         ' Same quit confirmation as the Fermer button.
         If MsgBox("ATTENTION:" + vbLf + "- QUIITER sans SAUVEGARDE:" + vbLf + "- Si vous quitter maintenant et si vous avez Collé le texte de l'offre," + vbLf + "  celui-ci ne sera pas Sauvegardé !" + vbLf + vbLf + "- Voulez-vous QUITTER ?", MsgBoxStyle.YesNo, "ATTENTION") = vbYes Then

@@ -26,7 +26,7 @@ Module Fonction_Doc_Lire
             FileOpen(1, "erreurs/log_Fonction_offres_charger.txt", OpenMode.Output)
             Print(1, e)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
 

@@ -8,7 +8,7 @@ Module Fonction_Message_Compte_vide
             If flag_choix = 1 Then
                 nombre_societes()
                 If cpt_societes = 0 Then
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
                     MsgBox("INFORMATION:" & vbLf & "- Il n'y a pas encore de SOCIÉTÉS de Mémorisées sur votre COMPTE." & vbLf & "- Veuillez saisir une ou de Nouvelles Offres ou Une ou ou des Sociétés.", , "INFORMATION")
                     flag_choix = 0
                     ' flag_vide is only ever set here, never cleared.
@@ -22,7 +22,7 @@ Module Fonction_Message_Compte_vide
 
                 If cpt = -1 Then
 
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
                     MsgBox("INFORMATION:" & vbLf & "- Il n'y a pas encore d'Offres de Mémorisées sur votre COMPTE." & vbLf & "- Veuillez saisir une ou de Nouvelles Offres", , "INFORMATION")
                     flag_choix = 0
                     flag_vide = 1
@@ -37,7 +37,7 @@ Module Fonction_Message_Compte_vide
             FileOpen(1, "erreurs/log_Message_Donnes_Vides_01.txt", OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
         Return True

@@ -79,7 +79,7 @@ fin:        chargement_offres()
             FileOpen(1, "erreurs/log_Fonction_nbr_offres.txt", OpenMode.Output)
             Print(1, aa)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
        Return (True)

@@ -297,7 +297,7 @@ Module Fonction_NBR_nbr_relances
             FileClose(1)
 
             ' signale par un son la faute
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
 
             ERREUR()
         End Try

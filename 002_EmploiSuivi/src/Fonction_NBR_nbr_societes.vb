@@ -63,7 +63,7 @@ Module Fonction_NBR_nbr_societes
             Print(1, log_erreur)
 
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Call erreur()
 
         End Try

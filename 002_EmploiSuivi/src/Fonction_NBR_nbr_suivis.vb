@@ -312,7 +312,7 @@ ici_effectue_3:
             FileOpen(1, "erreurs/log_Fonction_nbr_societes.txt", OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
 
         End Try

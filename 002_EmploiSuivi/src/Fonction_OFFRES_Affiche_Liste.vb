@@ -480,7 +480,7 @@ Module Fonction_OFFRES_Affiche_Liste
 
             ' Without a play mode the sound plays in the background, so the message shown next
             ' does not wait for it.
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
         Return True

@@ -545,7 +545,7 @@ Module Fonction_OFFRES_Affiche_Modifs
             FileClose(1)
             ' Audio.Play with no mode plays in the background and returns at once, so the message
             ' from erreur appears while the sound plays.
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
 
         End Try

@@ -46,7 +46,7 @@ Module Fonction_OFFRES_Affiche_Suppr
         FileOpen(1, "erreurs/log_Fonction_Affiche_Suppr.txt", OpenMode.Output)
         Print(1, erreur)
         FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
         Return True

@@ -830,7 +830,7 @@ Module Fonction_OFFRES_Lister_periode
             Print(1, enr)
             FileClose(1)
             ' The sound file is also resolved against the current directory.
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
 
         End Try

@@ -16,7 +16,7 @@ Module Fonction_OFFRES_origine_sauver
             FileOpen(1, "erreurs/" + "log_Fonction_origine_sauver.txt", OpenMode.Output)
             Print(1, description)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
         Return True

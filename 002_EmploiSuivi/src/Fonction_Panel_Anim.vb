@@ -2,7 +2,7 @@ Module Fonction_Panel_Anim
     Public Function anim_panel_anim()
 
 
-        My.Computer.Audio.Play("sons\Page_Livre03.wav")
+        My.Computer.Audio.Play("sons/Page_Livre03.wav")
 
         Menu_Base.Panel_Anim.Width = 0
         Menu_Base.Panel_Anim.Show()

@@ -20,7 +20,7 @@ Module Fonction_Parametres_Charger
             FileOpen(1, "erreurs/" + "log_Fonction_Parametres_Charger.txt", OpenMode.Output)
             Print(1, description)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
         Return True

@@ -26,7 +26,7 @@ Module Fonction_SOCIETES_charger
             FileOpen(1, "erreurs/log_Fonction_societe_charger.txt", OpenMode.Output)
             Print(1, aa)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
         Return (True)

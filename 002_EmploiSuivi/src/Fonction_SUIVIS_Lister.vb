@@ -341,7 +341,7 @@ Module Fonction_SUIVIS_Lister
         Catch ex As Exception
             ' Output mode overwrites the log, so only the last error is kept. The paths are
             ' relative to the current working directory.
-            Dim texte_erreur As String = "! Erreur dans le code : log_Fonction_Afficher_Suivis !" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Description :" & Chr(13) & Chr(10) & ex.ToString : FileOpen(1, "erreurs/log_Fonction_Afficher_Suivis.txt", OpenMode.Output) : Print(1, texte_erreur) : FileClose(1) : My.Computer.Audio.Play("sons\679.wav") : Call Message_Erreur.erreur()
+            Dim texte_erreur As String = "! Erreur dans le code : log_Fonction_Afficher_Suivis !" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Description :" & Chr(13) & Chr(10) & ex.ToString : FileOpen(1, "erreurs/log_Fonction_Afficher_Suivis.txt", OpenMode.Output) : Print(1, texte_erreur) : FileClose(1) : My.Computer.Audio.Play("sons/679.wav") : Call Message_Erreur.erreur()
         End Try
 
         ' The result is True even after an error, so callers cannot detect a failure from it.

@@ -386,7 +386,7 @@ Module Fonction_SUIVIS_Modif
             FileSystem.FileClose(1)
 
             ' Play returns at once, so the sound plays while the message is shown.
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
 
             erreur()
 

@@ -18,7 +18,7 @@ Module Fonction_flag_code_lire
             FileOpen(1, "erreurs/log_Fonction_flag_code.txt", OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
         Return True

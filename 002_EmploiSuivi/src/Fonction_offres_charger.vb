@@ -18,7 +18,7 @@ Module Fonction_offres_charger
             FileOpen(1, "erreurs/log_Fonction_offres_charger.txt", OpenMode.Output)
             Print(1, str1)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Call erreur()
         End Try
         ' Returns True even after a read failure.

@@ -15,7 +15,7 @@ Module Fonction_offres_enregister
             Print(1, log_erreurs)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
         ' Returns True even after a failed save.

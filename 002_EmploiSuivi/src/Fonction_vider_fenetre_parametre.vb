@@ -24,6 +24,9 @@ Module Fonction_vider_fenetre_parametre
         Menu_Base.nbr_relances_utilisateur_saisie.Text = "1"
         Menu_Base.TextBox7.Text = ""
         Menu_Base.TextBox8.Text = ""
+        Menu_Base.complement_adresse_utilisateur_saisie.Text = ""
+        Menu_Base.Mail_Utilisateur_Saisie.Text = ""
+        Menu_Base.Telephone_utilisateur_saisie.Text = ""
 
         Return True
     End Function

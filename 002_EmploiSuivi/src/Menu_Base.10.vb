@@ -43,7 +43,7 @@ Partial Public Class Menu_Base
                 TextBox37.Text = My.Application.Info.DirectoryPath & "/" & "Backup" & "/" & numero_code & "/" & "samedi" & "/"
             End If
             If Mid(TextBox32.Text, 1, 5) = "Diman" Then
-                TextBox37.Text = My.Application.Info.DirectoryPath & "/" & "Backup" & "/" & numero_code & "/" & "dimache" & "/"
+                TextBox37.Text = My.Application.Info.DirectoryPath & "/" & "Backup" & "/" & numero_code & "/" & "dimanche" & "/"
             End If
 
         Catch ex As Exception
@@ -59,7 +59,7 @@ Partial Public Class Menu_Base
             Print(1, erreur)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
 
         End Try
@@ -71,7 +71,7 @@ Partial Public Class Menu_Base
     Private Sub Menu_Base_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
 
         If son = 1 Then
-            My.Computer.Audio.Play("sons\Quitter.wav")
+            My.Computer.Audio.Play("sons/Quitter.wav")
             ' Audio.Play returns at once and plays in the background, so this four-second wait
             ' gives the sound time to play before End stops the process.
             System.Threading.Thread.Sleep(4000)
@@ -127,7 +127,7 @@ Partial Public Class Menu_Base
             ' exempt, so several spontaneous or unknown offers may share the same text.
             If data(i).ToString = numero_offre.Text.ToString And Mid(numero_offre.Text, 1, 9) <> "SPONTANÉE" And Mid(numero_offre.Text, 1, 7) <> "INCONNU" Then
 
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" & vbLf & "- Ce NUMÉRO d'Offre et Cette Offre existe déjà dans EMPLOI Suivi !" & vbLf & vbLf &
                         "- Veuillez recommencer...")
                 numero_offre.Text = ""
@@ -163,7 +163,7 @@ Partial Public Class Menu_Base
             ' or to the exempt prefixes must be made in all four combo handlers.
             If data(i).ToString = numero_offre.Text.ToString And Mid(numero_offre.Text, 1, 9) <> "SPONTANÉE" And Mid(numero_offre.Text, 1, 7) <> "INCONNU" Then
 
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" & vbLf & "- Ce NUMÉRO d'Offre et Cette Offre existe déjà dans EMPLOI Suivi !" & vbLf & vbLf &
                         "- Veuillez recommencer...")
                 numero_offre.Text = ""
@@ -190,7 +190,7 @@ Partial Public Class Menu_Base
             Dim zozo As String = Mid(numero_offre.Text, 1, 9)
             If data(i).ToString = numero_offre.Text.ToString And Mid(numero_offre.Text, 1, 9) <> "SPONTANÉE" And Mid(numero_offre.Text, 1, 7) <> "INCONNU" Then
 
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" & vbLf & "- Ce NUMÉRO d'Offre et Cette Offre existe déjà dans EMPLOI Suivi !" & vbLf & vbLf &
                         "- Veuillez recommencer...")
                 numero_offre.Text = ""
@@ -221,7 +221,7 @@ Partial Public Class Menu_Base
             Dim zozo As String = Mid(numero_offre.Text, 1, 9)
             If data(i).ToString = numero_offre.Text.ToString And Mid(numero_offre.Text, 1, 9) <> "SPONTANÉE" And Mid(numero_offre.Text, 1, 7) <> "INCONNU" Then
 
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" & vbLf & "- Ce NUMÉRO d'Offre et Cette Offre existe déjà dans EMPLOI Suivi !" & vbLf & vbLf &
                         "- Veuillez recommencer...")
                 numero_offre.Text = ""
@@ -303,7 +303,7 @@ Partial Public Class Menu_Base
     Private Sub FermerToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles FermerToolStripMenuItem1.Click
 
         If son = 1 Then
-            My.Computer.Audio.Play("sons\Quitter.wav")
+            My.Computer.Audio.Play("sons/Quitter.wav")
             ' This is the same exit sequence as Menu_Base_FormClosed: wait four seconds for the
             ' sound when son is 1, animate, then End.
             System.Threading.Thread.Sleep(4000)
@@ -402,7 +402,7 @@ Partial Public Class Menu_Base
             Print(1, erreur)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
 
         End Try
@@ -438,7 +438,7 @@ Partial Public Class Menu_Base
             ' A relance count of zero stops here with a message, before any settings are loaded or
             ' the list is shown.
             If cpt_relances = 0 Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MsgBox("INFORMATION:" & vbLf & "- Il n'y a pas de RELANCES à faire actuellement." & vbLf & "- Veuillez Continuer...", MsgBoxStyle.OkOnly, "INFORMATION")
                 Exit Sub
             End If
@@ -475,7 +475,7 @@ Partial Public Class Menu_Base
             Print(1, erreur)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
 
         End Try
@@ -571,7 +571,7 @@ Partial Public Class Menu_Base
             Call Fonction_NBR_nbr_suivis.nombre_suivis()
             ' cpt_saisies is filled by nombre_suivis. At zero, the follow-up list is not opened.
             If cpt_saisies = 0 Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MsgBox("INFORMATION:" & vbLf & "- Il n'y a pas de SUIVIS à faire actuellement." & vbLf & "- Veuillez Continuer...", MsgBoxStyle.OkOnly, "INFORMATION")
                 Exit Sub
             End If
@@ -607,7 +607,7 @@ Partial Public Class Menu_Base
             Print(1, erreur)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
 
         End Try
@@ -630,7 +630,7 @@ Partial Public Class Menu_Base
         Try
             Call Fonction_NBR_nbr_suivis.nombre_suivis()
             If cpt_saisies = 0 Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MsgBox("INFORMATION:" & vbLf & "- Il n'y a pas de SUIVIS à faire actuellement." & vbLf & "- Veuillez Continuer...", MsgBoxStyle.OkOnly, "INFORMATION")
                 Exit Sub
             End If
@@ -667,7 +667,7 @@ Partial Public Class Menu_Base
             Print(1, erreur)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
 
         End Try

@@ -56,7 +56,7 @@ Partial Public Class Menu_Base
         ' trouve is also 0 when the company file is empty (cpt = -1), because then the loop never
         ' runs.
         If trouve = 0 Then
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
             MsgBox("INFORMATION:" & vbLf &
                    "- Il n'y a pas de SOCIÉTÉ(S)de Mémorisées." & vbLf & vbLf &
                    "- Veuillez Continuer...", MsgBoxStyle.OkOnly, "INFORMATION")
@@ -103,7 +103,7 @@ Partial Public Class Menu_Base
         File.Delete("export/listbox.fic")
 
         If trouve = 0 Then
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
             MsgBox("INFORMATION:" & vbLf &
                    "- Il n'y a pas actuellement de SOCIÉTÉ(S)" & vbLf &
                    "  commençant par E ou F." & vbLf & vbLf &
@@ -207,7 +207,7 @@ Partial Public Class Menu_Base
         File.Delete("export/listbox.fic")
 
         If trouve = 0 Then
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
             MsgBox("INFORMATION:" & vbLf &
                    "- Il n'y a pas actuellement de SOCIÉTÉ(S)" & vbLf &
                    "  commençant par 0 à 9." & vbLf & vbLf &
@@ -279,7 +279,7 @@ Partial Public Class Menu_Base
         File.Delete("export/listbox.fic")
 
         If trouve = 0 Then
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
             MsgBox("INFORMATION:" & vbLf &
                    "- Il n'y a pas actuellement de SOCIÉTÉ(S)" & vbLf &
                    "  commençant par A ou B." & vbLf & vbLf &
@@ -328,7 +328,7 @@ Partial Public Class Menu_Base
         File.Delete("export/listbox.fic")
 
         If trouve = 0 Then
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
             MsgBox("INFORMATION:" & vbLf &
                    "- Il n'y a pas actuellement de SOCIÉTÉ(S)" & vbLf &
                    "  commençant par C ou D." & vbLf & vbLf &
@@ -376,7 +376,7 @@ Partial Public Class Menu_Base
         File.Delete("export/listbox.fic")
 
         If trouve = 0 Then
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
             MsgBox("INFORMATION:" & vbLf &
                    "- Il n'y a pas actuellement de SOCIÉTÉ(S)" & vbLf &
                    "  commençant par G ou H." & vbLf & vbLf &
@@ -425,7 +425,7 @@ Partial Public Class Menu_Base
         File.Delete("export/listbox.fic")
 
         If trouve = 0 Then
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
             MsgBox("INFORMATION:" & vbLf &
                    "- Il n'y a pas actuellement de SOCIÉTÉ(S)" & vbLf &
                    "  commençant par I ou J." & vbLf & vbLf &

@@ -94,7 +94,7 @@ Partial Public Class Menu_Base
             ' Audio.Play returns at once and plays in the background, so the message box appears
             ' while the sound is still playing. The .wav path is relative to the working
             ' directory.
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
             MsgBox("INFORMATION:" & vbLf &
                                     "- Il n'y a pas actuellement de SOCIÉTÉ(S)" & vbLf &
                                     "  commençant par K ou L." & vbLf & vbLf &
@@ -172,7 +172,7 @@ Partial Public Class Menu_Base
         '------- message d'information -----------
         '
         If cpt_nom_socket = 0 Then
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
             MsgBox("INFORMATION:" & vbLf &
                                     "- Il n'y a pas actuellement de SOCIÉTÉ(S)" & vbLf &
                                     "  commençant par M ou N." & vbLf & vbLf &
@@ -252,7 +252,7 @@ Partial Public Class Menu_Base
         '------- message d'information -----------
         '
         If cpt_nom_socket = 0 Then
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
             MsgBox("INFORMATION:" & vbLf &
                                     "- Il n'y a pas actuellement de SOCIÉTÉ(S)" & vbLf &
                                     "  commençant par O ou P." & vbLf & vbLf &
@@ -330,7 +330,7 @@ Partial Public Class Menu_Base
         '------- message d'information -----------
         '
         If cpt_nom_socket = 0 Then
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
             MsgBox("INFORMATION:" & vbLf &
                                     "- Il n'y a pas actuellement de SOCIÉTÉ(S)" & vbLf &
                                     "  commençant par Q ou R." & vbLf & vbLf &
@@ -408,7 +408,7 @@ Partial Public Class Menu_Base
         '------- message d'information -----------
         '
         If cpt_nom_socket = 0 Then
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
             MsgBox("INFORMATION:" & vbLf &
                                     "- Il n'y a pas actuellement de SOCIÉTÉ(S)" & vbLf &
                                     "  commençant par S ou T." & vbLf & vbLf &
@@ -487,7 +487,7 @@ Partial Public Class Menu_Base
         '------- message d'information -----------
         '
         If cpt_nom_socket = 0 Then
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
             MsgBox("INFORMATION:" & vbLf &
                                     "- Il n'y a pas actuellement de SOCIÉTÉ(S)" & vbLf &
                                     "  commençant par U ou V." & vbLf & vbLf &
@@ -564,7 +564,7 @@ Partial Public Class Menu_Base
         '------- message d'information -----------
         '
         If cpt_nom_socket = 0 Then
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
             MsgBox("INFORMATION:" & vbLf &
                                     "- Il n'y a pas actuellement de SOCIÉTÉ(S)" & vbLf &
                                     "  commençant par W ou X." & vbLf & vbLf &
@@ -642,7 +642,7 @@ Partial Public Class Menu_Base
         '------- message d'information -----------
         '
         If cpt_nom_socket = 0 Then
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
             MsgBox("INFORMATION:" & vbLf &
                                     "- Il n'y a pas actuellement de SOCIÉTÉ(S)" & vbLf &
                                     "  commençant par Y ou Z." & vbLf & vbLf &

@@ -11,7 +11,7 @@ Partial Public Class Menu_Base
 
         ' An empty name stops here before any search, and the text boxes are left as they are.
         If TextBox47.Text = "" Then
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
 
             MessageBox.Show("Erreur:" & Chr(10) & "- Vous n'avez pas Sélectionné de SOCIÉTÉ dans la Liste." & Chr(10) & Chr(10) & "- Veuillez recommencer...")
 
@@ -72,7 +72,7 @@ Partial Public Class Menu_Base
 
                 If son = 1 Then
 
-                    My.Computer.Audio.Play("sons\Sauvegarde_Effectuee.wav")
+                    My.Computer.Audio.Play("sons/Sauvegarde_Effectuee.wav")
                     ' Blocks the UI thread for four seconds while the confirmation sound plays,
                     ' and only when sound is on.
                     System.Threading.Thread.Sleep(4000)
@@ -86,7 +86,7 @@ Partial Public Class Menu_Base
                 ' The reminder to make a general backup shows only when flag_sauve is exactly 5.
                 If flag_sauve = 5 Then
                     If son = 1 Then
-                        My.Computer.Audio.Play("sons\Sauvegarde_Generale.wav")
+                        My.Computer.Audio.Play("sons/Sauvegarde_Generale.wav")
                     End If
                     Label88.Text = "Pensez à effectuer une Sauvegarde"
                     message_sauve_clignotement()
@@ -126,7 +126,7 @@ Partial Public Class Menu_Base
 
         ' Reached only when no name line matched after the whole list was scanned. The form is
         ' reset as after a save, but nothing is written.
-        My.Computer.Audio.Play("sons\button-31.wav")
+        My.Computer.Audio.Play("sons/button-31.wav")
 
         MessageBox.Show("Erreur:" & Chr(10) & "- SOCIÉTÉ INEXISTANTE:" & Chr(10) & "  * Recommencez ou Choisissez une autre Société !" & Chr(10) & Chr(10) & "- Veuillez recommencer...")
 
@@ -208,7 +208,7 @@ Partial Public Class Menu_Base
 
         If Variables_Public.cpt_saisies = 0 Then
 
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
 
             MsgBox("INFORMATION:" & Chr(10) & "- Il n'y a pas de SUIVIS à faire actuellement." & Chr(10) & Chr(10) & "- Veuillez Continuer...", 0, "INFORMATION")
 
@@ -233,7 +233,7 @@ Partial Public Class Menu_Base
 
         If Variables_Public.cpt_saisies = 0 Then
 
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
 
             MsgBox("INFORMATION:" & Chr(10) & "- Il n'y a pas de SUIVIS à faire actuellement." & Chr(10) & Chr(10) & "- Veuillez Continuer...", 0, "INFORMATION")
 
@@ -255,7 +255,7 @@ Partial Public Class Menu_Base
 
         If Variables_Public.cpt_saisies = 0 Then
 
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
 
             MsgBox("INFORMATION:" & Chr(10) & "- Il n'y a pas de SUIVIS à faire actuellement." & Chr(10) & Chr(10) & "- Veuillez Continuer...", 0, "INFORMATION")
 
@@ -379,7 +379,7 @@ Partial Public Class Menu_Base
         ' "00/00/0000" marks that no offer date has been picked yet; the calendar handler below
         ' replaces it.
         If Label9.Text = "00/00/0000" Then
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
 
             MsgBox("Erreur:" & Chr(10) & "- DATE d'Offre non Sélectionnée:" & Chr(10) & "  * Merci de Sélectionner la DATE de l'Offre à Droite" & Chr(10) & "    et Cliquer de nouveau sur Ajouter." & Chr(10) & Chr(10) & "- Veuillez Continuer...", 0, "ERREUR")
 
@@ -460,7 +460,7 @@ Partial Public Class Menu_Base
             FileOpen(1, "erreurs/log_menu_42.txt", OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
 
@@ -483,7 +483,7 @@ Partial Public Class Menu_Base
             PictureBox3.Image = Image.FromFile("images/SON_OFF.jpg")
 
             ' This voice plays even though sound has just been turned off.
-            My.Computer.Audio.Play("sons\Voix_Desactiver.wav")
+            My.Computer.Audio.Play("sons/Voix_Desactiver.wav")
 
         Else
             If son = 0 Then
@@ -496,7 +496,7 @@ Partial Public Class Menu_Base
                 PictureBox3.Image = Image.FromFile("images/SON_ON.jpg")
 
 
-                My.Computer.Audio.Play("sons\Voix_Activer.wav")
+                My.Computer.Audio.Play("sons/Voix_Activer.wav")
 
 
             Else
@@ -516,7 +516,7 @@ Partial Public Class Menu_Base
             FileClose(1)
             PictureBox3.Image = Image.FromFile("images/SON_OFF.jpg")
 
-            My.Computer.Audio.Play("sons\Voix_Desactiver.wav")
+            My.Computer.Audio.Play("sons/Voix_Desactiver.wav")
 
         Else
             If son = 0 Then
@@ -529,7 +529,7 @@ Partial Public Class Menu_Base
                 PictureBox3.Image = Image.FromFile("images/SON_ON.jpg")
 
 
-                My.Computer.Audio.Play("sons\Voix_Activer.wav")
+                My.Computer.Audio.Play("sons/Voix_Activer.wav")
 
 
             Else
@@ -647,7 +647,7 @@ Partial Public Class Menu_Base
         While i <= sav
             ' Only name lines are compared, every sixth line, and case is ignored.
             If (data(i).ToUpper = nom_societe.Text.ToUpper) Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
 
                 MessageBox.Show("Erreur:" & Chr(10) & "- Ce SOCIÉTÉ  existe déjà dans EMPLOI Suivi !" & Chr(10) & Chr(10) & "- Veuillez recommencer...")
 
@@ -708,7 +708,7 @@ Partial Public Class Menu_Base
         While i <= sav
             If (data(i).ToUpper = nom_societe.Text.ToUpper) Then
 
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
 
                 MessageBox.Show("Erreur:" & Chr(10) & "- Ce SOCIÉTÉ  existe déjà dans EMPLOI Suivi !" & Chr(10) & Chr(10) & "- Veuillez recommencer...")
 
@@ -765,7 +765,7 @@ Partial Public Class Menu_Base
 
         While i <= sav
             If (data(i).ToUpper = nom_societe.Text.ToUpper) Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
 
                 MessageBox.Show("Erreur:" & Chr(10) & "- Ce SOCIÉTÉ  existe déjà dans EMPLOI Suivi !" & Chr(10) & Chr(10) & "- Veuillez recommencer...")
 
@@ -824,7 +824,7 @@ Partial Public Class Menu_Base
         While i <= sav
             If (data(i).ToUpper = nom_societe.Text.ToUpper) Then
 
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
 
                 MessageBox.Show("Erreur:" & Chr(10) & "- Ce SOCIÉTÉ  existe déjà dans EMPLOI Suivi !" & Chr(10) & Chr(10) & "- Veuillez recommencer...")
 

@@ -23,7 +23,7 @@ Partial Public Class Menu_Base
         cpt = i
         For i = 0 To cpt Step 6
             If data(i).ToUpper = nom_societe.Text.ToUpper Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" + vbLf + "- Ce SOCIÉTÉ  existe déjà dans EMPLOI Suivi !" + vbLf + vbLf + "- Veuillez recommencer...")
                 ' nom_societe is cleared before the other fields. Clearing those fields raises
                 ' their TextChanged handlers, which run this same check again. Because the name is
@@ -67,7 +67,7 @@ Partial Public Class Menu_Base
         cpt = i
         For i = 0 To cpt Step 6
             If data(i).ToUpper = nom_societe.Text.ToUpper Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" + vbLf + "- Ce SOCIÉTÉ  existe déjà dans EMPLOI Suivi !" + vbLf + vbLf + "- Veuillez recommencer...")
                 nom_societe.Text = ""
                 nom_societe.BackColor = Color.Red
@@ -101,7 +101,7 @@ Partial Public Class Menu_Base
         cpt = i
         For i = 0 To cpt Step 6
             If data(i).ToUpper = nom_societe.Text.ToUpper Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" + vbLf + "- Ce SOCIÉTÉ  existe déjà dans EMPLOI Suivi !" + vbLf + vbLf + "- Veuillez recommencer...")
                 nom_societe.Text = ""
                 nom_societe.BackColor = Color.Red
@@ -138,7 +138,7 @@ Partial Public Class Menu_Base
         cpt = i
         For i = 0 To cpt Step 6
             If data(i).ToUpper = nom_societe.Text.ToUpper Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" + vbLf + "- Ce SOCIÉTÉ  existe déjà dans EMPLOI Suivi !" + vbLf + vbLf + "- Veuillez recommencer...")
                 nom_societe.Text = ""
                 nom_societe.BackColor = Color.Red
@@ -172,7 +172,7 @@ Partial Public Class Menu_Base
         cpt = i
         For i = 0 To cpt Step 6
             If data(i).ToUpper = nom_societe.Text.ToUpper Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" + vbLf + "- Ce SOCIÉTÉ  existe déjà dans EMPLOI Suivi !" + vbLf + vbLf + "- Veuillez recommencer...")
                 nom_societe.Text = ""
                 nom_societe.BackColor = Color.Red
@@ -209,7 +209,7 @@ Partial Public Class Menu_Base
         cpt = i
         For i = 0 To cpt Step 6
             If data(i).ToUpper = nom_societe.Text.ToUpper Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" + vbLf + "- Ce SOCIÉTÉ  existe déjà dans EMPLOI Suivi !" + vbLf + vbLf + "- Veuillez recommencer...")
                 nom_societe.Text = ""
                 nom_societe.BackColor = Color.Red
@@ -286,7 +286,7 @@ Partial Public Class Menu_Base
         If flagson = 0 Then
             ' Audio.Play takes a path relative to the current working directory. It plays in the
             ' background, so the help window opens without waiting for the clip to end.
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -306,7 +306,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Ici s'affichera automatiquement votre choix Sélectionné dans la liste NOM SOCIÉTÉ."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -324,7 +324,7 @@ Partial Public Class Menu_Base
             "- Le choix 'SPONTANÉE' s'affichera automatiquement dans le champ N° d'Offre."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -340,7 +340,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Ici s'affichera automatiquement votre choix Sélectionné dans la liste ORIGINE."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -363,7 +363,7 @@ Partial Public Class Menu_Base
             "NOTA: Si vous avez saisi un N° d'Offre déjà existant, alors un message vous l'indiquera."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -382,7 +382,7 @@ Partial Public Class Menu_Base
             "NOTA: Si vous avez saisi une ORIGINE déjà existante, alors un message vous l'indiquera au moment de la Validation."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -401,7 +401,7 @@ Partial Public Class Menu_Base
             "NOTA: Si vous avez saisi un MÉTIER déjà existant, alors un message vous l'indiquera au moment de la Validation."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -420,7 +420,7 @@ Partial Public Class Menu_Base
             " (Si c'est une Offre Venant de Pôle Emploi, Saisissez comme Société 'PÔLE EMPLOI'."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -436,7 +436,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Cette Case sera Cochée automatiquement, si le Mail du Contact est Inconnu."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -452,7 +452,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Dans ce champ s'affichera le Mail du Contact si celui-ci est connu."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -468,7 +468,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Cette Case sera automatiquement Cochée si le mail du Contact est Connu."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -487,7 +487,7 @@ Partial Public Class Menu_Base
             "- Si le Mail du Contact est connu, celui-ci s'affichera automatiquement dans le champ qui apparaitra et le choix: 'Mail Connu donc RELANCE possible' s'activera."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -505,7 +505,7 @@ Partial Public Class Menu_Base
             "- Le choix 'INCONNUE' s'affichera automatiquement dans le champ N° d'Offre."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -521,7 +521,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Choisissez et Sélectionnez la DATE par laquelle vous répondez à l'OFFRE"
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -537,7 +537,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Dans ce champs s'affichera automatique la DATE que vous avant choisie dans le Calendrier."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -557,7 +557,7 @@ Partial Public Class Menu_Base
             "  = Date de l'offre + Nombre de jours entre chaque Relance."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -576,7 +576,7 @@ Partial Public Class Menu_Base
             "  = Date de la 1ère Relance + Nombre de jours entre chaque Relance."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()

@@ -22,7 +22,7 @@ Partial Public Class Menu_Base
             ' Audio.Play with only a path plays in the background, so the handler does not wait
             ' for the sound to finish. The relative path resolves against the current working
             ' directory, not necessarily the executable's folder.
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         ' Show is called on every movement. It only makes the panel visible and does not reset its
@@ -51,7 +51,7 @@ Partial Public Class Menu_Base
             "- Si le champ reste vide, un Message d'erreur s'affichera au moment de la Validation." & vbLf & vbLf &
             "NOTA: Si vous avez saisi NOM déjà existant, alors un message vous l'indiquera."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -66,7 +66,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Entrez l'ADRESSE de la SOCIÉTÉ si vous le connaissez." & vbLf &
             "Si le champ reste vide, le logiciel se chargera du reste."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -81,7 +81,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Entrez la VILLE de la SOCIÉTÉ si vous le connaissez." & vbLf &
             "- Si le champ reste vide, le logiciel se chargera du reste."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -97,7 +97,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Entrez le Numéro de TÉLÉPHONE de la SOCIÉTÉ (10 chiffres) si vous le connaissez." & vbLf &
             "- Si le champ reste vide, le logiciel se chargera du reste."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -113,7 +113,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Entrez le MAIL de Contact si vous le connaissez." & vbLf &
             "- Si le champ reste vide, le logiciel se chargera du reste."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -129,7 +129,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Entrez le NOM du CONTACT si vous le connaissez." & vbLf &
             "- Si le champ reste vide, le logiciel se chargera du reste."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -144,7 +144,7 @@ Partial Public Class Menu_Base
     Private Sub label42MouseMove(sender As Object, e As MouseEventArgs) Handles Label42.MouseMove
         AIDE.RichTextBox1.Text = "- Vous pouvez Modifier votre NOM (OBLIGATOIRE - Ce Champ ne doit pas être Vide)."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -159,7 +159,7 @@ Partial Public Class Menu_Base
     Private Sub label43MouseMove(sender As Object, e As MouseEventArgs) Handles Label43.MouseMove
         AIDE.RichTextBox1.Text = "- Vous pouvez Modifier votre PRENOM (OBLIGATOIRE - Ce Champ ne doit pas être Vide)."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -175,7 +175,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Vous pouvez Modifier votre ADRESSE (N°,rue, Bd, etc., libellé)" & vbLf &
             "(OBLIGATOIRE - Ce Champ ne doit pas être Vide)."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -191,7 +191,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Vous pouvez Modifier votre CODE POSTAL (5 chiffres Numériques)" & vbLf &
             "(OBLIGATOIRE - Ce Champ ne doit pas être Vide)."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -207,7 +207,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Vous pouvez modifier votre VILLE." & vbLf &
             "(OBLIGATOIRE - Ce Champ ne doit pas être Vide)"
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -228,7 +228,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- DURÉE entre les RELANCES saisie lors de la création de votre COMPTE." & vbLf &
             "- Celle-ci ne peut être Changé."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -247,7 +247,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Nombre de RELANCES saisi lors de la création de votre COMPTE." & vbLf &
             "- Celui-ci ne peut être Changé."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -263,7 +263,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Affichage de votre CODE UTILISATEUR saisi lors de la création de votre COMPTE." & vbLf &
             "- Celui-ci ne peut être Changé."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -283,7 +283,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Affichage de votre CODE UTILISATEUR saisi lors de la création de votre COMPTE." & vbLf &
             "- Celui-ci ne peut être Changé."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -299,7 +299,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Affichage automatique de votre choix de DURÉE de RELANCE saisie lors de la création de votre COMPTE." & vbLf &
             "- Celle-ci ne peut être Changé."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -314,7 +314,7 @@ Partial Public Class Menu_Base
     Private Sub label52MouseMove(sender As Object, e As MouseEventArgs) Handles Label52.MouseMove
         AIDE.RichTextBox1.Text = "- Affichage automatique de votre choix du NOMBRE de RELANCES saisi lors de la création de votre COMPTE. Celui-ci ne peut être Changé."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -333,7 +333,7 @@ Partial Public Class Menu_Base
     Private Sub label53MouseMove(sender As Object, e As MouseEventArgs)
         AIDE.RichTextBox1.Text = "- Si vous êtes Inscrit(e) à Pôle Emploi, Entrez Votre N° Référent(e) de 8 caractères Alphanumériques."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -351,7 +351,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Vous pouvez Modifier votre Mail." & Chr(10) &
             "(OBLIGATOIRE - Ce Champ ne doit pas être Vide)."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -366,7 +366,7 @@ Partial Public Class Menu_Base
     Private Sub label95MouseMove(sender As Object, e As MouseEventArgs) Handles Label95.MouseMove
         AIDE.RichTextBox1.Text = "- Vous pouvez Modifier ou Saisir un COMPLÉMENT d'ADRESSE (Facultatif)"
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -384,7 +384,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Sélectionnez la DATE de Recherche." + Chr(10) +
 "ATTENTION: Il faut Sélectionner une Date d'Offre Saisie Existante"
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -399,7 +399,7 @@ Partial Public Class Menu_Base
     Private Sub label18MouseMove(sender As Object, e As MouseEventArgs) Handles Label18.MouseMove
         AIDE.RichTextBox1.Text = "- Affichage automatique de la DATE de Recherche Sélectionnée."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -414,7 +414,7 @@ Partial Public Class Menu_Base
     Private Sub label19MouseMove(sender As Object, e As MouseEventArgs) Handles Label19.MouseMove
         AIDE.RichTextBox1.Text = "- Affichage automatique de la SOCIÉTÉ Sélectionnée."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -429,7 +429,7 @@ Partial Public Class Menu_Base
     Private Sub label20MouseMove(sender As Object, e As MouseEventArgs) Handles Label20.MouseMove
         AIDE.RichTextBox1.Text = "- Affichage automatique de l'ORIGINE d'Offre Sélectionnée."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -445,7 +445,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Sélectionnez le N° d'Offre recherché dans la Liste Proposée." + Chr(10) +
 "Seule les N° Offre que vous avez Sauvegardé sont accessibles."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -460,7 +460,7 @@ Partial Public Class Menu_Base
     Private Sub label74MouseMove(sender As Object, e As MouseEventArgs) Handles Label74.MouseMove
         AIDE.RichTextBox1.Text = "- Affichage automatique du N° d'Offre Sélectionné."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -476,7 +476,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Sélectionnez l'ORIGINE de l'Offre recherchée dans la Liste Proposée." + Chr(10) +
 "Seule les ORIGINES que vous avez Sauvegardé sont accessibles."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -492,7 +492,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Sélectionnez la SOCIÉTÉ recherchée dans la Liste Proposée." + Chr(10) +
 "Seule les SOCIÉTÉS que vous avez Sauvegardé sont accessibles."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -508,7 +508,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Vous pouvez Modifier votre NUMÉRO de TÉLÉPHONE." + Chr(10) +
 "(OBLIGATOIRE - Ce Champ ne doit pas être Vide)."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -532,7 +532,7 @@ Partial Public Class Menu_Base
 "! ATTENTION: Le Choix de Saisie de Caractère en MAJUSCULE ou MINISCULE est IMPORTANT !"
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -551,7 +551,7 @@ Partial Public Class Menu_Base
 "! ATTENTION: Le Choix de Saisie de Caractère en MAJUSCULE ou MINISCULE est IMPORTANT !"
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -570,7 +570,7 @@ Partial Public Class Menu_Base
 "! ATTENTION: Le Choix de Saisie de Caractère en MAJUSCULE ou MINISCULE est IMPORTANT !"
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -588,7 +588,7 @@ Partial Public Class Menu_Base
 "  * Un Message vous indiquera si la SOCIÉTÉ est Inconnue."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -604,7 +604,7 @@ Partial Public Class Menu_Base
         AIDE.RichTextBox1.Text = "- Le Lien du Dossier Destination est figé car celui-ci appartient au Logiciel." + Chr(10) +
         "La RESTAURATION doit se faire Obligatoirement dans ce Dossier de Destination."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()

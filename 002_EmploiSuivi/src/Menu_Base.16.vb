@@ -19,7 +19,7 @@ Partial Public Class Menu_Base
             ' The relative path resolves against the process's current directory, not the
             ' executable's folder. The sound plays in the background, so the popup is shown
             ' without waiting for it.
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
 
             flagson = 1
         End If
@@ -45,7 +45,7 @@ Partial Public Class Menu_Base
     Private Sub label73MouseMove(sender As Object, e As MouseEventArgs) Handles Label73.MouseMove
         AIDE.RichTextBox1.Text = "- Sélectionnez le Jour à Restaurer si vous ne désirez pas utiliser le Dossier proposé ci-dessus afin de RESTAURER les fichiers datant du jour de la Semaine Dernière." & vbLf & "ATTENTION: Contrôlez bien la DATE de la Sauvegarde avant de Restaurer"
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
 
             flagson = 1
         End If
@@ -62,7 +62,7 @@ Partial Public Class Menu_Base
     Private Sub label91MouseMove(sender As Object, e As MouseEventArgs) Handles Label91.MouseMove
         AIDE.RichTextBox1.Text = "- Affichage automatique du JOUR Sélectionné dans la Liste."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
 
             flagson = 1
         End If
@@ -79,7 +79,7 @@ Partial Public Class Menu_Base
     Private Sub label31MouseMove(sender As Object, e As MouseEventArgs) Handles Label31.MouseMove
         AIDE.RichTextBox1.Text = "- Le Lien Proposé est celui du Dossier Destination du Logiciel pour son Backup." & vbLf & "Par Sécurité, il est bien de faire 2 sauvegardes:" & vbLf & "1) Dans ce Dossier Proposé" & vbLf & "2) Dans un autre Dossier que vous aurez choisi par Sécurité en cas de Plantage du Logiciel."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
 
             flagson = 1
         End If
@@ -96,7 +96,7 @@ Partial Public Class Menu_Base
     Private Sub button_DonMouseMove(sender As Object, e As MouseEventArgs) Handles Button_Don.MouseMove
         AIDE.RichTextBox1.Text = "- Une petite aide serait bienvenue. Je ne cherche pas à m'enrichir; bien sûr; mais une petite contribution (même 1€) me motiverait à améliorer EMPLOI Suivi, à y ajouter d'autres options utiles." & vbLf & vbLf & "Merci à vous de penser au temps de développement que ce logiciel a nécessité..."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
 
             flagson = 1
         End If
@@ -118,7 +118,7 @@ Partial Public Class Menu_Base
     Private Sub label103MouseMove(sender As Object, e As MouseEventArgs) Handles Label103.MouseMove
         AIDE.RichTextBox1.Text = "- Affichage Automatique du NOM de la SOCIÉTÉ choisie." & vbLf & "- Vous pouvez COPIER l'élément affiché en faisant un Clic Droit dans la fenêtre."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
 
             flagson = 1
         End If
@@ -135,7 +135,7 @@ Partial Public Class Menu_Base
     Private Sub label102MouseMove(sender As Object, e As MouseEventArgs) Handles Label102.MouseMove
         AIDE.RichTextBox1.Text = "- Affichage Automatique de l'ADRESSE de la SOCIÉTÉ choisie." & vbLf & "- Vous pouvez COPIER l'élément affiché en faisant un Clic Droit dans la fenêtre."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
 
             flagson = 1
         End If
@@ -152,7 +152,7 @@ Partial Public Class Menu_Base
     Private Sub label101MouseMove(sender As Object, e As MouseEventArgs) Handles Label101.MouseMove
         AIDE.RichTextBox1.Text = "- Affichage Automatique de la VILLE de la SOCIÉTÉ choisie." & vbLf & "- Vous pouvez COPIER l'élément affiché en faisant un Clic Droit dans la fenêtre."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
 
             flagson = 1
         End If
@@ -169,7 +169,7 @@ Partial Public Class Menu_Base
     Private Sub label100MouseMove(sender As Object, e As MouseEventArgs) Handles Label100.MouseMove
         AIDE.RichTextBox1.Text = "- Affichage Automatique du N° de TÉLÉPHONE de la SOCIÉTÉ choisie." & vbLf & "- Vous pouvez COPIER l'élément affiché en faisant un Clic Droit dans la fenêtre."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
 
             flagson = 1
         End If
@@ -186,7 +186,7 @@ Partial Public Class Menu_Base
     Private Sub label99MouseMove(sender As Object, e As MouseEventArgs) Handles Label99.MouseMove
         AIDE.RichTextBox1.Text = "- Affichage Automatique du MAIL de CONTACT de la SOCIÉTÉ choisie." & vbLf & "- Vous pouvez COPIER l'élément affiché en faisant un Clic Droit dans la fenêtre."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
 
             flagson = 1
         End If
@@ -203,7 +203,7 @@ Partial Public Class Menu_Base
     Private Sub label98MouseMove(sender As Object, e As MouseEventArgs) Handles Label98.MouseMove
         AIDE.RichTextBox1.Text = "- Affichage Automatique du NOM du CONTACT de la SOCIÉTÉ choisie." & vbLf & "- Vous pouvez COPIER l'élément affiché en faisant un Clic Droit dans la fenêtre."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
 
             flagson = 1
         End If
@@ -220,7 +220,7 @@ Partial Public Class Menu_Base
     Private Sub label111MouseMove(sender As Object, e As MouseEventArgs) Handles Label111.MouseMove
         AIDE.RichTextBox1.Text = "- Mémoriser le Texte Original de l'Offre:" & vbLf & "- Ici, vous pouvez Lier le texte de l'Offre trouvée sur les Sites Web Emploi" & vbLf & "  et le Sauver afin de pouvoir le Consulter plus tard et revoir le contenu" & vbLf & "  total de l'Offre Présentée au Départ."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
 
             flagson = 1
         End If

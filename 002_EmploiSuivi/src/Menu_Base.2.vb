@@ -136,7 +136,7 @@ Partial Public Class Menu_Base
             Print(2, log_menu_1)
             FileClose(2)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Call erreur()
 
         End Try
@@ -400,7 +400,7 @@ Partial Public Class Menu_Base
             If flag_sauve = 5 Then
 
                 If son = 1 Then
-                    My.Computer.Audio.Play("sons\Sauvegarde_Generale.wav")
+                    My.Computer.Audio.Play("sons/Sauvegarde_Generale.wav")
                 End If
 
                 Label88.Text = "Pensez à effectuer une Sauvegarde"
@@ -409,7 +409,7 @@ Partial Public Class Menu_Base
             Else
 
                 If son = 1 Then
-                    My.Computer.Audio.Play("sons\Bienvenue.wav")
+                    My.Computer.Audio.Play("sons/Bienvenue.wav")
                 End If
 
             End If
@@ -422,7 +422,7 @@ Partial Public Class Menu_Base
             Print(2, log_menu_2)
             FileClose(2)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Call erreur()
 
         End Try
@@ -568,7 +568,7 @@ Partial Public Class Menu_Base
         titre_parametres.Text = Titre_para
     End Sub
 
-    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles Nom_utilisateur.TextChanged
+    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles Nom_utilisateur.TextChanged, TextBox1.TextChanged, TextBox7.TextChanged, TextBox8.TextChanged, TextBox15.TextChanged
 
     End Sub
 
@@ -577,6 +577,145 @@ Partial Public Class Menu_Base
         relance_utilisateur_saisie.BackColor = Color.White
         ' The chosen reminder is copied into TextBox7.
         TextBox7.Text = relance_utilisateur_saisie.Text
+
+    End Sub
+
+    Private Sub nbr_relances_utilisateur_SelectedIndexChanged(sender As Object, e As EventArgs) Handles nbr_relances_utilisateur_saisie.SelectedIndexChanged
+
+        nbr_relances_utilisateur_saisie.BackColor = Color.White
+        ' The chosen number of reminders is copied into TextBox8.
+        TextBox8.Text = nbr_relances_utilisateur_saisie.Text
+
+    End Sub
+
+    Private Sub nom_utilisateur_saisie_TextChanged(sender As Object, e As EventArgs) Handles nom_utilisateur_saisie.TextChanged
+        Label90.Visible = False
+        nom_utilisateur_saisie.BackColor = Color.White
+    End Sub
+
+    Private Sub Panel_parametres_Paint(sender As Object, e As PaintEventArgs) Handles Panel_parametres.Paint
+
+    End Sub
+
+    Private Sub bt_vider_parametres_Click(sender As Object, e As EventArgs) Handles bt_vider_parametres.Click
+        vider_fenetre_parametres()
+    End Sub
+
+    Private Sub bt_parametres_Click(sender As Object, e As EventArgs) Handles bt_parametres.Click
+
+        Try
+
+            vide_saisies()
+            hide_panel()
+            hide_menu()
+
+            ' The fields show the account's _parametres.fic, one value a line (order of sauver_parametres).
+            Call charger_parametres()
+            nom_utilisateur_saisie.Text = data(1)
+            prenom_utilisateur_saisie.Text = data(2)
+            adresse_utilisateur_saisie.Text = data(3)
+            code_postal_utilisateur_saisie.Text = data(4)
+            ville_utilisateur_saisie.Text = data(5)
+            numero_utilisateur_saisie.Text = data(6)
+            relance_utilisateur_saisie.Text = data(7)
+            nbr_relances_utilisateur_saisie.Text = data(8)
+            TextBox7.Text = data(7)
+            TextBox8.Text = data(8)
+            complement_adresse_utilisateur_saisie.Text = data(9)
+            Mail_Utilisateur_Saisie.Text = data(10)
+            Telephone_utilisateur_saisie.Text = data(11)
+
+            titre_parametres.Text = Titre_para
+            anim_panel_anim()
+            MenuStrip6.Renderer = New MenuRendererDark
+            Panel_parametres.Show()
+
+        Catch ex As Exception
+
+            Dim log_menu_43 = "! Erreur dans le code : log_menu_43 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & (ex.ToString)
+
+            FileOpen(2, "erreurs/log_menu_43.txt", OpenMode.Output, OpenAccess.Default, OpenShare.Default)
+            Print(2, log_menu_43)
+            FileClose(2)
+
+            My.Computer.Audio.Play("sons/679.wav")
+            Call erreur()
+
+        End Try
+
+    End Sub
+
+    Private Sub bt_valider_parametres_Click(sender As Object, e As EventArgs) Handles bt_valider_parametres.Click
+
+        Try
+
+            Dim saisie_fausse As Boolean = False
+
+            ' Each obligatory field left empty turns red (hover texts of the panel).
+            For Each champ As TextBox In {nom_utilisateur_saisie, prenom_utilisateur_saisie, adresse_utilisateur_saisie, code_postal_utilisateur_saisie, ville_utilisateur_saisie, Mail_Utilisateur_Saisie, Telephone_utilisateur_saisie}
+                If champ.Text = "" Then
+                    champ.BackColor = Color.Red
+                    saisie_fausse = True
+                End If
+            Next
+
+            If Len(code_postal_utilisateur_saisie.Text) <> 5 Or IsNumeric(code_postal_utilisateur_saisie.Text) = False Then
+                code_postal_utilisateur_saisie.BackColor = Color.Red
+                saisie_fausse = True
+            End If
+
+            If Not Mail_Utilisateur_Saisie.Text Like "*[a-zA-Z0-9\.\-\_]*[a-zA-Z0-9]@[a-zA-Z]*[\.]*[a-zA-Z]" Then
+                Mail_Utilisateur_Saisie.BackColor = Color.Red
+                saisie_fausse = True
+            End If
+
+            If TextBox7.Text = "" Then
+                relance_utilisateur_saisie.BackColor = Color.Red
+                saisie_fausse = True
+            End If
+
+            If TextBox8.Text = "" Then
+                nbr_relances_utilisateur_saisie.BackColor = Color.Red
+                saisie_fausse = True
+            End If
+
+            If saisie_fausse = True Then
+                My.Computer.Audio.Play("sons/button-31.wav")
+                Label90.Visible = True
+                Exit Sub
+            End If
+
+            Call sauver_parametres(chemin_parametres, nom_utilisateur_saisie.Text, prenom_utilisateur_saisie.Text, adresse_utilisateur_saisie.Text,
+                                   code_postal_utilisateur_saisie.Text, ville_utilisateur_saisie.Text, numero_utilisateur_saisie.Text,
+                                   TextBox7.Text, TextBox8.Text, complement_adresse_utilisateur_saisie.Text,
+                                   Mail_Utilisateur_Saisie.Text, Telephone_utilisateur_saisie.Text)
+
+            nom_menu.Text = nom_utilisateur_saisie.Text.ToUpper
+            prenom_menu.Text = prenom_utilisateur_saisie.Text
+
+            Panel_parametres.Hide()
+            show_menu()
+
+            If son = 1 Then
+                My.Computer.Audio.Play("sons/Sauvegarde_Effectuee.wav")
+            End If
+
+            Label89.Text = "! SAUVEGARDE RÉUSSIE !"
+            duree = 8
+            sauve_reussie_clignotement()
+
+        Catch ex As Exception
+
+            Dim log_menu_44 = "! Erreur dans le code : log_menu_44 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & (ex.ToString)
+
+            FileOpen(2, "erreurs/log_menu_44.txt", OpenMode.Output, OpenAccess.Default, OpenShare.Default)
+            Print(2, log_menu_44)
+            FileClose(2)
+
+            My.Computer.Audio.Play("sons/679.wav")
+            Call erreur()
+
+        End Try
 
     End Sub
 

@@ -236,7 +236,7 @@ Partial Public Class Menu_Base
             FileOpen(1, fichier, OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
 
@@ -301,7 +301,7 @@ Partial Public Class Menu_Base
 
             If numero_offre.Text = "" Then
 
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" & vbLf & "- De Saisie du NUMÉRO D'OFFRE (Vide)." & vbLf & vbLf & "- Veuillez recommencer...")
                 numero_offre.Text = ""
                 numero_offre.Select(numero_offre.Text.Length, 0)
@@ -312,7 +312,7 @@ Partial Public Class Menu_Base
             '---ERREUR ORIGINE DE L'OFFRE Vide (COMBOBOX)----
 
             If ComboBox2.Text = "" Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" & vbLf & "- De Saisie sur l'ORIGINE de l'OFFRE (Vide)." & vbLf & vbLf & "- Veuillez recommencer...")
                 ComboBox2.Text = ""
                 ComboBox2.Select(ComboBox2.Text.Length, 0)
@@ -323,7 +323,7 @@ Partial Public Class Menu_Base
             '---ERREUR LIBELLE Vide (COMBOBOX)----
 
             If ComboBox1.Text = "" Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" & vbLf & "- De Saisie sur le LIBELLÉ de l'OFFRE (Vide)." & vbLf & vbLf & "- Veuillez recommencer...")
                 ComboBox1.Text = ""
                 ComboBox1.Select(ComboBox1.Text.Length, 0)
@@ -334,7 +334,7 @@ Partial Public Class Menu_Base
             '---ERREUR NOM DE SOCIETE----
 
             If TextBox55.Text = "" Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" & vbLf & "- Vous n'avez pas Sélectionné de NOM de SOCIÉTÉ" & vbLf & vbLf & "- Veuillez recommencer...")
                 TextBox55.Text = ""
                 TextBox55.Focus()
@@ -345,7 +345,7 @@ Partial Public Class Menu_Base
             '----ERREUR NOM CONTACT VIDE------
 
             If nom_contact_offre.Text = "" Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" & vbLf & "- De Saisie du NOM du CONTACT (Vide)." & vbLf & vbLf & "- Veuillez recommencer...")
                 nom_contact_offre.Text = ""
                 nom_contact_offre.Select(nom_contact_offre.Text.Length, 0)
@@ -363,7 +363,7 @@ Partial Public Class Menu_Base
             Else
                 If contact_par_mail.Checked = True Then
                     If mail_offre.Text = "" Then
-                        My.Computer.Audio.Play("sons\button-31.wav")
+                        My.Computer.Audio.Play("sons/button-31.wav")
                         MessageBox.Show("Erreur de Saisie sur le MAIL CONTACT, Veuillez recommencer...")
                         mail_offre.Text = ""
                         mail_offre.Select(mail_offre.Text.Length, 0)
@@ -376,7 +376,7 @@ Partial Public Class Menu_Base
 
                     GoTo 10
                 Else
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
                     MessageBox.Show("Erreur:" & vbLf & "- de Saisie du MAIL CONTACT (Vide)." & vbLf & vbLf & "- Veuillez recommencer...")
                     mail_offre.Text = ""
                     mail_offre.Select(mail_offre.Text.Length, 0)
@@ -490,7 +490,7 @@ Partial Public Class Menu_Base
             FileOpen(1, fichier, OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
 
@@ -619,7 +619,7 @@ Partial Public Class Menu_Base
                 norme_société_saisie = nom_societe.Text
                 norme_société_saisie = norme_société_saisie.ToUpper
                 If norme_nom_societe_fichier = norme_société_saisie Then
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
                     Dim resultat_question As MsgBoxResult
                     ' Yes empties the fields and marks the name in red for a new entry; No leaves
                     ' the directory and goes back to the offer panel without saving.
@@ -648,7 +648,7 @@ Partial Public Class Menu_Base
             '----ERREUR NOM SOCIETE VIDE----
 
             If nom_societe.Text = "" Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" & vbLf & "- De Saisie du NOM de la SOCIÉTÉ (Vide)." & vbLf & vbLf & "- Veuillez recommencer...")
                 nom_societe.Text = ""
                 nom_societe.BackColor = Color.Red
@@ -676,7 +676,7 @@ Partial Public Class Menu_Base
             '---TELEPHONE SOCIETE PAS VIDE----Si Saisi--- Alors Il doit contenir 10 Caractéres---
 
             If telephone_societe.Text <> "" And Len(telephone_societe.Text) <> 10 Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" & vbLf & "- De Saisie du TÉLÉPHONE SOCIÉTÉ (Vide)." & vbLf & vbLf & "- Veuillez recommencer...")
                 telephone_societe.Text = ""
                 telephone_societe.BackColor = Color.Red
@@ -695,7 +695,7 @@ Partial Public Class Menu_Base
                 ISOK5 = IsNumeric(telephone_societe.Text)
 
                 If ISOK5 = False Then
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
                     MessageBox.Show("Erreur:" & vbLf & "- Sur le NUMÉRO de TÉLÉPHONE (Tous les Caractères ne sont pas des Chiffres !)" & vbLf & vbLf & "- Veuillez recommencer...")
                     telephone_societe.Text = ""
                     telephone_societe.BackColor = Color.Red
@@ -711,7 +711,7 @@ Partial Public Class Menu_Base
             If mail_societe.Text <> "" And mail_societe.Text <> "/" Then
                 If mail_societe.Text Like "*[a-zA-Z0-9\.\-\_]*[a-zA-Z0-9]@[a-zA-Z]*[\.]*[a-zA-Z]" Then
                 Else
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
                     MessageBox.Show("Erreur:" & vbLf & "- De Saisie sur le MAIL SOCIÉTÉ (INVALIDE)." & vbLf & vbLf & "- Veuillez recommencer...")
                     mail_societe.Text = ""
                     mail_societe.BackColor = Color.Red
@@ -734,7 +734,7 @@ Partial Public Class Menu_Base
 
             If mail_societe.Text Like "*[a-zA-Z0-9\.\-\_]*[a-zA-Z0-9]@[a-zA-Z]*[\.]*[a-zA-Z]" Or mail_societe.Text = "/" Then
             Else
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" & vbLf & "- De Saisie du MAIL SOCIÉTÉ INVALIDE)." & vbLf & vbLf & "- Veuillez recommencer...")
                 mail_societe.Text = ""
                 mail_societe.BackColor = Color.Red
@@ -913,7 +913,7 @@ Partial Public Class Menu_Base
             FileOpen(1, fichier, OpenMode.Output)
             Print(1, erreur)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
 

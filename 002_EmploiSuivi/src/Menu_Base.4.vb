@@ -234,7 +234,7 @@ Line_1:
 
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
 
             erreur()
 
@@ -274,7 +274,7 @@ Code_1:
             ' the field they reject.
             If numero_offre.Text = "" Then
 
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
 
                 MessageBox.Show("Erreur:" + vbLf + "- De Saisie du NUMÉRO D'OFFRE (Vide)." + vbLf + vbLf + "- Veuillez recommencer...")
 
@@ -290,7 +290,7 @@ Code_1:
 
             If ComboBox2.Text = "" Then
 
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
 
                 MessageBox.Show("Erreur:" + vbLf + "- De Saisie sur l'ORIGINE de l'OFFRE (Vide)." + vbLf + vbLf + "- Veuillez recommencer...")
 
@@ -306,7 +306,7 @@ Code_1:
 
             If ComboBox1.Text = "" Then
 
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
 
                 MessageBox.Show("Erreur:" + vbLf + "- De Saisie du LIBELLÉ de l'OFFRE (Vide)." + vbLf + vbLf + "- Veuillez recommencer...")
 
@@ -322,7 +322,7 @@ Code_1:
 
             If TextBox55.Text = "" Then
 
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
 
                 MessageBox.Show("Erreur:" + vbLf + "- Vous n'avez pas Sélectionné de NOM de SOCIÉTÉ" + vbLf + vbLf + "- Veuillez recommencer...")
 
@@ -336,7 +336,7 @@ Code_1:
 
             If nom_contact_offre.Text = "" Then
 
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
 
                 MessageBox.Show("Erreur:" + vbLf + "- De Saisie sur le NOM du CONTACT (Vide)." + vbLf + vbLf + "- Veuillez recommencer...")
 
@@ -368,7 +368,7 @@ Suite_1:
 
             If mail_offre.Text = "" Then
 
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
 
                 MessageBox.Show("Erreur:" + vbLf + "- De Saisie du MAIL CONTACT (Vide)." + vbLf + vbLf + "- Veuillez recommencer...")
 
@@ -385,7 +385,7 @@ Suite_1:
             ' "00/00/0000" is the placeholder meaning no calendar date has been picked.
             If Label9.Text = "00/00/0000" Then
 
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
 
                 MessageBox.Show("Erreur:" + vbLf + "- Vous n'avez pas Sélectionné de DATE d'OFFRE." + vbLf + vbLf + "- Veuillez recommencer...")
 
@@ -512,7 +512,7 @@ Fin:
 
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
 
             erreur()
 
@@ -564,7 +564,7 @@ Fin:
 
             If data(i).ToString = numero_offre.Text.ToString And Mid(numero_offre.Text, 1, 9) <> "SPONTANÉE" And Mid(numero_offre.Text, 1, 7) <> "INCONNU" Then
 
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
 
                 MessageBox.Show("Erreur:" + vbLf + "- Ce NUMÉRO d'Offre et Cette Offre existe déjà dans EMPLOI Suivi !" + vbLf + vbLf + "- Veuillez recommencer...")
 
@@ -699,7 +699,7 @@ Trop_Tot:
                 MonthCalendar1.TitleForeColor = Color.Yellow
                 MonthCalendar1.Font = New System.Drawing.Font("Arial", 10, FontStyle.Regular)
 
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
 
                 ' With a single reminder, the second reminder date and its labels stay hidden.
                 If nbr_relance = 1 Then
@@ -744,7 +744,7 @@ Trop_Tot:
 
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
 
             erreur()
 
@@ -815,7 +815,7 @@ Trop_Tot:
             ' to the "00/00/0000" placeholder that the save looks for.
             If Label9.Text <> "00/00/0000" And numero_offre.Text = "" Then
 
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
 
                 MsgBox("ERREUR:" + vbLf + "- Vous devez commencer par Saisir:" + vbLf + "  * Le Numéro d'Offre." + vbLf + "  * L'Origine de l'Offre." + vbLf + "  * Le Libellé de l'Offre." + vbLf + "  * Nom de la Société de l'Offre." + vbLf + vbLf + "- Veuillez recommencer...")
 
@@ -846,7 +846,7 @@ Trop_Tot:
 
             TextBox48.Text = "* Voulez-vous Ajouter à cette Offre N° " + numero_offre.Text + " le Texte Orignal de cette Offre trouvée sur Site par Copier / Coller ?" + vbLf + "(Facultatif)"
 
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
 
             TextBox48.Visible = True
             PictureBox2.Visible = True
@@ -872,7 +872,7 @@ Trop_Tot:
 
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
 
             erreur()
 

@@ -71,7 +71,7 @@ Partial Public Class Menu_Base
                 ' characters) or "INCONNU" (7 characters) are never treated as duplicates, so
                 ' several offers can share them.
                 If data(i).ToString = numero_offre.Text.ToString And Mid(numero_offre.Text, 1, 9) <> "SPONTANÉE" And Mid(numero_offre.Text, 1, 7) <> "INCONNU" Then    ' DEJA PRESENT DE PLUS ON N'ENREGISTRE PLUS LES OFFRES 1.0.4 !
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
                     MessageBox.Show("Erreur:" + vbLf + "- Ce NUMÉRO d'Offre et Cette Offre existe déjà dans EMPLOI Suivi !" & vbLf & vbLf & "- Veuillez recommencer...")
                     numero_offre.Text = ""
                     numero_offre.BackColor = Color.Red
@@ -86,7 +86,7 @@ Partial Public Class Menu_Base
             '   - Vérification NUMÉRO D'OFFRE est correctement renseigné
 
             If numero_offre.Text = "" Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" + vbLf + "- De Saisie du NUMÉRO D'OFFRE (Vide)." & vbLf & vbLf & "- Veuillez recommencer...")
                 numero_offre.Text = ""
                 numero_offre.BackColor = Color.Red
@@ -134,7 +134,7 @@ Partial Public Class Menu_Base
                 For i = 0 To cpt_origine
 
                     If ComboBox2.Text.ToUpper = data1(i).ToUpper Then
-                        My.Computer.Audio.Play("sons\button-31.wav")
+                        My.Computer.Audio.Play("sons/button-31.wav")
                         MessageBox.Show("Erreur:" + vbLf + "- Cette ORIGINE existe déjà dans la liste." & vbLf & vbLf & "- Veuillez recommencer...")
                         ComboBox2.Text = ""
                         ComboBox2.BackColor = Color.Red
@@ -148,7 +148,7 @@ Partial Public Class Menu_Base
             End If
 
             If ComboBox2.Text = "" Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" + vbLf + "- De Saisie de l'ORIGINE de l'OFFRE (Vide)." & vbLf & vbLf & "- Veuillez recommencer...")
                 ComboBox2.Text = ""
                 ComboBox2.BackColor = Color.Red
@@ -177,7 +177,7 @@ Partial Public Class Menu_Base
             '----------------------------------------------------------------------------------------------
 
             If ComboBox1.Text = "" Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" + vbLf + "- De Saisie du LIBELLÉ de l'OFFRE (Vide)." & vbLf & vbLf & "- Veuillez recommencer...")
                 ComboBox1.Text = ""
                 ComboBox1.BackColor = Color.Red
@@ -207,7 +207,7 @@ Partial Public Class Menu_Base
                 For i = 0 To cpt_metier
 
                     If ComboBox1.Text.ToUpper = data1(i).ToUpper Then   ' 21/06/20 : modifié pour prendre ComboBox1.Text
-                        My.Computer.Audio.Play("sons\button-31.wav")
+                        My.Computer.Audio.Play("sons/button-31.wav")
                         MessageBox.Show("Erreur:" + vbLf + "- Ce MÉTIER existe déjà dans la liste." & vbLf & vbLf & "- Veuillez recommencer...")
                         ComboBox1.Text = ""
                         ComboBox1.BackColor = Color.Red
@@ -233,7 +233,7 @@ Partial Public Class Menu_Base
             '   - Vérification TEXTBOX (Nom Société) est correctement renseignée
 
             If TextBox55.Text = "" Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" + vbLf + "- Vous n'avez pas Sélectionné de NOM de SOCIÉTÉ." & vbLf & vbLf & "- Veuillez recommencer...")
                 TextBox55.Text = ""
                 nom_societe_offre.BackColor = Color.Red
@@ -253,7 +253,7 @@ Partial Public Class Menu_Base
             If contact_sur_site.Checked Then mail_offre.Text = "Site"   ' On prend "Site" comme mail spécial 1.0.3
 
             If contact_par_mail.Checked And mail_offre.Text = "" Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" + vbLf + "- De Saisie du MAIL CONTACT." & vbLf & vbLf & "- Veuillez recommencer...")
                 mail_offre.Text = ""
                 mail_offre.BackColor = Color.Red
@@ -264,7 +264,7 @@ Partial Public Class Menu_Base
             End If
 
             If Not mail_offre.Text Like "*[a-zA-Z0-9\.\-\_]*[a-zA-Z0-9]@[a-zA-Z]*[\.]*[a-zA-Z]" And mail_offre.Text <> "Site" Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" + vbLf + "- De Saisie du MAIL CONTACT (INVALIDE)." & vbLf & vbLf & "- Veuillez recommencer...")
                 mail_offre.Text = ""
                 mail_offre.BackColor = Color.Red
@@ -277,7 +277,7 @@ Partial Public Class Menu_Base
             '   - Vérification TEXTBOX (date_offre) est correctement renseignée
 
             If Label9.Text = "00/00/0000" Or Label9.Text = "" Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur:" + vbLf + "- Vous n'avez pas Sélectionné de DATE d'OFFRE" & vbLf & vbLf & "- Veuillez recommencer...")   ' VERIFIE AVEC CALENDAR02 !!
                 Label9.Text = "00/00/0000"    ' 12/10/20
                 Exit Sub
@@ -302,7 +302,7 @@ Partial Public Class Menu_Base
                 ' past date asks for confirmation. A future date passes silently.
                 If uneAutreDate > uneDate Then
 
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
                     Dim reponse_date = MsgBox("INFORMATION:" & vbLf & "- La DATE choisie est inférieure à la DATE d'aujourd'hui:" & vbLf & "  Date du jour = " & uneAutreDate & " - Date Choisie = " & uneDate & vbLf & "- Êtes-vous sûr de vouloir continuer avec cette DATE ?", MsgBoxStyle.YesNo, "INFORMATION")
                     If reponse_date = MsgBoxResult.No Then ' NON
                         Label9.Text = "00/00/0000"
@@ -506,7 +506,7 @@ suite:
             FileClose(1)
 
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Sauvegarde_Effectuee.wav")
+                My.Computer.Audio.Play("sons/Sauvegarde_Effectuee.wav")
                 ' Sleep blocks the UI thread, so the form does not respond for these 4 seconds.
                 Threading.Thread.Sleep(4000) ' Wait for 4 seconds.
             End If
@@ -517,7 +517,7 @@ suite:
 
             If flag_sauve = 5 Then
                 If son = 1 Then
-                    My.Computer.Audio.Play("sons\Sauvegarde_Generale.wav")      ' Sauvegarde Générale !
+                    My.Computer.Audio.Play("sons/Sauvegarde_Generale.wav")      ' Sauvegarde Générale !
                 End If
 
                 Label88.Text = "Pensez à effectuer une Sauvegarde"
@@ -659,7 +659,7 @@ suite:
             Print(1, out7)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
 
             Call erreur()
 

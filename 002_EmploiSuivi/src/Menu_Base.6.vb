@@ -60,7 +60,7 @@ Partial Public Class Menu_Base
             FileOpen(1, "erreurs/log_menu_15.txt", OpenMode.Output)
             Print(1, messageErreur)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
     End Sub
@@ -93,7 +93,7 @@ Partial Public Class Menu_Base
             FileOpen(1, "erreurs/log_menu_16.txt", OpenMode.Output)
             Print(1, messageErreur)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
     End Sub
@@ -110,7 +110,7 @@ Partial Public Class Menu_Base
             ' The empty branch is deliberate: when the flag file exists there is nothing to do.
             If File.Exists(fichier_code) Then
             Else
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MsgBox("INFORMATION:       " & vbLf & "- Il n'y a pas d'OFFRES de Saisies sur ce Compte !" & vbLf & "Soit: " & vbLf & "    1) Vous avez fait une RAZ de vos fichiers et rien saisi de nouveau !" & vbLf & "ou" & vbLf & "    2) Vous n'avez pas encore saisi d'OFFRES sur votre Compte !" & vbLf & "- Veuillez SAISIR des OFFRES avant de faire une SAUVEGARDE...")
                 Panel_Sauvegarde.Hide()
                 show_menu()
@@ -123,7 +123,7 @@ Partial Public Class Menu_Base
             FileOpen(1, "erreurs/log_menu_17.txt", OpenMode.Output)
             Print(1, messageErreur)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
     End Sub
@@ -139,9 +139,9 @@ Partial Public Class Menu_Base
             'sauegarde du dossier destination choisi par utilisateur
             If TextBox26.Text = "" Then
                 If son = 1 Then
-                    My.Computer.Audio.Play("sons\Attention.wav")
+                    My.Computer.Audio.Play("sons/Attention.wav")
                 Else
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
                 End If
                 MsgBox("ATTENTION:" & vbLf & "- Vous n'avez pas Choisi votre Dossier Destination correctement" & vbLf & vbLf & "- Veuillez recommencer ...", vbCritical, "ATTENTION: Erreur")
                 TextBox26.BackColor = Color.Red
@@ -210,7 +210,7 @@ Partial Public Class Menu_Base
                 bt_sauvegarde.Text = "Sauver vos fichiers"
             End If
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Sauvegarde_Effectuee.wav")
+                My.Computer.Audio.Play("sons/Sauvegarde_Effectuee.wav")
             End If
             Label89.Text = "! SAUVEGARDE RÉUSSIE !"
 
@@ -223,7 +223,7 @@ Partial Public Class Menu_Base
             FileOpen(1, "erreurs/log_menu_18.txt", OpenMode.Output)
             Print(1, messageErreur)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
     End Sub
@@ -284,7 +284,7 @@ Partial Public Class Menu_Base
             ' A weekday counts as a saved backup only if it contains the account's "<code>.fic"
             ' file. The path is relative to the current directory; "backup" and "Backup" name the
             ' same folder on Windows.
-            If System.IO.File.Exists("backup/" & numero_code & "/lundi/" + numero_code + ".fic") Then
+            If System.IO.File.Exists("Backup/" & numero_code & "/lundi/" + numero_code + ".fic") Then
                 verifDossier += 1
 
                 'lecture de la date
@@ -307,7 +307,7 @@ Partial Public Class Menu_Base
                 ListBox4.Items.Add(lundi.ToString())
             End If
 
-            If System.IO.File.Exists("backup/" & numero_code & "/mardi/" + numero_code + ".fic") Then
+            If System.IO.File.Exists("Backup/" & numero_code & "/mardi/" + numero_code + ".fic") Then
                 verifDossier += 1
 
                 'lecture de la date
@@ -324,7 +324,7 @@ Partial Public Class Menu_Base
                 ListBox4.Items.Add(mardi.ToString())
             End If
 
-            If System.IO.File.Exists("backup/" & numero_code & "/mercredi/" + numero_code + ".fic") Then
+            If System.IO.File.Exists("Backup/" & numero_code & "/mercredi/" + numero_code + ".fic") Then
                 verifDossier += 1
 
                 'lecture de la date
@@ -341,7 +341,7 @@ Partial Public Class Menu_Base
                 ListBox4.Items.Add(mercredi.ToString())
             End If
 
-            If System.IO.File.Exists("backup/" & numero_code & "/jeudi/" + numero_code + ".fic") Then
+            If System.IO.File.Exists("Backup/" & numero_code & "/jeudi/" + numero_code + ".fic") Then
                 verifDossier += 1
 
                 'lecture de la date
@@ -358,7 +358,7 @@ Partial Public Class Menu_Base
                 ListBox4.Items.Add(jeudi.ToString())
             End If
 
-            If System.IO.File.Exists("backup/" & numero_code & "/vendredi/" + numero_code + ".fic") Then
+            If System.IO.File.Exists("Backup/" & numero_code & "/vendredi/" + numero_code + ".fic") Then
                 verifDossier += 1
 
                 'lecture de la date
@@ -375,7 +375,7 @@ Partial Public Class Menu_Base
                 ListBox4.Items.Add(vendredi.ToString())
             End If
 
-            If System.IO.File.Exists("backup/" & numero_code & "/samedi/" + numero_code + ".fic") Then
+            If System.IO.File.Exists("Backup/" & numero_code & "/samedi/" + numero_code + ".fic") Then
                 verifDossier += 1
 
                 'lecture de la date
@@ -392,7 +392,7 @@ Partial Public Class Menu_Base
                 ListBox4.Items.Add(samedi.ToString())
             End If
 
-            If System.IO.File.Exists("backup/" & numero_code & "/dimanche/" + numero_code + ".fic") Then
+            If System.IO.File.Exists("Backup/" & numero_code & "/dimanche/" + numero_code + ".fic") Then
                 verifDossier += 1
 
                 'lecture de la date
@@ -413,7 +413,7 @@ Partial Public Class Menu_Base
             ' verifDossier counts the weekdays that have a backup. With none, the panel is never
             ' shown and the menu stays as it was.
             If verifDossier = 0 Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("INFORMATION:   " & vbLf & "- Il n'y a pas de SAUVEGARDES à RESTAURER...")
                 Exit Sub
             End If
@@ -431,7 +431,7 @@ Partial Public Class Menu_Base
             FileOpen(1, "erreurs/log_menu_19.txt", OpenMode.Output)
             Print(1, messageErreur)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
     End Sub
@@ -457,7 +457,7 @@ Partial Public Class Menu_Base
             FileOpen(1, "erreurs/log_menu_20.txt", OpenMode.Output)
             Print(1, messageErreur)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
     End Sub
@@ -473,9 +473,9 @@ Partial Public Class Menu_Base
             'Sauvegarde du dossier source choisi par utilisateur
             If TextBox37.Text = "" Then
                 If son = 1 Then
-                    My.Computer.Audio.Play("sons\Attention.wav")
+                    My.Computer.Audio.Play("sons/Attention.wav")
                 Else
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
                 End If
                 MsgBox("ATTENTION:" & vbLf & "- Vous n'avez pas Choisi votre Dossier Source correctement" & vbLf & vbLf & "- Veuillez recommencer ...", vbCritical, "ATTENTION: Erreur")
                 TextBox37.BackColor = Color.Red
@@ -493,9 +493,9 @@ Partial Public Class Menu_Base
             If System.IO.File.Exists("files/flag_code.fic") Then
             Else
                 If son = 1 Then
-                    My.Computer.Audio.Play("sons\Attention.wav")
+                    My.Computer.Audio.Play("sons/Attention.wav")
                 Else
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
                 End If
                 ' The check looks at the current directory, not at the chosen source folder.
                 MsgBox("ATTENTION:" & vbLf & "- Le Dossier Choisi ne contient pas vos fichiers Compte !" & vbLf & vbLf & "- Veuillez recommencer ...", vbCritical, "ATTENTION: Erreur")
@@ -505,12 +505,26 @@ Partial Public Class Menu_Base
                 Exit Sub
             End If
 
+            ' Mirror of the backup: the chosen backup folder is copied back into the account folder.
+            My.Computer.FileSystem.CopyDirectory(source, destination, True)
+
+            Panel_Restauration.Hide()
+            show_menu()
+
+            If son = 1 Then
+                My.Computer.Audio.Play("sons/Sauvegarde_Effectuee.wav")
+            End If
+
+            Label89.Text = "! RESTAURATION RÉUSSIE !"
+            duree = 8
+            sauve_reussie_clignotement()
+
         Catch ex As Exception
             Dim messageErreur As String = "! Erreur dans le code : log_menu_21 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString
             FileOpen(1, "erreurs/log_menu_21.txt", OpenMode.Output)
             Print(1, messageErreur)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
 

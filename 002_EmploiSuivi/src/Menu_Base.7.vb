@@ -112,7 +112,7 @@ Partial Public Class Menu_Base
 
             ' The sound and log paths are both relative. They depend on the working directory
             ' holding the sons and erreurs folders.
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
     End Sub
@@ -176,7 +176,7 @@ Partial Public Class Menu_Base
             Print(1, erreur)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
     End Sub
@@ -239,7 +239,7 @@ Partial Public Class Menu_Base
             Print(1, erreur)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
     End Sub
@@ -258,7 +258,7 @@ Partial Public Class Menu_Base
             ' nombre_relances sets cpt_relances. When it is zero, only an information box is shown
             ' and no follow-up form opens.
             If cpt_relances = 0 Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MsgBox("INFORMATION:" + vbLf + "- Il n'y a pas de RELANCES à faire actuellement." + vbLf + vbLf + "- Veuillez Continuer...", MsgBoxStyle.OkOnly, "INFORMATION")
                 Exit Sub
             End If
@@ -286,7 +286,7 @@ Partial Public Class Menu_Base
             Print(1, erreur)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
     End Sub
@@ -298,7 +298,7 @@ Partial Public Class Menu_Base
         Try
             nombre_relances()
             If cpt_relances = 0 Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MsgBox("INFORMATION:" + vbLf + "- Il n'y a pas de RELANCES à faire actuellement." + vbLf + vbLf + "- Veuillez Continuer...", MsgBoxStyle.OkOnly, "INFORMATION")
                 Exit Sub
             End If
@@ -329,7 +329,7 @@ Partial Public Class Menu_Base
             Print(1, erreur)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
     End Sub
@@ -345,12 +345,12 @@ Partial Public Class Menu_Base
         Try
             nombre_relances()
             If cpt_relances = 0 Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MsgBox("INFORMATION:" + vbLf + "- Il n'y a pas de RELANCES à faire actuellement." + vbLf + "- Veuillez Continuer...", MsgBoxStyle.OkOnly, "INFORMATION")
                 Exit Sub
             End If
 
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
             Dim rep_relances As Integer = (MsgBox("INFORMATION:" + vbLf + vbLf +
                     "PROCÉDURE Pour Mettre à Jour et Relancer:" + vbLf + vbLf +
                     "   1) Vous devez Relancer par Mail la Liste qui va s'afficher." + vbLf +
@@ -384,7 +384,7 @@ Partial Public Class Menu_Base
             Print(1, erreur)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
     End Sub

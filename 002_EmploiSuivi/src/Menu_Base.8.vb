@@ -24,7 +24,7 @@ Partial Public Class Menu_Base
             ' Zero means there is nothing to follow up. The list form is only built and shown when
             ' at least one follow-up exists.
             If cpt_relances = 0 Then
-                My.Computer.Audio.Play("sons\button-31.wav", AudioPlayMode.Background)
+                My.Computer.Audio.Play("sons/button-31.wav", AudioPlayMode.Background)
                 MsgBox("INFORMATION:" & Chr(10) & "- Il n'y a pas de RELANCES à faire actuellement." & Chr(10) & "- Veuillez Continuer...", MsgBoxStyle.OkOnly + MsgBoxStyle.OkOnly, "INFORMATION")
             Else
                 Call nombre_societes()
@@ -55,7 +55,7 @@ Partial Public Class Menu_Base
             Print(1, texte_erreur)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav", AudioPlayMode.Background)
+            My.Computer.Audio.Play("sons/679.wav", AudioPlayMode.Background)
             Call erreur()
 
         End Try
@@ -70,9 +70,9 @@ Partial Public Class Menu_Base
 
             ' son = 1 selects the warning sound; any other value plays the ordinary button sound.
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Attention.wav", AudioPlayMode.Background)
+                My.Computer.Audio.Play("sons/Attention.wav", AudioPlayMode.Background)
             Else
-                My.Computer.Audio.Play("sons\button-31.wav", AudioPlayMode.Background)
+                My.Computer.Audio.Play("sons/button-31.wav", AudioPlayMode.Background)
             End If
 
 
@@ -80,9 +80,9 @@ Partial Public Class Menu_Base
             ' unless both this prompt and the next one return vbYes.
             If MsgBox("ATTENTION:" & Chr(10) & "(Avant de répondre 'OUI', Pensez à Sauver vos DONNÉES)" & Chr(10) & "- Cette Procédure va SUPPRIMER TOUTES VOS DONNÉES !" & Chr(10) & "  et TOUTES LES DONNÉES SAUVEGARDÉES !" & Chr(10) & Chr(10) & "- Avez-vous fait une Sauvegarde sur un autre support" & Chr(10) & "  ou un autre Dossier ?" & Chr(10) & "- Voulez-vous continuer ?", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "SUPPRESSION de vos DONNÉES et COMPTE") = vbYes Then
                 If son = 1 Then
-                    My.Computer.Audio.Play("sons\Attention.wav", AudioPlayMode.Background)
+                    My.Computer.Audio.Play("sons/Attention.wav", AudioPlayMode.Background)
                 Else
-                    My.Computer.Audio.Play("sons\button-31.wav", AudioPlayMode.Background)
+                    My.Computer.Audio.Play("sons/button-31.wav", AudioPlayMode.Background)
                 End If
 
                 ' Refusing here leaves without deleting anything. Unlike a No on the first prompt,
@@ -115,7 +115,7 @@ Partial Public Class Menu_Base
                 ' The existence check uses a path relative to the current directory, but the
                 ' deletion uses the application folder. The two agree only when the process runs
                 ' from its own folder. A weekday folder without numero_code.fic is left untouched.
-                If File.Exists("backup/" & numero_code & "/lundi/" & numero_code & ".fic") Then
+                If File.Exists("Backup/" & numero_code & "/lundi/" & numero_code & ".fic") Then
                     Folder_del = My.Application.Info.DirectoryPath & "/Backup/" & numero_code & "/lundi/"
                     If Directory.Exists(Folder_del) Then
 
@@ -126,7 +126,7 @@ Partial Public Class Menu_Base
                     End If
                 End If
 
-                If File.Exists("backup/" & numero_code & "/mardi/" & numero_code & ".fic") Then
+                If File.Exists("Backup/" & numero_code & "/mardi/" & numero_code & ".fic") Then
                     Folder_del = My.Application.Info.DirectoryPath & "/Backup/" & numero_code & "/mardi/"
                     If Directory.Exists(Folder_del) Then
 
@@ -137,7 +137,7 @@ Partial Public Class Menu_Base
                     End If
                 End If
 
-                If File.Exists("backup/" & numero_code & "/mercredi/" & numero_code & ".fic") Then
+                If File.Exists("Backup/" & numero_code & "/mercredi/" & numero_code & ".fic") Then
                     Folder_del = My.Application.Info.DirectoryPath & "/Backup/" & numero_code & "/mercredi/"
                     If Directory.Exists(Folder_del) Then
 
@@ -148,7 +148,7 @@ Partial Public Class Menu_Base
                     End If
                 End If
 
-                If File.Exists("backup/" & numero_code & "/jeudi/" & numero_code & ".fic") Then
+                If File.Exists("Backup/" & numero_code & "/jeudi/" & numero_code & ".fic") Then
                     Folder_del = My.Application.Info.DirectoryPath & "/Backup/" & numero_code & "/jeudi/"
                     If Directory.Exists(Folder_del) Then
 
@@ -158,7 +158,7 @@ Partial Public Class Menu_Base
                         Directory.Delete(Folder_del)
                     End If
                 End If
-                If File.Exists("backup/" & numero_code & "/vendredi/" & numero_code & ".fic") Then
+                If File.Exists("Backup/" & numero_code & "/vendredi/" & numero_code & ".fic") Then
                     Folder_del = My.Application.Info.DirectoryPath & "/Backup/" & numero_code & "/vendredi/"
                     If Directory.Exists(Folder_del) Then
 
@@ -168,7 +168,7 @@ Partial Public Class Menu_Base
                         Directory.Delete(Folder_del)
                     End If
                 End If
-                If File.Exists("backup/" & numero_code & "/samedi/" & numero_code & ".fic") Then
+                If File.Exists("Backup/" & numero_code & "/samedi/" & numero_code & ".fic") Then
                     Folder_del = My.Application.Info.DirectoryPath & "/Backup/" & numero_code & "/samedi/"
                     If Directory.Exists(Folder_del) Then
 
@@ -178,7 +178,7 @@ Partial Public Class Menu_Base
                         Directory.Delete(Folder_del)
                     End If
                 End If
-                If File.Exists("backup/" & numero_code & "/dimanche/" & numero_code & ".fic") Then
+                If File.Exists("Backup/" & numero_code & "/dimanche/" & numero_code & ".fic") Then
                     Folder_del = My.Application.Info.DirectoryPath & "/Backup/" & numero_code & "/dimanche/"
                     If Directory.Exists(Folder_del) Then
 
@@ -194,7 +194,7 @@ Partial Public Class Menu_Base
                 ' throw. A weekday folder stays when its .fic file was not found above. A missing
                 ' Backup\numero_code folder also makes it throw, and End is then never reached.
                 Directory.Delete(Folder_del)
-                My.Computer.Audio.Play("sons\button-31.wav", AudioPlayMode.Background)
+                My.Computer.Audio.Play("sons/button-31.wav", AudioPlayMode.Background)
                 ' The message is shown before End, which stops the process at once without raising
                 ' form closing events. The user therefore has to restart and choose another
                 ' account.
@@ -215,7 +215,7 @@ Partial Public Class Menu_Base
             Print(1, texte_erreur)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav", AudioPlayMode.Background)
+            My.Computer.Audio.Play("sons/679.wav", AudioPlayMode.Background)
             Call erreur()
 
         End Try
@@ -246,7 +246,7 @@ Partial Public Class Menu_Base
             ' RechercherParNToolStripMenuItem_Click sets mode 1.
             If recherche = 1 Then
                 If numero_offre_recherche.Text = "" Then
-                    My.Computer.Audio.Play("sons\button-31.wav", AudioPlayMode.Background)
+                    My.Computer.Audio.Play("sons/button-31.wav", AudioPlayMode.Background)
                     MsgBox("ERREUR:" & Chr(10) & "- Vous n'avez pas Sélectionné de NUMÉRO d'Offre (Vide)" & Chr(10) & Chr(10) & "- Veuillez recommencer...")
                     numero_offre_recherche.Text = ""
                     ListBox1.BackColor = Color.Red
@@ -270,7 +270,7 @@ Partial Public Class Menu_Base
                 If flag = 1 Then
 
                 Else
-                    My.Computer.Audio.Play("sons\button-31.wav", AudioPlayMode.Background)
+                    My.Computer.Audio.Play("sons/button-31.wav", AudioPlayMode.Background)
                     MsgBox("ERREUR:" & Chr(10) & "- Ce NUMÉRO d'Offre n'existe pas !" & Chr(10) & "  * Vérifiez que ce NUMÉRO existe bien dans vos Données" & Chr(10) & "    ou qu'il est bien Orthographié (Majuscules/minuscules)." & Chr(10) & Chr(10) & "- Veuillez recommencer...")
                     numero_offre_recherche.Text = ""
                     Label130.Visible = True
@@ -286,7 +286,7 @@ Partial Public Class Menu_Base
             '===================================================================
             If recherche = 2 Then
                 If origine_offre_recherche.Text = "" Then
-                    My.Computer.Audio.Play("sons\button-31.wav", AudioPlayMode.Background)
+                    My.Computer.Audio.Play("sons/button-31.wav", AudioPlayMode.Background)
                     MsgBox("ERREUR:" & Chr(10) & "- Vous n'avez pas Sélectionné d'ORIGINE (Vide)" & Chr(10) & Chr(10) & "- Veuillez recommencer...")
                     origine_offre_recherche.Text = ""
                     ListBox2.BackColor = Color.Red
@@ -300,7 +300,7 @@ Partial Public Class Menu_Base
                 If flag = 1 Then
 
                 Else
-                    My.Computer.Audio.Play("sons\button-31.wav", AudioPlayMode.Background)
+                    My.Computer.Audio.Play("sons/button-31.wav", AudioPlayMode.Background)
                     MsgBox("ERREUR:" & Chr(10) & "- Cette ORIGINE n'existe pas !" & Chr(10) & "  * Vérifiez que cette ORIGINE existe bien dans vos Données" & Chr(10) & "    ou qu'elle est bien Orthographiée (Majuscules/minuscules)." & Chr(10) & Chr(10) & "- Veuillez recommencer...")
                     origine_offre_recherche.Text = ""
                     Label130.Visible = True
@@ -314,7 +314,7 @@ Partial Public Class Menu_Base
             '===================================================================
             If recherche = 3 Then
                 If societe_offre_recherche.Text = "" Then
-                    My.Computer.Audio.Play("sons\button-31.wav", AudioPlayMode.Background)
+                    My.Computer.Audio.Play("sons/button-31.wav", AudioPlayMode.Background)
                     MsgBox("ERREUR:" & Chr(10) & "- Vous n'avez pas Sélectionné de SOCIÉTÉ (Vide)" & Chr(10) & Chr(10) & "- Veuillez recommencer...")
                     societe_offre_recherche.Text = ""
                     ListBox3.BackColor = Color.Red
@@ -328,7 +328,7 @@ Partial Public Class Menu_Base
                 If flag = 1 Then
 
                 Else
-                    My.Computer.Audio.Play("sons\button-31.wav", AudioPlayMode.Background)
+                    My.Computer.Audio.Play("sons/button-31.wav", AudioPlayMode.Background)
                     MsgBox("ERREUR:" & Chr(10) & "- Cette SOCIÉTÉ n'existe pas !" & Chr(10) & "  * Vérifiez que cette SOCIÉTÉ existe bien dans vos Données" & Chr(10) & "    ou qu'elle est bien Orthographiée (Majuscules/minuscules)." & Chr(10) & Chr(10) & "- Veuillez recommencer...")
                     societe_offre_recherche.Text = ""
                     Label130.Visible = True
@@ -342,7 +342,7 @@ Partial Public Class Menu_Base
             '===================================================================
             If recherche = 4 Then
                 If date_offre_recherche.Text = "" Then
-                    My.Computer.Audio.Play("sons\button-31.wav", AudioPlayMode.Background)
+                    My.Computer.Audio.Play("sons/button-31.wav", AudioPlayMode.Background)
                     MsgBox("ERREUR:" & Chr(10) & "- Vous n'avez pas Sélectionné de DATE d'Offre (Vide)" & Chr(10) & Chr(10) & "- Veuillez recommencer...")
                     date_offre_recherche.Text = ""
                     ListBox5.BackColor = Color.Red
@@ -357,7 +357,7 @@ Partial Public Class Menu_Base
                 If flag = 1 Then
 
                 Else
-                    My.Computer.Audio.Play("sons\button-31.wav", AudioPlayMode.Background)
+                    My.Computer.Audio.Play("sons/button-31.wav", AudioPlayMode.Background)
                     MsgBox("ERREUR:" & Chr(10) & "- Cette DATE n'existe pas !" & Chr(10) & "  * Vérifiez que cette DATE existe bien dans vos Données" & Chr(10) & Chr(10) & "- Veuillez recommencer...")
                     date_offre_recherche.Text = ""
                     Exit Sub
@@ -386,7 +386,7 @@ Partial Public Class Menu_Base
             Print(1, texte_erreur)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav", AudioPlayMode.Background)
+            My.Computer.Audio.Play("sons/679.wav", AudioPlayMode.Background)
             Call erreur()
 
         End Try
@@ -515,7 +515,7 @@ Partial Public Class Menu_Base
             Print(1, texte_erreur)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav", AudioPlayMode.Background)
+            My.Computer.Audio.Play("sons/679.wav", AudioPlayMode.Background)
             Call erreur()
 
         End Try

@@ -202,7 +202,7 @@ Partial Public Class Menu_Base
             Print(1, err1)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             'GOSUB erreur
             erreur()
 
@@ -361,7 +361,7 @@ Partial Public Class Menu_Base
             Print(1, err1)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             'GOSUB erreur
             erreur()
 
@@ -526,7 +526,7 @@ Partial Public Class Menu_Base
             Print(1, err1)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             'GOSUB erreur
             erreur()
 
@@ -709,7 +709,7 @@ Partial Public Class Menu_Base
         ' shown and no list opens.
         If cpt_relances = 0 Then
 
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
             MsgBox("INFORMATION:" _
                    & Chr(10) & "- Il n'y a pas de RELANCES à faire actuellement." _
                    & Chr(10) _
@@ -801,7 +801,7 @@ Partial Public Class Menu_Base
 
         If cpt_relances = 0 Then
 
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
             MsgBox("INFORMATION:" _
                    & Chr(10) & "- Il n'y a pas de RELANCES à faire actuellement." _
                    & Chr(10) _
@@ -941,10 +941,10 @@ Partial Public Class Menu_Base
 
     End Sub
 
-    Private Sub Button47_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button47_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_quitter.Click
 
         If son = 1 Then
-            My.Computer.Audio.Play("sons\Quitter.wav")
+            My.Computer.Audio.Play("sons/Quitter.wav")
             ' Audio.Play returns at once. The two-second sleep lets the sound play before the
             ' window fades out, and it blocks the UI thread meanwhile.
             System.Threading.Thread.Sleep(2000)
@@ -1050,7 +1050,7 @@ Partial Public Class Menu_Base
             Print(1, err1)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             'GOSUB erreur
             erreur()
 

@@ -247,7 +247,7 @@ Partial Public Class OFFRES_Lister
             FileOpen(1, "erreurs/log_Lister_Offres_01.txt", OpenMode.Output)
             Print(1, description_erreur)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
     End Sub
@@ -263,7 +263,7 @@ Partial Public Class OFFRES_Lister
                 ' CurrentRow the clicked row.
                 DataGridView1.CurrentCell = DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex)
                 DataGridView1.CurrentRow.Selected = True
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 If MsgBox("INFORMATION:" + vbLf + "- Voulez-vous COPIER Cette Offre Pour utiliser les Données ?:" + vbLf + "  Cliquez sur [OUI] pour Copier dans le presse papier l'offre." + vbLf + "- Cliquez sur [NON] pour Quitter cette option.", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.Yes Then
                     tout = ""
                     Dim affich As String
@@ -286,7 +286,7 @@ Partial Public Class OFFRES_Lister
                     Clipboard.SetText(tout)
                     DataGridView1.CurrentRow.Selected = False
                     tout = ""
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
                     MessageBox.Show("COPIE:" +
                                         vbLf + "- La Copie a bien été effectuée:" +
                                         vbLf + "  * Vous pouvez l'utiliser en la Collant" +
@@ -316,7 +316,7 @@ Partial Public Class OFFRES_Lister
                         ' button is chosen, so the add prompt below is reached only when nothing
                         ' matched.
                         If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                            My.Computer.Audio.Play("sons\679.wav")
+                            My.Computer.Audio.Play("sons/679.wav")
                             If MsgBox("INFORMATION:" + vbLf + "- Voulez-vous AFFICHER le Texte de cette RÉPONSE [OUI] ?:" + vbLf + vbLf + "     * Cliquez sur [OUI] pour Afficher." + vbLf + "     * Cliquez sur [NON] pour Quitter cette option.", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.Yes Then
                                 numero_doc_offre = DataGridView1.Rows(e.RowIndex).Cells(0).Value
                                 DOC_OUI_Affichage.Show()
@@ -328,7 +328,7 @@ Partial Public Class OFFRES_Lister
                         End If
                     Next j
                     ' Reached only when no stored OUI text matches this offer.
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     If MsgBox("INFORMATION:" + vbLf + vbLf + "- Il n'y a pas encore de TEXTE de RÉPONSE [OUI] pour cette Offre." + vbLf + vbLf + "- Voulez-vous Ajouter un TEXTE de RÉPONSE [OUI] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.No Then Exit Sub
                     numero_doc_offre = DataGridView1.Rows(e.RowIndex).Cells(0).Value
                     DOC_OUI_Saisie.Show()
@@ -339,7 +339,7 @@ Partial Public Class OFFRES_Lister
 
                     For j = 0 To cpt_doc_refus
                         If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                            My.Computer.Audio.Play("sons\679.wav")
+                            My.Computer.Audio.Play("sons/679.wav")
                             If MsgBox("INFORMATION:" + vbLf + "- Voulez-vous AFFICHER le Texte de cette RÉPONSE [REFUS] ?:" + vbLf + vbLf + "     * Cliquez sur [OUI] pour Afficher." + vbLf + "     * Cliquez sur [NON] pour Quitter cette option.", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.Yes Then
                                 numero_doc_offre = DataGridView1.Rows(e.RowIndex).Cells(0).Value
                                 DOC_REFUS_Affichage.Show()
@@ -352,7 +352,7 @@ Partial Public Class OFFRES_Lister
                     Next j
 
                     ' Reached only when no stored REFUS text matches this offer.
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     If MsgBox("INFORMATION:" + vbLf + vbLf + "- Il n'y a pas encore de TEXTE de RÉPONSE [REFUS] pour cette Offre." + vbLf + vbLf + "- Voulez-vous Ajouter un TEXTE de RÉPONSE [REFUS] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.No Then Exit Sub
                     numero_doc_offre = DataGridView1.Rows(e.RowIndex).Cells(0).Value
                     DOC_REFUS_Saisie.Show()

@@ -227,7 +227,7 @@ Partial Public Class OFFRES_Lister
             TextBox1.Visible = False
             If son = 1 Then
                 ' This relative path resolves against the current directory.
-                My.Computer.Audio.Play("sons\Exportation_Terminee.wav")
+                My.Computer.Audio.Play("sons/Exportation_Terminee.wav")
             End If
             Menu_Base.Label89.Text = "! EXPORT RÉUSSI !"
             duree = 8
@@ -241,7 +241,7 @@ Partial Public Class OFFRES_Lister
             FileOpen(1, "erreurs/log_Lister_Offres_02.txt", OpenMode.Output)
             Print(1, essai)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
 

@@ -46,16 +46,16 @@ Partial Public Class OFFRES_Lister
             dTable_offres.DefaultCell.BorderWidth = 1
 
             'définir le style d'écriture dans le header de la table
-            Dim fontStyle As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 9, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+            Dim fontStyle As New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 9, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
 
             'définir le style d'écriture des données dans la table
-            Dim fontStyle_data As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 8, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
+            Dim fontStyle_data As New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 8, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
 
             'définir le style des footers
-            Dim fontStyle_footers As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 8, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+            Dim fontStyle_footers As New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 8, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
 
             'définir le style des entêtes de colonnes
-            Dim fontStyle_colonnes As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 8, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+            Dim fontStyle_colonnes As New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 8, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
 
             'ajout le nom des colonnes dans l'entete du tableau
             For Each column As DataGridViewColumn In DataGridView1.Columns
@@ -164,7 +164,7 @@ Partial Public Class OFFRES_Lister
                 doc.Add(dTable_offres)
 
                 'image légende
-                Dim image_legende As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance("images/code_couleur_legende.jpg")
+                Dim image_legende As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(IO.Path.GetFullPath("images/code_couleur_legende.jpg"))
                 image_legende.ScalePercent(50)
                 ' ScaleToFit sets the final size in place of the 50 percent scale and keeps the
                 ' ratio, so a 1000 x 500 image ends at 250 x 125.
@@ -192,7 +192,7 @@ Partial Public Class OFFRES_Lister
 
 
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Exportation_Terminee.wav")
+                My.Computer.Audio.Play("sons/Exportation_Terminee.wav")
             End If
 
             'lance la boucle du clignotement du label
@@ -212,7 +212,7 @@ Partial Public Class OFFRES_Lister
             Print(1, message_erreur)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
 
             Call erreur()
 
@@ -252,7 +252,7 @@ Partial Public Class OFFRES_Lister
             Print(1, message_erreur)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
 
             Call erreur()
 
@@ -281,7 +281,7 @@ Partial Public Class OFFRES_Lister
             MenuStrip1.Visible = True
 
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Impression_terminee.wav")
+                My.Computer.Audio.Play("sons/Impression_terminee.wav")
             End If
 
             'lance la boucle du clignotement du label
@@ -296,7 +296,7 @@ Partial Public Class OFFRES_Lister
             Print(1, message_erreur)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
 
             Call erreur()
 

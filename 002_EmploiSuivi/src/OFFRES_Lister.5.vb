@@ -304,7 +304,7 @@ suivant2:
             If son = 1 Then ' son
                 ' This relative path is resolved against the current directory, not the
                 ' application folder used for the legend image.
-                My.Computer.Audio.Play("sons\Exportation_Terminee.wav")
+                My.Computer.Audio.Play("sons/Exportation_Terminee.wav")
             End If
 
             '  exportation terminée = OK !
@@ -324,7 +324,7 @@ suivant2:
 
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Call erreur()
             Exit Sub
         End Try

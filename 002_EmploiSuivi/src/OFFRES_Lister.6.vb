@@ -36,10 +36,10 @@ Partial Public Class OFFRES_Lister
 
 
             'Police d'écriture
-            Dim f1 As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 9, 1, iTextSharp.text.BaseColor.BLACK)
-            Dim f As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 8, 0, iTextSharp.text.BaseColor.BLACK)
-            Dim f01 As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 8, 1, iTextSharp.text.BaseColor.BLACK)
-            Dim f02 As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 8, 1, iTextSharp.text.BaseColor.BLACK)
+            Dim f1 As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 9, 1, iTextSharp.text.BaseColor.BLACK)
+            Dim f As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 8, 0, iTextSharp.text.BaseColor.BLACK)
+            Dim f01 As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 8, 1, iTextSharp.text.BaseColor.BLACK)
+            Dim f02 As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 8, 1, iTextSharp.text.BaseColor.BLACK)
 
             'Entête
             For Each column As DataGridViewColumn In DataGridView1.Columns
@@ -122,7 +122,7 @@ Partial Public Class OFFRES_Lister
                 doc.Add(table)
 
                 'Add Image Code couleur
-                Dim img As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance("images/code_couleur_legende.jpg")
+                Dim img As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(IO.Path.GetFullPath("images/code_couleur_legende.jpg"))
                 ' ScaleToFit sets the final size within 250 by 250 points, keeping the aspect
                 ' ratio. The path is relative to the current directory, not the export folder.
                 img.ScalePercent(50)
@@ -140,7 +140,7 @@ Partial Public Class OFFRES_Lister
                 System.Diagnostics.Process.Start(savefilepath & "Export_Pdf.pdf")
             End Using
             TextBox1.Visible = False
-            If son = 1 Then My.Computer.Audio.Play("sons\Exportation_Terminee.wav")
+            If son = 1 Then My.Computer.Audio.Play("sons/Exportation_Terminee.wav")
 
             Menu_Base.Label89.Text = "! EXPORT RÉUSSI !"
             duree = 8
@@ -156,7 +156,7 @@ Partial Public Class OFFRES_Lister
             Print(1, error_msg)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
 
             Call erreur()
         End Try

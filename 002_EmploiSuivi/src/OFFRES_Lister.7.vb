@@ -83,7 +83,7 @@ Partial Public Class OFFRES_Lister
                     ' Audio.Play plays in the background by default, so the sound runs while the
                     ' modal MsgBox is shown instead of delaying it. The relative path is resolved
                     ' against the current working directory.
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
 
                     ' In both layouts, columns 1 to 5 are never edited from this grid. The message
                     ' points to the screen where they can be changed.
@@ -100,7 +100,7 @@ Partial Public Class OFFRES_Lister
 
                 If (e.ColumnIndex = 6 Or e.ColumnIndex = 8 Or e.ColumnIndex = 12) Then
 
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
 
                     MsgBox("Erreur:" & vbLf _
                             & "- Vous ne pouvez pas Modifier cette Cellule:" & vbLf _
@@ -139,7 +139,7 @@ Partial Public Class OFFRES_Lister
 
                         DataGridView1.Rows(e.RowIndex).Cells(9).ReadOnly = True
 
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
 
 
                         MsgBox("Erreur:" & vbLf _
@@ -153,7 +153,7 @@ Partial Public Class OFFRES_Lister
                         Exit Sub
                     Else
 
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
 
                         MsgBox("Erreur:" & vbLf _
                                 & vbLf _
@@ -170,7 +170,7 @@ Partial Public Class OFFRES_Lister
 
                 If (e.ColumnIndex = 0) Then
 
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
 
                     MsgBox("Erreur:" & vbLf _
                             & "- Vous ne pouvez pas Modifier cette Cellule:" & vbLf _
@@ -193,7 +193,7 @@ Partial Public Class OFFRES_Lister
                     For j = 0 To cpt_doc
                         If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
 
-                            My.Computer.Audio.Play("sons\679.wav")
+                            My.Computer.Audio.Play("sons/679.wav")
 
                             If MsgBox("Information:" & vbLf _
                                 & vbLf _
@@ -218,7 +218,7 @@ Partial Public Class OFFRES_Lister
                         End If
                     Next
 
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
 
 
                     If MsgBox("Information:" & vbLf _
@@ -258,7 +258,7 @@ Partial Public Class OFFRES_Lister
                         For j = 0 To cpt_doc_oui
                             If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
 
-                                My.Computer.Audio.Play("sons\679.wav")
+                                My.Computer.Audio.Play("sons/679.wav")
 
                                 If MsgBox("Information:" & vbLf _
                                 & vbLf _
@@ -281,7 +281,7 @@ Partial Public Class OFFRES_Lister
                             End If
                         Next
 
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
 
                         If MsgBox("Information:" & vbLf _
                                 & vbLf _
@@ -311,7 +311,7 @@ Partial Public Class OFFRES_Lister
                         For j = 0 To cpt_doc_refus
                             If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
 
-                                My.Computer.Audio.Play("sons\679.wav")
+                                My.Computer.Audio.Play("sons/679.wav")
 
                                 If MsgBox("Information:" & vbLf _
                                 & vbLf _
@@ -334,7 +334,7 @@ Partial Public Class OFFRES_Lister
                             End If
                         Next
 
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
 
                         If MsgBox("Information:" & vbLf _
                                 & vbLf _
@@ -374,7 +374,7 @@ Partial Public Class OFFRES_Lister
 
                 If ((e.ColumnIndex >= 1) And (e.ColumnIndex <= 5)) Then
 
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
 
                     MsgBox("Erreur:" & vbLf _
                             & "- Vous ne pouvez pas Modifier cette Cellule ici:" & vbLf _
@@ -389,7 +389,7 @@ Partial Public Class OFFRES_Lister
 
                 If (e.ColumnIndex = 6 Or e.ColumnIndex = 8 Or e.ColumnIndex = 12) Then
 
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
 
                     MsgBox("Erreur:" & vbLf _
                             & "- Vous ne pouvez pas Modifier cette Cellule:" & vbLf _
@@ -417,7 +417,7 @@ Partial Public Class OFFRES_Lister
 
                         DataGridView1.Rows(e.RowIndex).Cells(9).ReadOnly = True
 
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
 
 
                         MsgBox("Erreur:" & vbLf _
@@ -431,7 +431,7 @@ Partial Public Class OFFRES_Lister
 
                     Else
 
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
 
                         MsgBox("Erreur:" & vbLf _
                                 & vbLf _
@@ -451,7 +451,7 @@ Partial Public Class OFFRES_Lister
 
                 If (e.ColumnIndex = 0) Then
 
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
 
                     MsgBox("Erreur:" & vbLf _
                             & "- Vous ne pouvez pas Modifier cette Cellule:" & vbLf _
@@ -470,7 +470,7 @@ Partial Public Class OFFRES_Lister
                     For j = 0 To cpt_doc
                         If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
 
-                            My.Computer.Audio.Play("sons\679.wav")
+                            My.Computer.Audio.Play("sons/679.wav")
 
                             If MsgBox("Information:" & vbLf _
                                 & vbLf _
@@ -493,7 +493,7 @@ Partial Public Class OFFRES_Lister
                         End If
                     Next
 
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
 
 
                     If MsgBox("Information:" & vbLf _
@@ -528,7 +528,7 @@ Partial Public Class OFFRES_Lister
                         For j = 0 To cpt_doc_oui
                             If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
 
-                                My.Computer.Audio.Play("sons\679.wav")
+                                My.Computer.Audio.Play("sons/679.wav")
 
                                 If MsgBox("Information:" & vbLf _
                                 & vbLf _
@@ -551,7 +551,7 @@ Partial Public Class OFFRES_Lister
                             End If
                         Next
 
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
 
 
                         If MsgBox("Information:" & vbLf _
@@ -582,7 +582,7 @@ Partial Public Class OFFRES_Lister
                         For j = 0 To cpt_doc_refus
                             If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
 
-                                My.Computer.Audio.Play("sons\679.wav")
+                                My.Computer.Audio.Play("sons/679.wav")
 
                                 If MsgBox("Information:" & vbLf _
                                 & vbLf _
@@ -605,7 +605,7 @@ Partial Public Class OFFRES_Lister
                             End If
                         Next
 
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
 
 
                         If MsgBox("Information:" & vbLf _
@@ -647,7 +647,7 @@ Partial Public Class OFFRES_Lister
             Print(1, resultat)
             FileSystem.FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
 
             ' The exception is not rethrown. After logging, playing the sound and calling erreur,
             ' the handler just returns.
@@ -677,7 +677,7 @@ Partial Public Class OFFRES_Lister
 
         If flagson = 0 Then
 
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
 
         End If
@@ -705,7 +705,7 @@ Partial Public Class OFFRES_Lister
 
         If flagson = 0 Then
 
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
 
         End If
@@ -728,7 +728,7 @@ Partial Public Class OFFRES_Lister
 
         If flagson = 0 Then
 
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
 
         End If
@@ -752,7 +752,7 @@ Partial Public Class OFFRES_Lister
 
         If flagson = 0 Then
 
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
 
         End If
@@ -775,7 +775,7 @@ Partial Public Class OFFRES_Lister
 
         If flagson = 0 Then
 
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
 
         End If
@@ -799,7 +799,7 @@ Partial Public Class OFFRES_Lister
 
         If flagson = 0 Then
 
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
 
         End If
@@ -822,7 +822,7 @@ Partial Public Class OFFRES_Lister
 
         If flagson = 0 Then
 
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
 
         End If

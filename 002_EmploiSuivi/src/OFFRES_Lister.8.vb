@@ -53,7 +53,7 @@ Partial Public Class OFFRES_Lister
         If flagson = 0 Then
             ' The path is relative, so it resolves against the current working directory. Play
             ' returns without waiting for the sound to finish.
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
 
@@ -76,7 +76,7 @@ Partial Public Class OFFRES_Lister
         AIDE.RichTextBox1.Text = "- La Durée entre la Date Butoir et votre choix de Durée entre Relances est atteinte." & Chr(10) & "Donc vous devez aller dans [Suivis] et Saisir (OUI, NON ou REFUS)." & Chr(10) & "Regardez, L'indicateur de Suivis doit clignoter en bas à gauche."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
 
@@ -96,7 +96,7 @@ Partial Public Class OFFRES_Lister
         AIDE.RichTextBox1.Text = "- Les Relances ont été Faites." & Chr(10) & "- Vous devez attendre la différence entre la Date Butoir et la Durée entre Relances." & Chr(10) & "Regardez si L'indicateur de Suivis clignote en bas à gauche."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
 
@@ -116,7 +116,7 @@ Partial Public Class OFFRES_Lister
         AIDE.RichTextBox1.Text = "Colonne O.Doc:" & Chr(10) & " * Cette colonne contient le Texte Original de l'Offre." & Chr(10) & "   - Si icone Vert = Document Consultable." & Chr(10) & "   - Si icone Rouge = Document Non Consultable." & Chr(10) & Chr(10) & " * Cliquez sur les Icones Verts ou Rouges pour Afficher ou Ajouter des Documents."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
 
@@ -136,7 +136,7 @@ Partial Public Class OFFRES_Lister
         AIDE.RichTextBox1.Text = "Colonne R.Doc:" & Chr(10) & " * Cette colonne contient laRÉPONSE [OUI] ou [REFUS] obtenue pour cette Offre." & Chr(10) & "   - Si icone vert = Document Consultable." & Chr(10) & "   - Si icone Rouge = Document Non Consultable." & Chr(10) & Chr(10) & " * Cliquez sur les Icones Verts ou Rouges pour Afficher ou Ajouter des Documents."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
 
@@ -156,7 +156,7 @@ Partial Public Class OFFRES_Lister
         AIDE.RichTextBox1.Text = "- CLIC DROIT:" & Chr(10) & Chr(10) & "    a) Sur le Numéro de l'OFFRE:" & Chr(10) & "       * Permet de Copier les Données de l'OFFRE." & Chr(10) & "    b) Sur une Colonne Rouge [REFUS]:" & Chr(10) & "       * Afficher / Ajouter Un Texte RÉPONSE [REFUS] à l'OFFRE." & Chr(10) & "    c) Sur une Colonne Verte [OUI]:" & Chr(10) & "       * Afficher / Ajouter Un Texte RÉPONSE [OUI] à l'OFFRE."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
 
@@ -177,7 +177,7 @@ Partial Public Class OFFRES_Lister
         AIDE.RichTextBox1.Text = "- Icône Rouge: Il n'y a pas de Document(s) Consultable(s)." & Chr(10) & "  * Vous n'avez pas encore Ajouter de Document(s) pour cette offre." & Chr(10) & "    - Vous Pouvez Modifier en cliquant sur l'icône Rouge de l'offre." & Chr(10) & Chr(10) & "NOTA: Vous pouvez aussi Modifier en faisant Clic droit sur la ligne Concernée."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
 
@@ -197,7 +197,7 @@ Partial Public Class OFFRES_Lister
         AIDE.RichTextBox1.Text = "- Icône Vert: Document(s) Consultable(s) ici:" & Chr(10) & "- Cliquez sur l'icône Vert de l'Offre pour afficher le ou les Documents." & Chr(10) & Chr(10) & "NOTA: Vous pouvez aussi Afficher en faisant Clic droit sur la ligne Concernée."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
 

@@ -339,7 +339,7 @@ Partial Class OFFRES_Modifiers
             FileOpen(1, "erreurs/log_Modifier_Offres_01.txt", OpenMode.Output)
             Print(1, err)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
 

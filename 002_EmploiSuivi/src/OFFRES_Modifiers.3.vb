@@ -18,7 +18,7 @@ Partial Public Class OFFRES_Modifiers
                 DataGridView1.CurrentCell = DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex)
                 DataGridView1.CurrentRow.Selected = True
 
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
 
                 Dim reponse As MsgBoxResult
                 reponse = MsgBox("INFORMATION:" & vbLf & "- Voulez-vous COPIER Cette Offre Pour utiliser les Données ?:" & vbLf & "  Cliquez sur [OUI] pour Copier dans le presse papier l'offre." & vbLf & "- Cliquez sur [NON] pour Quitter cette option.", vbYesNo, "INFORMATION")
@@ -41,7 +41,7 @@ Partial Public Class OFFRES_Modifiers
 
                     tout = ""
 
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
 
                     MessageBox.Show("COPIE:" & vbLf & "- La Copie a bien été effectuée:" & vbLf & "  * Vous pouvez l'utiliser en la Collant" & vbLf & "    dans votre Traitement de Texte Habituel" & vbLf & "    ou le NotePad de Windows." & vbLf & vbLf & "- Cliquez pour Fermer")
 
@@ -79,7 +79,7 @@ Partial Public Class OFFRES_Modifiers
 
                     If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
 
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
 
                         Dim reponse As MsgBoxResult
                         reponse = MsgBox("INFORMATION:" & vbLf & "- Voulez-vous AFFICHER le Texte de cette RÉPONSE [OUI] ?:" & vbLf & vbLf & "     * Cliquez sur [OUI] pour Afficher." & vbLf & "     * Cliquez sur [NON] pour Quitter cette option.", vbYesNo, "INFORMATION")
@@ -105,7 +105,7 @@ Partial Public Class OFFRES_Modifiers
                     End If
                 End While
 
-                My.Computer.Audio.Play("sons\679.wav")
+                My.Computer.Audio.Play("sons/679.wav")
                 Dim reponse1 As MsgBoxResult
                 reponse1 = MsgBox("INFORMATION:" & vbLf & vbLf & "- Il n'y a pas encore de TEXTE de RÉPONSE [OUI] pour cette Offre." & vbLf & vbLf & "- Voulez-vous Ajouter un TEXTE de RÉPONSE [OUI] pour cette Offre ?", vbYesNo, "INFORMATION")
                 If reponse1 = MsgBoxResult.No Then
@@ -139,7 +139,7 @@ Partial Public Class OFFRES_Modifiers
 
                     If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
 
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
 
                         Dim reponse2 As MsgBoxResult
                         reponse2 = MsgBox("INFORMATION:" & vbLf & "- Voulez-vous AFFICHER le Texte de cette RÉPONSE [REFUS] ?:" & vbLf & vbLf & "     * Cliquez sur [OUI] pour Afficher." & vbLf & "     * Cliquez sur [NON] pour Quitter cette option.", vbYesNo, "INFORMATION")
@@ -164,7 +164,7 @@ Partial Public Class OFFRES_Modifiers
                 End While
 
 
-                My.Computer.Audio.Play("sons\679.wav")
+                My.Computer.Audio.Play("sons/679.wav")
                 Dim reponse3 As MsgBoxResult
                 reponse3 = MsgBox("INFORMATION:" & vbLf & vbLf & "- Il n'y a pas encore de TEXTE de RÉPONSE [REFUS] pour cette Offre." & vbLf & vbLf & "- Voulez-vous Ajouter un TEXTE de RÉPONSE [REFUS] pour cette Offre ?", vbYesNo, "INFORMATION")
                 If reponse3 = MsgBoxResult.No Then
@@ -205,7 +205,7 @@ Partial Public Class OFFRES_Modifiers
             ' modif_ok = 1 means there are unsaved edits, so closing needs confirmation.
             If modif_ok = 1 Then
 
-                My.Computer.Audio.Play("sons\679.wav")
+                My.Computer.Audio.Play("sons/679.wav")
 
                 Dim reponse As MsgBoxResult
                 reponse = MsgBox("ATTENTION:" & vbLf & vbLf & "- VOUS AVEZ FAIT DES MODIFICATIONS:" & vbLf & "  * Si vous répondez OUI maintenant , vos MODIFICATIONS" & vbLf & "    ne seront pas SAUVEGARDÉES..." & vbLf & vbLf & "- Voulez-vous vraiment Quitter sans SAUVEGARDER ?", vbYesNo, "ATTENTION")
@@ -279,7 +279,7 @@ Partial Public Class OFFRES_Modifiers
             FileOpen(1, "erreurs/log_Modifier_Offres_02.txt", OpenMode.Output)
             Print(1, toto)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
             Return
         End Try
@@ -446,7 +446,7 @@ Partial Public Class OFFRES_Modifiers
 
 
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Sauvegarde_Effectuee.wav")
+                My.Computer.Audio.Play("sons/Sauvegarde_Effectuee.wav")
                 ' Audio.Play returns immediately. The pause lets this sound finish before another
                 ' Play call can cut it off, but it blocks the window for four seconds.
                 System.Threading.Thread.Sleep(4000) ' attente dans le thread 
@@ -462,7 +462,7 @@ Partial Public Class OFFRES_Modifiers
             If flag_sauve = 5 Then
 
                 If son = 1 Then
-                    My.Computer.Audio.Play("sons\Sauvegarde_Generale.wav")
+                    My.Computer.Audio.Play("sons/Sauvegarde_Generale.wav")
                 End If
 
                 Menu_Base.Label88.Text = "Pensez à effectuer une Sauvegarde"
@@ -523,7 +523,7 @@ Partial Public Class OFFRES_Modifiers
             FileOpen(1, "erreurs/log_Modifier_Offres_03.txt", OpenMode.Output)
             Print(1, toto)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
             Return
 

@@ -100,7 +100,7 @@ Jusqu_a_9:
                         DataGridView1.Rows(e.RowIndex).Cells(9).ReadOnly = True
                         ' The sound path is relative to the current directory, like every other
                         ' sound in this handler.
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         MsgBox("Erreur:" & vbLf & vbLf & "* Vous ne pouvez pas Modifier cette Cellule:" & vbLf & "    - Cette Cellule est en mode Relance, donc:" & vbLf & "       - Vous ne pouvez la Modifier qu'en passant" & vbLf & "          par le Menu Principal [Relances]." & vbLf & vbLf & "- Veuillez Recommencer...", MsgBoxStyle.OkOnly)
                         Exit Sub
                     End If
@@ -116,7 +116,7 @@ Jusqu_a_9:
                         ' alpha other than FF is not refused here.
                         If hexColor1 = "FFD3D3D3" Then
                             DataGridView1.Rows(e.RowIndex).Cells(9).ReadOnly = True
-                            My.Computer.Audio.Play("sons\679.wav")
+                            My.Computer.Audio.Play("sons/679.wav")
                             MsgBox("Erreur:" & vbLf & vbLf & "* Vous ne pouvez pas Modifier cette Cellule:" & vbLf & "    - Cette Cellule est Grisée, donc:" & vbLf & "       * Vous ne pouvez pas la Modifier." & vbLf & vbLf & "- Veuillez Recommencer...", MsgBoxStyle.OkOnly)
                             Exit Sub
                         End If
@@ -146,7 +146,7 @@ Jusqu_a_9:
                     'Modif message d'erreur 
                     'Le Numéro d'offre ne peut être modifié
                     'MODIF le 15/09/2018
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     ' The offer number in column 0 is the key that data_doc entries are matched
                     ' against, so it is never opened for editing.
                     MsgBox("Erreur:" & vbLf & "- Vous ne pouvez pas Modifier cette Cellule:" & vbLf & "   * Le NUMÉRO d'offre n'est pas Modifiable." & vbLf & vbLf & "- Veuillez Recommencer...", MsgBoxStyle.OkOnly)
@@ -162,7 +162,7 @@ Jusqu_a_9:
                     'Vous ne pouvez pas modifier une Date
                     'MODIF le 15/09/2018
 
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
 
                     ' With one follow-up, columns 6, 8 and 12 are dates. Columns 10 and 11 match
                     ' no branch in this block, so clicking them does nothing.
@@ -174,7 +174,7 @@ Jusqu_a_9:
                     'Modif de l'origine 
                     'ATTENTION l'origine est unique doit mettre la base à jour
                     '====================================================================================================================
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
                     Dim zz As Integer
                     ' MsgBox returns a MsgBoxResult, which is compared with vbYes as a number. Any
                     ' answer other than Yes leaves the grid untouched.
@@ -198,7 +198,7 @@ Jusqu_a_9:
                     'Modif du LIBELLE
                     'ATTENTION le LIBELLE est UNIQUE donc toute la ligne que l'on modifie ne doit comporter qu'un seul LIBELLE
                     '====================================================================================================================
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
                     Dim zz As Integer
                     zz = MsgBox("INFORMATION:" & vbLf & "- Voulez-vous Vraiment Modifier le LIBELLÉ ?", MsgBoxStyle.YesNo, "INFORMATION")
                     If zz = vbYes Then
@@ -214,7 +214,7 @@ Jusqu_a_9:
                     '============================================== FIN CAS COLUMN = 2 ================================================
                 ElseIf e.ColumnIndex = 3 Or e.ColumnIndex = 4 Or e.ColumnIndex = 5 Then
                     '==================================================== DEBUT CAS MODIF SOCIETE OU BORDEAUX ===========================================================
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
                     Dim zz As Integer
                     zz = MsgBox("INFORMATION:" & vbLf & "- Voulez-vous Vraiment Modifier un élément d'une SOCIÉTÉ ?", MsgBoxStyle.YesNo, "INFORMATION")
                     If zz = vbYes Then
@@ -240,7 +240,7 @@ Jusqu_a_9:
                     ' exists and can only be displayed. Without a match, adding one is offered.
                     For j = 0 To cpt_doc
                         If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                            My.Computer.Audio.Play("sons\679.wav")
+                            My.Computer.Audio.Play("sons/679.wav")
                             reponse = MsgBox("Information:" & vbLf & vbLf & "- Il y a déjà un Texte Original pour cette Offre." & vbLf & "  Le Point est Vert..." & vbLf & vbLf & "  * Vous ne pouvez plus le Modifier, mais vous pouvez l'Afficher." & vbLf & vbLf & "- Voulez-vous Afficher le Texte Original de cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
                             If reponse = vbNo Then
                                 Exit Sub
@@ -252,7 +252,7 @@ Jusqu_a_9:
                             Exit Sub
                         End If
                     Next
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     ' Here the loop found no match, so no original text is stored for this offer
                     ' yet.
                     reponse = MsgBox("Information:" & vbLf & vbLf & "- Il n'y a pas encore de Texte d'Origine pour cette Offre." & vbLf & "  Le Point est rouge..." & vbLf & vbLf & "- Voulez-vous Ajouter un Texte Original pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
@@ -284,7 +284,7 @@ Jusqu_a_9:
                         For j = 0 To cpt_doc_oui
 
                             If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                                My.Computer.Audio.Play("sons\679.wav")
+                                My.Computer.Audio.Play("sons/679.wav")
                                 'Réponse OUI
                                 'modif le 18/01/2019
                                 reponse = MsgBox("Information:" & vbLf & vbLf & "- Il y a déjà une RÉPONSE [OUI] pour cette Offre." & vbLf & "  Le Point est Vert..." & vbLf & vbLf & "  * Vous ne pouvez plus le Modifier, mais vous pouvez l'Afficher." & vbLf & vbLf & "- Voulez-vous Afficher cette RÉPONSE [OUI] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
@@ -296,7 +296,7 @@ Jusqu_a_9:
                                 Exit Sub
                             End If
                         Next
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         ' This is reached only when no OUI entry matches this offer number.
                         reponse = MsgBox("Information:" & vbLf & vbLf & "- Il n'y a pas encore de RÉPONSE [OUI] pour cette Offre." & vbLf & "  Le Point est rouge..." & vbLf & vbLf & "- Voulez-vous Ajouter une RÉPONSE [OUI] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
                         If reponse = vbNo Then
@@ -319,7 +319,7 @@ Jusqu_a_9:
                         For j = 0 To cpt_doc_refus
 
                             If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                                My.Computer.Audio.Play("sons\679.wav")
+                                My.Computer.Audio.Play("sons/679.wav")
                                 'Réponse REFUS
                                 'modif le 18/01/2019
                                 reponse = MsgBox("Information:" & vbLf & vbLf & "- Il y a déjà une RÉPONSE [REFUS] pour cette Offre." & vbLf & "  Le Point est Vert..." & vbLf & vbLf & "  * Vous ne pouvez plus le Modifier, mais vous pouvez l'Afficher." & vbLf & vbLf & "- Voulez-vous Afficher cette RÉPONSE [REFUS] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
@@ -331,7 +331,7 @@ Jusqu_a_9:
                                 Exit Sub
                             End If
                         Next
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         reponse = MsgBox("Information:" & vbLf & vbLf & "- Il n'y a pas encore de RÉPONSE [REFUS] pour cette Offre." & vbLf & "  Le Point est rouge..." & vbLf & vbLf & "- Voulez-vous Ajouter une RÉPONSE [REFUS] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
                         If reponse = vbNo Then
                             Exit Sub
@@ -371,7 +371,7 @@ Jusqu_a_9:
                     If hexColor = "FFFFFF00" Then
                         ' Cell 9 is set read-only here too, whichever of 7, 9 or 11 was clicked.
                         DataGridView1.Rows(e.RowIndex).Cells(9).ReadOnly = True
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         MsgBox("Erreur" & vbLf & vbLf & "* Vous ne pouvez pas Modifier cette Cellule" & vbLf & "    - Cette Cellule est en mode Relance, donc" & vbLf & "       - Vous ne pouvez la Modifier qu'en passant" & vbLf & "          par le Menu Principal [Relances]." & vbLf & vbLf & "- Veuillez Recommencer...", MsgBoxStyle.OkOnly)
                         Exit Sub
                     End If
@@ -384,7 +384,7 @@ Jusqu_a_9:
                         'FFD3D3D3    GRIS
                         If hexColor1 = "FFD3D3D3" Then
                             DataGridView1.Rows(e.RowIndex).Cells(9).ReadOnly = True
-                            My.Computer.Audio.Play("sons\679.wav")
+                            My.Computer.Audio.Play("sons/679.wav")
                             MsgBox("Erreur:" & vbLf & vbLf & "* Vous ne pouvez pas Modifier cette Cellule:" & vbLf & "    - Cette Cellule est Grisée, donc:" & vbLf & "       * Vous ne pouvez pas la Modifier." & vbLf & vbLf & "- Veuillez Recommencer...", MsgBoxStyle.OkOnly)
                             Exit Sub
                         End If
@@ -412,7 +412,7 @@ Jusqu_a_9:
                     'Modif message d'erreur 
                     'Le Numéro d'offre ne peut être modifié
                     'MODIF le 15/09/2018
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
 
                     MsgBox("Erreur:" & vbLf & "- Vous ne pouvez pas Modifier cette Cellule:" & vbLf & "   * Le NUMÉRO d'offre n'est pas Modifiable." & vbLf & vbLf & "- Veuillez Recommencer...", MsgBoxStyle.OkOnly)
                     Exit Sub
@@ -427,7 +427,7 @@ Jusqu_a_9:
                     'Vous ne pouvez pas modifier une Date
                     'MODIF le 15/09/2018
 
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
 
                     ' With two follow-ups, column 10 joins the date columns that cannot be edited.
                     MsgBox("Erreur:" & vbLf & "- Vous ne pouvez pas Modifier cette Cellule:" & vbLf & "  * Les DATES ne peuvent être Modifiées." & vbLf & vbLf & "- Veuillez Recommencer...", MsgBoxStyle.OkOnly)
@@ -438,7 +438,7 @@ Jusqu_a_9:
                     'Modif de l'origine 
                     'ATTENTION l'origine est unique doit mettre la base à jour
                     '====================================================================================================================
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
                     Dim zz As Integer
                     zz = MsgBox("INFORMATION:" & vbLf & "- Voulez-vous Vraiment Modifier l'ORIGINE ?", MsgBoxStyle.YesNo, "INFORMATION")
                     If zz = vbYes Then
@@ -457,7 +457,7 @@ Jusqu_a_9:
                     'Modif du LIBELLE
                     'ATTENTION le LIBELLE est UNIQUE donc toute la ligne que l'on modifie ne doit comporter qu'un seul LIBELLE
                     '====================================================================================================================
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
                     Dim zz As Integer
                     zz = MsgBox("INFORMATION:" & vbLf & "- Voulez-vous Vraiment Modifier le LIBELLÉ ?", MsgBoxStyle.YesNo, "INFORMATION")
                     If zz = vbYes Then
@@ -475,7 +475,7 @@ Jusqu_a_9:
                     '============================================== FIN CAS COLUMN = 2 ================================================
                 ElseIf e.ColumnIndex = 3 Or e.ColumnIndex = 4 Or e.ColumnIndex = 5 Then
                     '==================================================== DEBUT CAS MODIF SOCIETE OU BORDEAUX ===========================================================
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
                     Dim zz As Integer
                     zz = MsgBox("INFORMATION:" & vbLf & "- Voulez-vous Vraiment Modifier un élément d'une SOCIÉTÉ ?", MsgBoxStyle.YesNo, "INFORMATION")
                     If zz = vbYes Then
@@ -495,7 +495,7 @@ Jusqu_a_9:
                     Lire_Doc()
                     For j = 0 To cpt_doc
                         If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                            My.Computer.Audio.Play("sons\679.wav")
+                            My.Computer.Audio.Play("sons/679.wav")
                             reponse = MsgBox("Information:" & vbLf & vbLf & "- Il y a déjà un Texte Original pour cette Offre." & vbLf & "  Le Point est Vert..." & vbLf & vbLf & "  * Vous ne pouvez plus le Modifier, mais vous pouvez l'Afficher." & vbLf & vbLf & "- Voulez-vous Afficher le Texte Original de cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
                             If reponse = vbNo Then
                                 Exit Sub
@@ -505,7 +505,7 @@ Jusqu_a_9:
                             Exit Sub
                         End If
                     Next
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     reponse = MsgBox("Information:" & vbLf & vbLf & "- Il n'y a pas encore de Texte d'Origine pour cette Offre." & vbLf & "  Le Point est rouge..." & vbLf & vbLf & "- Voulez-vous Ajouter un Texte Original pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
                     If reponse = vbNo Then
                         Exit Sub
@@ -532,7 +532,7 @@ Jusqu_a_9:
                         For j = 0 To cpt_doc_oui
 
                             If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                                My.Computer.Audio.Play("sons\679.wav")
+                                My.Computer.Audio.Play("sons/679.wav")
                                 'Réponse OUI
                                 'modif le 18/01/2019
                                 reponse = MsgBox("Information:" & vbLf & vbLf & "- Il y a déjà une RÉPONSE [OUI] pour cette Offre." & vbLf & "  Le Point est Vert..." & vbLf & vbLf & "  * Vous ne pouvez plus le Modifier, mais vous pouvez l'Afficher." & vbLf & vbLf & "- Voulez-vous Afficher cette RÉPONSE [OUI] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
@@ -544,7 +544,7 @@ Jusqu_a_9:
                                 Exit Sub
                             End If
                         Next
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         reponse = MsgBox("Information:" & vbLf & vbLf & "- Il n'y a pas encore de RÉPONSE [OUI] pour cette Offre." & vbLf & "  Le Point est rouge..." & vbLf & vbLf & "- Voulez-vous Ajouter une RÉPONSE [OUI] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
                         If reponse = vbNo Then
                             Exit Sub
@@ -563,7 +563,7 @@ Jusqu_a_9:
                         FONCTION_DOC_REFUS_Lire.Lire_DOC_REFUS()
                         For j = 0 To cpt_doc_refus
                             If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                                My.Computer.Audio.Play("sons\679.wav")
+                                My.Computer.Audio.Play("sons/679.wav")
                                 'Réponse REFUS
                                 'modif le 18/01/2019
                                 reponse = MsgBox("Information:" & vbLf & vbLf & "- Il y a déjà une RÉPONSE [REFUS] pour cette Offre." & vbLf & "  Le Point est Vert..." & vbLf & vbLf & "  * Vous ne pouvez plus le Modifier, mais vous pouvez l'Afficher." & vbLf & vbLf & "- Voulez-vous Afficher cette RÉPONSE [REFUS] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
@@ -575,7 +575,7 @@ Jusqu_a_9:
                                 Exit Sub
                             End If
                         Next
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         reponse = MsgBox("Information:" & vbLf & vbLf & "- Il n'y a pas encore de RÉPONSE [REFUS] pour cette Offre." & vbLf & "  Le Point est rouge..." & vbLf & vbLf & "- Voulez-vous Ajouter une RÉPONSE [REFUS] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
                         If reponse = vbNo Then
                             Exit Sub
@@ -600,7 +600,7 @@ Jusqu_a_9:
             FileOpen(1, "erreurs/log_Modifier_Offres_04.txt", OpenMode.Output)
             Print(1, erreur2)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             ' erreur() runs after the log is closed, so the file is already written when it is
             ' called.
             erreur()

@@ -7,7 +7,7 @@ Partial Public Class OFFRES_Modifiers
         If RadioButton_oui.Checked = True Then
             efface_OUI_REFUS()
             DataGridView1.Item((ppcol), (pplig)).Value = "OUI"
-            My.Computer.Audio.Play("sons\679.wav")     ' SON
+            My.Computer.Audio.Play("sons/679.wav")     ' SON
             If MsgBox("Information:" & vbLf & vbLf &
                    "- SAISIR un DOCUMENT de RÉPONSE [OUI]:" & vbLf &
                    "! Si vous avez déjà SAISI un DOCUMENT celui-ci sera remplacé !" & vbLf &
@@ -102,7 +102,7 @@ Partial Public Class OFFRES_Modifiers
             ' Called after the grid cells are written. It clears any earlier OUI or REFUS document
             ' for this offer, which is why the prompt warns that a document will be replaced.
             efface_OUI_REFUS()
-            My.Computer.Audio.Play("sons\679.wav")     ' SON
+            My.Computer.Audio.Play("sons/679.wav")     ' SON
             If MsgBox("Information:" & vbLf & vbLf &
                                    "- SAISIR un DOCUMENT de RÉPONSE [REFUS]:" & vbLf &
                                    "! Si vous avez déjà SAISI un DOCUMENT celui-ci sera remplacé !" & vbLf &
@@ -253,7 +253,7 @@ Partial Public Class OFFRES_Modifiers
             ' With unsaved changes, the form closes only on a Yes answer. A No answer leaves it
             ' open with the changes kept in the grid.
             If modif_ok = 1 Then
-                My.Computer.Audio.Play("sons\679.wav")
+                My.Computer.Audio.Play("sons/679.wav")
                 If MsgBox("ATTENTION:" & vbLf &
                    vbLf &
                    "- VOUS AVEZ FAIT DES MODIFICATIONS:" & vbLf &
@@ -318,7 +318,7 @@ Partial Public Class OFFRES_Modifiers
             Print(1, filestr)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
 
         End Try
@@ -499,7 +499,7 @@ Partial Public Class OFFRES_Modifiers
         ' MouseMove fires repeatedly while the pointer is over the label. flagson makes the sound
         ' play once per entry, and MouseLeave resets it.
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -518,7 +518,7 @@ Partial Public Class OFFRES_Modifiers
 
         AIDE.RichTextBox1.Text = "- Relance à faire. IMPOSSIBLE à Modifier ici, mais dans [Relances]."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -536,7 +536,7 @@ Partial Public Class OFFRES_Modifiers
         AIDE.RichTextBox1.Text = "- La Durée entre la Date Butoir et votre choix de Durée entre Relances est atteinte." & vbLf &
                                  "Donc vous devvez Saisir (OUI, NON ou REFUS). Regardez, L'indicateur de Suivis doit clignoter."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -554,7 +554,7 @@ Partial Public Class OFFRES_Modifiers
         AIDE.RichTextBox1.Text = "- Date Dépassée." & vbLf &
                                  "- Vous devez Saisir (OUI, NON, REFUS) dans [Offres] / [Modifier Offres] ou dans [Relances]."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -571,7 +571,7 @@ Partial Public Class OFFRES_Modifiers
 
         AIDE.RichTextBox1.Text = "- Candidature Refusée."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -588,7 +588,7 @@ Partial Public Class OFFRES_Modifiers
 
         AIDE.RichTextBox1.Text = "- Les RELANCES ne sont pas à faire à ces Dates."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -605,7 +605,7 @@ Partial Public Class OFFRES_Modifiers
 
         AIDE.RichTextBox1.Text = "- Aucune Réponses de Retour."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -622,7 +622,7 @@ Partial Public Class OFFRES_Modifiers
 
         AIDE.RichTextBox1.Text = "- Réponse Positive à l'Offre."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -640,7 +640,7 @@ Partial Public Class OFFRES_Modifiers
         AIDE.RichTextBox1.Text = " - Cellules non Saisies dont la Date de Relance est trop éloignée." & vbLf &
                                  "Donc pas de Relance à effectuer et pas de Validation (OUI, NON, REFUS, RF) à effectuer."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -658,7 +658,7 @@ Partial Public Class OFFRES_Modifiers
         AIDE.RichTextBox1.Text = "- Les Relances ont été Faites." & vbLf &
                                  "- Vous devez attendre la différence entre la Date Butoir et la Durée entre Relances."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -680,7 +680,7 @@ Partial Public Class OFFRES_Modifiers
                                  "Vider = Vider la Cellule" & vbLf &
                                  "RF = Relance Faite"
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -700,7 +700,7 @@ Partial Public Class OFFRES_Modifiers
                                  vbLf &
                                  " * Cliquez sur les Icones Verts ou Rouges pour Afficher ou Ajouter des Documents."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -720,7 +720,7 @@ Partial Public Class OFFRES_Modifiers
                                  vbLf &
                                  " * Cliquez sur les Icones Verts ou Rouges pour Afficher ou Ajouter des Documents."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()

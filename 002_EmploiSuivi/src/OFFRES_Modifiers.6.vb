@@ -16,7 +16,7 @@ Partial Public Class OFFRES_Modifiers
         "       * Afficher / Ajouter Un Texte RÉPONSE [OUI] à l'OFFRE."
         ' MouseMove fires on every pointer movement, so flagson limits the sound to once per
         ' hover. The matching MouseLeave resets it.
-        If flagson = 0 Then My.Computer.Audio.Play("sons\aide.wav") : flagson = 1
+        If flagson = 0 Then My.Computer.Audio.Play("sons/aide.wav") : flagson = 1
         AIDE.Show()
     End Sub
     Private Sub label25eLeave(sender As Object, e As System.EventArgs) Handles Label25.MouseLeave
@@ -32,7 +32,7 @@ Partial Public Class OFFRES_Modifiers
         "  * Vous n'avez pas encore Ajouter de Document(s) pour cette offre." & vbLf & _
         "    - Vous Pouvez Modifier en cliquant sur l'icône Rouge de l'offre." & vbLf & vbLf & _
         "NOTA: Vous pouvez aussi Modifier en faisant Clic droit sur la ligne Concernée."
-        If flagson = 0 Then My.Computer.Audio.Play("sons\aide.wav") : flagson = 1
+        If flagson = 0 Then My.Computer.Audio.Play("sons/aide.wav") : flagson = 1
         AIDE.Show()
     End Sub
     Private Sub PictureBox1eLeave(sender As Object, e As System.EventArgs) Handles PictureBox1.MouseLeave
@@ -45,7 +45,7 @@ Partial Public Class OFFRES_Modifiers
         AIDE.RichTextBox1.Text = "- Icône Vert: Document(s) Consultable(s) ici:" & vbLf & _
         "- Cliquez sur l'icône Vert de l'Offre pour afficher le ou les Documents." & vbLf & vbLf & _
         "NOTA: Vous pouvez aussi Afficher en faisant Clic droit sur la ligne Concernée."
-        If flagson = 0 Then My.Computer.Audio.Play("sons\aide.wav") : flagson = 1
+        If flagson = 0 Then My.Computer.Audio.Play("sons/aide.wav") : flagson = 1
         AIDE.Show()
     End Sub
     Private Sub PictureBox2eLeave(sender As Object, e As System.EventArgs) Handles PictureBox2.MouseLeave

@@ -68,13 +68,13 @@ System.Windows.Forms.DateRangeEventArgs) Handles MonthCalendar2.DateChanged
         ' The placeholder or empty text means no start date was picked, and the list is not
         ' opened.
         If Label2.Text = "00/00/0000" Or Label2.Text = "" Then
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
             MessageBox.Show("Erreur:" + vbLf + "- Vous n'avez pas Sélectionné de DATE de DÉBUT de Période" + vbLf + vbLf + "- Veuillez recommencer...")
             Label2.Text = "00/00/0000"
             Exit Sub
         End If
         If Label4.Text = "00/00/0000" Or Label4.Text = "" Then
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
             MessageBox.Show("Erreur:" + vbLf + "- Vous n'avez pas Sélectionné de DATE de FIN de Période" + vbLf + vbLf + "- Veuillez recommencer...")
             Label4.Text = "00/00/0000"
             Exit Sub
@@ -107,7 +107,7 @@ System.Windows.Forms.DateRangeEventArgs) Handles MonthCalendar2.DateChanged
 
         End If
         If jj = 0 Then
-            My.Computer.Audio.Play("sons\button-31.wav")
+            My.Computer.Audio.Play("sons/button-31.wav")
             MessageBox.Show("Erreur:" + vbLf + "- Il n'y a pas d'OFFRES pour cette PÉRIODE choisie !" + vbLf + vbLf + "- Veuillez Choisir une autre PÉRIODE...")
             Exit Sub
         End If
@@ -133,7 +133,7 @@ System.Windows.Forms.DateRangeEventArgs) Handles MonthCalendar2.DateChanged
         ' MouseMove fires repeatedly while hovering, so flagson makes the help sound play once per
         ' hover. MouseLeave resets it to 0.
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
 
@@ -151,7 +151,7 @@ System.Windows.Forms.DateRangeEventArgs) Handles MonthCalendar2.DateChanged
         AIDE.RichTextBox1.Text = "- Sélectionnez la DATE de FIN de la Période Choisie."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
 
@@ -170,7 +170,7 @@ System.Windows.Forms.DateRangeEventArgs) Handles MonthCalendar2.DateChanged
         AIDE.RichTextBox1.Text = "- Affichage Automatique de la DATE de DÉBUT Sélectionnée."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
 
@@ -189,7 +189,7 @@ System.Windows.Forms.DateRangeEventArgs) Handles MonthCalendar2.DateChanged
         AIDE.RichTextBox1.Text = "- Affichage Automatique de la DATE de FIN Sélectionnée."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
 

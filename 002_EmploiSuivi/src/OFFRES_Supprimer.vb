@@ -28,7 +28,7 @@ Public Class OFFRES_Supprimer
         If e.ColumnIndex = -1 Then Exit Sub
         If e.RowIndex = -1 Then Exit Sub
 
-        If son = 1 Then My.Computer.Audio.Play("sons\Attention.wav") Else My.Computer.Audio.Play("sons\button-31.wav")
+        If son = 1 Then My.Computer.Audio.Play("sons/Attention.wav") Else My.Computer.Audio.Play("sons/button-31.wav")
         repm = MsgBox("Voulez-vous vraiment supprimer cette Offre ?" & vbLf & vbLf & "ATTENTION:" & vbLf & " - En supprimant des Offres vous allez:" & vbLf & "     * Perdre le Texte Original de l'Offre." & vbLf & "     * Perdre le Texte RÉPONSE de l'Offre." & vbLf & "     * Modifier vos Statistiques de Recherche." & vbLf, 36, "Valider Suppression d'une Offre")
         ' Style 36 is a Yes/No box with a question icon. Yes returns 6, which becomes "6" here
         ' because repm is a String; any other answer cancels the deletion.
@@ -193,7 +193,7 @@ fin_doc_refus:
 
 
         If son = 1 Then
-            My.Computer.Audio.Play("sons\Suppression_effectuee.wav")
+            My.Computer.Audio.Play("sons/Suppression_effectuee.wav")
             ' Audio.Play returns at once, so this sleep gives the sound time to play. It also
             ' freezes the form for 4 seconds.
             Threading.Thread.Sleep(4000)
@@ -205,7 +205,7 @@ fin_doc_refus:
 
         If flag_sauve = 5 Then
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Sauvegarde_Generale.wav")
+                My.Computer.Audio.Play("sons/Sauvegarde_Generale.wav")
             End If
             Menu_Base.Label88.Text = "Pensez à effectuer une Sauvegarde"
             Call message_sauve_clignotement()
@@ -313,7 +313,7 @@ fin_doc_refus:
             FileOpen(1, nom_fichier, OpenMode.Output)
             Print(1, erreur_texte)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Call erreur()
         End Try
 
@@ -322,7 +322,7 @@ fin_doc_refus:
     Private Sub DataGridView1_CellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridView1.CellMouseDown
         If e.Button = MouseButtons.Right Then
             If e.ColumnIndex >= 0 And e.RowIndex >= 0 Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("ATTENTION - COPIE:" & vbLf & "- COPIE Impossible ici:" & vbLf & "  * Pour Copier l'Offre, vous devez vous situer" & vbLf & "    dans des LISTES ou MODIFICATIONS." & vbLf & vbLf & "- Cliquez pour Fermer")
             End If
         End If

@@ -500,7 +500,7 @@ Public Class Relances_Infos
             FileOpen(1, "erreurs/log_Relances_Infos_01.txt", OpenMode.Output)
             Print(1, ligne_erreur)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Call erreur()
         End Try
 
@@ -553,13 +553,13 @@ Public Class Relances_Infos
 
         ' The completion sound depends on son = 1, but button-31.wav always plays.
         If son = 1 Then
-            My.Computer.Audio.Play("sons\Impression_Terminee.wav")
+            My.Computer.Audio.Play("sons/Impression_Terminee.wav")
         End If
         Menu_Base.Label89.Text = "! " & "IMPRESSION RÉUSSIE" & " !"
         ' duree is set just before sauve_reussie_clignotement is called.
         duree = 8
         Call sauve_reussie_clignotement()
-        My.Computer.Audio.Play("sons\button-31.wav")
+        My.Computer.Audio.Play("sons/button-31.wav")
 
         MessageBox.Show("Fin d'impression de vos Relances à Faire...")
 
@@ -616,7 +616,7 @@ Public Class Relances_Infos
             FileOpen(1, "erreurs/log_Relances_Infos_02.txt", OpenMode.Output)
             Print(1, ligne_erreur)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Call erreur()
 
         End Try
@@ -652,6 +652,7 @@ Public Class Relances_Infos
             ' about 84 lines. Later lines are drawn below its bottom edge.
             Dim page As PdfSharp.Pdf.PdfPage = document.AddPage()
             Dim graphics As PdfSharp.Drawing.XGraphics = PdfSharp.Drawing.XGraphics.FromPdfPage(page)
+            If PdfSharp.Fonts.GlobalFontSettings.FontResolver Is Nothing Then PdfSharp.Fonts.GlobalFontSettings.FontResolver = New ResolveurPolices()
             Dim font As New PdfSharp.Drawing.XFont("Calibri", 10, PdfSharp.Drawing.XFontStyle.Regular)
 
             Do
@@ -693,7 +694,7 @@ Public Class Relances_Infos
             FileOpen(1, "erreurs/log_Relances_Infos_03.txt", OpenMode.Output)
             Print(1, ligne_erreur)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Call erreur()
         End Try
 
@@ -726,6 +727,7 @@ Public Class Relances_Infos
             document.Info.Title = "Text File to PDF"
             Dim page As PdfSharp.Pdf.PdfPage = document.AddPage()
             Dim graphics As PdfSharp.Drawing.XGraphics = PdfSharp.Drawing.XGraphics.FromPdfPage(page)
+            If PdfSharp.Fonts.GlobalFontSettings.FontResolver Is Nothing Then PdfSharp.Fonts.GlobalFontSettings.FontResolver = New ResolveurPolices()
             Dim font As New PdfSharp.Drawing.XFont("Calibri", 10, PdfSharp.Drawing.XFontStyle.Regular)
 
             Do
@@ -752,7 +754,7 @@ Public Class Relances_Infos
 
             TextBox2.Visible = False
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Exportation_Terminee.wav")
+                My.Computer.Audio.Play("sons/Exportation_Terminee.wav")
             End If
             Menu_Base.Label89.Text = "! " & "EXPORT RÉUSSI" & " !"
             duree = 8
@@ -765,7 +767,7 @@ Public Class Relances_Infos
             FileOpen(1, "erreurs/log_Relances_Infos_04.txt", OpenMode.Output)
             Print(1, ligne_erreur)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Call erreur()
         End Try
 

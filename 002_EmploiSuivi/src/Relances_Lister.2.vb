@@ -783,7 +783,7 @@ Partial Public Class Relances_Lister
             FileOpen(1, "erreurs/log_Relances_Lister_01.txt", OpenMode.Output)
             Print(1, message)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
     End Sub

@@ -29,7 +29,7 @@ Partial Public Class Relances_Lister
                 ' CurrentRow is used.
                 DataGridView1.CurrentCell = DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex)
                 DataGridView1.CurrentRow.Selected = True
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 Dim ReponseBtn As Integer
                 ReponseBtn = MsgBox("INFORMATION:" & vbLf & "- Voulez-vous COPIER Cette Offre Pour utiliser les Données ?:" & vbLf & "  Cliquez sur [OUI] pour Copier dans le presse papier l'offre." & vbLf & "- Cliquez sur [NON] pour Quitter cette option.", vbYesNo, "INFORMATION")
                 If ReponseBtn = vbYes Then
@@ -55,7 +55,7 @@ Partial Public Class Relances_Lister
                     Clipboard.SetText(tout)
                     DataGridView1.CurrentRow.Selected = False
                     tout = ""
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
                     MessageBox.Show("COPIE:" & vbLf & "- La Copie a bien été effectuée:" & vbLf & "  * Vous pouvez l'utiliser en la Collant" & vbLf & "    dans votre Traitement de Texte Habituel" & vbLf & "    ou le NotePad de Windows." & vbLf & vbLf & "- Cliquez pour Fermer")
                     Exit Sub
                 Else
@@ -95,7 +95,7 @@ Partial Public Class Relances_Lister
                     ' then leave the handler.
                     If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
 
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
 
                         Dim ReponseBtn As Integer
                         ReponseBtn = MsgBox("INFORMATION:" & vbLf & "- Voulez-vous AFFICHER le Texte de cette RÉPONSE [OUI] ?:" & vbLf & vbLf & "     * Cliquez sur [OUI] pour Afficher." & vbLf & "     * Cliquez sur [NON] pour Quitter cette option.", vbYesNo, "INFORMATION")
@@ -111,7 +111,7 @@ Partial Public Class Relances_Lister
                 Next j
 
                 'Il faut la SAISIR--->
-                My.Computer.Audio.Play("sons\679.wav")
+                My.Computer.Audio.Play("sons/679.wav")
                 Dim ReponseBtn1 As Integer
                 ReponseBtn1 = MsgBox("INFORMATION:" & vbLf & vbLf & "- Il n'y a pas encore de TEXTE de RÉPONSE [OUI] pour cette Offre." & vbLf & vbLf & "- Voulez-vous Ajouter un TEXTE de RÉPONSE [OUI] pour cette Offre ?", vbYesNo, "INFORMATION")
                 If ReponseBtn1 = vbNo Then

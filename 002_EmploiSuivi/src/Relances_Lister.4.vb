@@ -105,7 +105,7 @@ Partial Public Class Relances_Lister
 
                         DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).ReadOnly = True
 
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
 
                         MsgBox("Erreur:" & Chr(10) & Chr(10) & _
                             "* Vous ne pouvez pas Modifier cette Cellule:" & Chr(10) & _
@@ -120,7 +120,7 @@ Partial Public Class Relances_Lister
 
                         DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).ReadOnly = True
 
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
 
                         MsgBox("Erreur:" & Chr(10) & Chr(10) & _
                             "* Vous ne pouvez pas Modifier cette Cellule:" & Chr(10) & _
@@ -139,7 +139,7 @@ Partial Public Class Relances_Lister
                 ' column where one exists.
                 If e.ColumnIndex = 6 Or e.ColumnIndex = 8 Or e.ColumnIndex = 12 Then
 
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
 
                     MsgBox("Erreur:" & Chr(10) & _
                         "- Vous ne pouvez pas Modifier cette Cellule:" & Chr(10) & _
@@ -150,7 +150,7 @@ Partial Public Class Relances_Lister
 
                 ElseIf e.ColumnIndex = 0 Then
 
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
 
                     MsgBox("Erreur:" & Chr(10) & _
                         "- Vous ne pouvez pas Modifier cette Cellule:" & Chr(10) & _
@@ -162,7 +162,7 @@ Partial Public Class Relances_Lister
                 ElseIf e.ColumnIndex = 1 Or e.ColumnIndex = 2 Or e.ColumnIndex = 3 Or e.ColumnIndex = 4 _
                     Or e.ColumnIndex = 5 Or e.ColumnIndex = 7 Or e.ColumnIndex = 9 Then
 
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
 
                     MsgBox("Erreur:" & Chr(10) & _
                         "- Vous ne pouvez pas Modifier cette Cellule ici:" & Chr(10) & _
@@ -186,7 +186,7 @@ Partial Public Class Relances_Lister
                             '* ================================= DOCUMENT [NOM PRENOM]  ============
                             '* =================================
 
-                            My.Computer.Audio.Play("sons\679.wav")
+                            My.Computer.Audio.Play("sons/679.wav")
 
                             If MsgBox("Information:" & Chr(10) & Chr(10) & _
                                         "- Il y a déjà un Texte Original pour cette Offre." & Chr(10) & _
@@ -206,7 +206,7 @@ Partial Public Class Relances_Lister
                     Next j
 
 
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
 
                     If MsgBox("Information:" & Chr(10) & Chr(10) & _
                                  "- Il n'y a pas encore de Texte d'Origine pour cette Offre." & Chr(10) & _
@@ -242,7 +242,7 @@ Partial Public Class Relances_Lister
                                 '* =================================  DOC [OUI] ============
                                 '* =================================
 
-                                My.Computer.Audio.Play("sons\679.wav")
+                                My.Computer.Audio.Play("sons/679.wav")
 
                                 If MsgBox("Information:" & Chr(10) & Chr(10) & _
                                             "- Il y a déjà une RÉPONSE [OUI] pour cette Offre." & Chr(10) & _
@@ -260,7 +260,7 @@ Partial Public Class Relances_Lister
                         Next j
 
 
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
 
                         If MsgBox("Information:" & Chr(10) & Chr(10) & _
                                      "- Il n'y a pas encore de RÉPONSE [OUI] pour cette Offre." & Chr(10) & _
@@ -287,7 +287,7 @@ Partial Public Class Relances_Lister
                                 '* =================================  DOC [REFUS] ============
                                 '* =================================
 
-                                My.Computer.Audio.Play("sons\679.wav")
+                                My.Computer.Audio.Play("sons/679.wav")
 
                                 If MsgBox("Information:" & Chr(10) & Chr(10) & _
                                             "- Il y a déjà une RÉPONSE [REFUS] pour cette Offre." & Chr(10) & _
@@ -305,7 +305,7 @@ Partial Public Class Relances_Lister
                         Next j
 
 
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
 
                         If MsgBox("Information:" & Chr(10) & Chr(10) & _
                                      "- Il n'y a pas encore de RÉPONSE [REFUS] pour cette Offre." & Chr(10) & _
@@ -344,7 +344,7 @@ Partial Public Class Relances_Lister
 
                         DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).ReadOnly = True
 
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
 
                         MsgBox("Erreur:" & Chr(10) & Chr(10) & _
                             "* Vous ne pouvez pas Modifier cette Cellule:" & Chr(10) & _
@@ -359,7 +359,7 @@ Partial Public Class Relances_Lister
 
                         DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).ReadOnly = True
 
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
 
                         MsgBox("Erreur:" & Chr(10) & Chr(10) & _
                             "* Vous ne pouvez pas Modifier cette Cellule:" & Chr(10) & _
@@ -377,7 +377,7 @@ Partial Public Class Relances_Lister
                 ' Column 10 is a date only in mode 2, and here it is refused like 6, 8 and 12.
                 If e.ColumnIndex = 6 Or e.ColumnIndex = 8 Or e.ColumnIndex = 10 Or e.ColumnIndex = 12 Then
 
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
 
                     MsgBox("Erreur:" & Chr(10) & _
                         "- Vous ne pouvez pas Modifier cette Cellule:" & Chr(10) & _
@@ -388,7 +388,7 @@ Partial Public Class Relances_Lister
 
                 ElseIf e.ColumnIndex = 0 Then
 
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
 
                     MsgBox("Erreur:" & Chr(10) & _
                         "- Vous ne pouvez pas Modifier cette Cellule:" & Chr(10) & _
@@ -400,7 +400,7 @@ Partial Public Class Relances_Lister
                 ElseIf e.ColumnIndex = 1 Or e.ColumnIndex = 2 Or e.ColumnIndex = 3 Or e.ColumnIndex = 4 _
                     Or e.ColumnIndex = 5 Or e.ColumnIndex = 7 Or e.ColumnIndex = 9 Or e.ColumnIndex = 11 Then
 
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
 
                     MsgBox("Erreur:" & Chr(10) & _
                         "- Vous ne pouvez pas Modifier cette Cellule ici:" & Chr(10) & _
@@ -421,7 +421,7 @@ Partial Public Class Relances_Lister
                             '* ================================= DOCUMENT [NOM PRENOM]  ============
                             '* =================================
 
-                            My.Computer.Audio.Play("sons\679.wav")
+                            My.Computer.Audio.Play("sons/679.wav")
 
                             If MsgBox("Information:" & Chr(10) & Chr(10) & _
                                         "- Il y a déjà un Texte Original pour cette Offre." & Chr(10) & _
@@ -439,7 +439,7 @@ Partial Public Class Relances_Lister
                     Next j
 
 
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
 
                     If MsgBox("Information:" & Chr(10) & Chr(10) & _
                                  "- Il n'y a pas encore de Texte d'Origine pour cette Offre." & Chr(10) & _
@@ -470,7 +470,7 @@ Partial Public Class Relances_Lister
                                 '* =================================  DOC [OUI] ============
                                 '* =================================
 
-                                My.Computer.Audio.Play("sons\679.wav")
+                                My.Computer.Audio.Play("sons/679.wav")
 
                                 If MsgBox("Information:" & Chr(10) & Chr(10) & _
                                             "- Il y a déjà une RÉPONSE [OUI] pour cette Offre." & Chr(10) & _
@@ -488,7 +488,7 @@ Partial Public Class Relances_Lister
                         Next j
 
 
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
 
                         If MsgBox("Information:" & Chr(10) & Chr(10) & _
                                     "- Il n'y a pas encore de RÉPONSE [OUI] pour cette Offre." & Chr(10) & _
@@ -512,7 +512,7 @@ Partial Public Class Relances_Lister
                                 '* =================================  DOC [REFUS] ============
                                 '* =================================
 
-                                My.Computer.Audio.Play("sons\679.wav")
+                                My.Computer.Audio.Play("sons/679.wav")
 
                                 If MsgBox("Information:" & Chr(10) & Chr(10) & _
                                             "- Il y a déjà une RÉPONSE [REFUS] pour cette Offre." & Chr(10) & _
@@ -530,7 +530,7 @@ Partial Public Class Relances_Lister
                         Next j
 
 
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
 
                         If MsgBox("Information:" & Chr(10) & Chr(10) & _
                                     "- Il n'y a pas encore de RÉPONSE [REFUS] pour cette Offre." & Chr(10) & _
@@ -558,7 +558,7 @@ Partial Public Class Relances_Lister
             Print(1, msg_err)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
 
         End Try

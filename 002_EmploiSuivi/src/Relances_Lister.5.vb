@@ -47,10 +47,10 @@ Partial Public Class Relances_Lister
             pdfTable.HorizontalAlignment = Element.ALIGN_MIDDLE
             pdfTable.DefaultCell.BorderWidth = 1
 
-            Dim _small_bold1 As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 9, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
-            Dim _small_normal2 As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 8, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
-            Dim _small_bold3 As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 8, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
-            Dim _small_bold4 As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 8, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
+            Dim _small_bold1 As New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 9, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
+            Dim _small_normal2 As New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 8, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
+            Dim _small_bold3 As New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 8, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
+            Dim _small_bold4 As New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 8, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
 
 
             For Each TTColonne As DataGridViewColumn In DataGridView1.Columns
@@ -132,7 +132,7 @@ Partial Public Class Relances_Lister
 
                 '   Légende des couleurs
 
-                Dim image_bas As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance("images/code_couleur_legende.jpg")
+                Dim image_bas As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(IO.Path.GetFullPath("images/code_couleur_legende.jpg"))
                 image_bas.ScalePercent(50)
                 ' ScaleToFit overrides the 50% scaling, fitting the image within 250 × 250 points
                 ' while keeping its aspect ratio.
@@ -159,7 +159,7 @@ Partial Public Class Relances_Lister
 
             TextBox1.Visible = False
 
-            If son = 1 Then My.Computer.Audio.Play("sons\Exportation_Terminee.wav")
+            If son = 1 Then My.Computer.Audio.Play("sons/Exportation_Terminee.wav")
             Menu_Base.Label89.Text = "! EXPORT RÉUSSI !"
             duree = 8
             sauve_reussie_clignotement()
@@ -173,7 +173,7 @@ Partial Public Class Relances_Lister
             FileOpen(1, "erreurs/log_Relances_Lister_02.txt", OpenMode.Output)
             Print(1, message)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
             Exit Sub
         End Try

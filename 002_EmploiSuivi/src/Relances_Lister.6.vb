@@ -243,7 +243,7 @@ Partial Public Class Relances_Lister
             ProgressBar1.PerformStep()
             TextBox1.Visible = False
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Exportation_Terminee.wav")
+                My.Computer.Audio.Play("sons/Exportation_Terminee.wav")
             End If
 
             '==== clignotement bouton cadre près en haut à droite==
@@ -257,7 +257,7 @@ Partial Public Class Relances_Lister
             FileOpen(1, "erreurs/log_Relances_Lister_03.txt", OpenMode.Output)
             Print(1, Resultat)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
     End Sub

@@ -61,7 +61,7 @@ Partial Public Class Relances_Lister
             FileOpen(1, "erreurs/log_Relances_Lister_04.txt", OpenMode.Output)
             Print(1, message_erreur_log)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
     End Sub
@@ -87,7 +87,7 @@ Partial Public Class Relances_Lister
 
             ' The sound plays only when son equals 1; the notice below is shown either way.
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Impression_Terminee.wav")
+                My.Computer.Audio.Play("sons/Impression_Terminee.wav")
             End If
             ' The success notice is shown on the main form, not on this window.
             Menu_Base.Label89.Text = "! IMPRESSION RÉUSSIE !"
@@ -100,7 +100,7 @@ Partial Public Class Relances_Lister
             FileOpen(1, "erreurs/log_Relances_Lister_05.txt", OpenMode.Output)
             Print(1, message_erreur_log)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
     End Sub

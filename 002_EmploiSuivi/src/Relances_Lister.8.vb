@@ -374,7 +374,7 @@ Partial Public Class Relances_Lister
 
                 ' This relative path is resolved against the current directory, not the
                 ' application folder.
-                My.Computer.Audio.Play("sons\Exportation_Terminee.wav")
+                My.Computer.Audio.Play("sons/Exportation_Terminee.wav")
 
             End If
 
@@ -395,7 +395,7 @@ Partial Public Class Relances_Lister
             Print(1, mes)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
 
             Call erreur()
 

@@ -48,12 +48,12 @@ Partial Public Class Relances_Lister
             table.DefaultCell.BorderWidth = 1
 
             '==================> ICI LE TITRE AVEC LE NOM DU PRENOM <========================= 
-            Dim font10 As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 9, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
+            Dim font10 As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 9, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
 
             '==================> ICI DEFINI LES PARAMETRES D'AFFICHAGE DES CHAMPS DE LA BASE DE DONNEES <========================= 
-            Dim font8 As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 8, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
-            Dim font8b As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 8, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
-            Dim font8c As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 8, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
+            Dim font8 As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 8, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
+            Dim font8b As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 8, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
+            Dim font8c As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 8, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
             'AJOUTE LA LIGNE D'ENTETE DE TABLE '
             For Each column As DataGridViewColumn In DataGridView1.Columns
 
@@ -170,7 +170,7 @@ Partial Public Class Relances_Lister
                 doc.Add(table) 'AFFICHER MODIF TABLE
 
                 '==================> CODE COULEUR <========================= 
-                Dim logo As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance("images/code_couleur_legende.jpg")
+                Dim logo As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(IO.Path.GetFullPath("images/code_couleur_legende.jpg"))
 
                 '-> POUR LE TAILLER A LA DIMENSION SOUHAITEE
                 logo.ScalePercent(50.0F) 'ZOOM LOGO EN %
@@ -200,7 +200,7 @@ Partial Public Class Relances_Lister
             If son = 1 Then
                 ' Audio.Play returns at once and plays in the background, so the message and bar
                 ' update below are not delayed.
-                My.Computer.Audio.Play("sons\Exportation_Terminee.wav")
+                My.Computer.Audio.Play("sons/Exportation_Terminee.wav")
             End If
 
             Menu_Base.Label89.Text = "! EXPORT RÉUSSI !"
@@ -220,7 +220,7 @@ Partial Public Class Relances_Lister
             FileOpen(1, "erreurs/log_Relances_Lister_07.txt", OpenMode.Output)
             Print(1, texte_erreurs)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
     End Sub
@@ -241,7 +241,7 @@ Partial Public Class Relances_Lister
         ' hover. The flag is shared by all labels and icons on this form and is cleared by each
         ' MouseLeave.
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -260,7 +260,7 @@ Partial Public Class Relances_Lister
         AIDE.RichTextBox1.Text = "- Cellules Grisées donc non Modifiables."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -276,7 +276,7 @@ Partial Public Class Relances_Lister
         AIDE.RichTextBox1.Text = "- Modifier les Saisies dans le Menu Principal puis [Relances]."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -295,7 +295,7 @@ Partial Public Class Relances_Lister
                                  "   - Si icone Rouge = Document Non Consultable." & vbLf & vbLf &
                                  " * Cliquez sur les Icones Verts ou Rouges pour Afficher ou Ajouter des Documents."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -314,7 +314,7 @@ Partial Public Class Relances_Lister
                                  "   - Si icone Rouge = Document Non Consultable." & vbLf & vbLf &
                                  " * Cliquez sur les Icones Verts ou Rouges pour Afficher ou Ajouter des Documents."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -336,7 +336,7 @@ Partial Public Class Relances_Lister
                                  "       * Afficher / Ajouter Un Texte RÉPONSE [OUI] à l'OFFRE."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -356,7 +356,7 @@ Partial Public Class Relances_Lister
                                  "    - Vous Pouvez Modifier en cliquant sur l'icône Rouge de l'offre." & vbLf & vbLf &
                                  "NOTA: Vous pouvez aussi Modifier en faisant Clic droit sur la ligne Concernée."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -374,7 +374,7 @@ Partial Public Class Relances_Lister
                                  "NOTA: Vous pouvez aussi Afficher en faisant Clic droit sur la ligne Concernée."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()

@@ -721,7 +721,7 @@ Public Class Relances_Modifier
             FileOpen(1, "erreurs/log_Relances_Modifier_01.txt", OpenMode.Output)
             Print(1, Foutre)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
             Exit Sub
         End Try
@@ -740,7 +740,7 @@ Public Class Relances_Modifier
                 ' CurrentCell first makes CurrentRow the row that was clicked.
                 DataGridView1.CurrentCell = DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex)
                 DataGridView1.CurrentRow.Selected = True
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 Dim reponse = MsgBox("INFORMATION:" + Chr(10) + "- Voulez-vous COPIER Cette Offre Pour utiliser les Données ?:" + Chr(10) +
                                     "  Cliquez sur [OUI] pour Copier dans le presse papier l'offre." + Chr(10) +
                                     "- Cliquez sur [NON] pour Quitter cette option.", MsgBoxStyle.YesNo, "INFORMATION")
@@ -767,7 +767,7 @@ Public Class Relances_Modifier
 
                     DataGridView1.CurrentRow.Selected = False                                           ' De Selectionner la ligne activée.
                     tout = ""
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
                     MessageBox.Show("COPIE:" + Chr(10) + "- La Copie a bien été effectuée:" + Chr(10) +
                                     "  * Vous pouvez l'utiliser en la Collant" + Chr(10) +
                                     "    dans votre Traitement de Texte Habituel" + Chr(10) +
@@ -792,7 +792,7 @@ Public Class Relances_Modifier
                 ' cpt_doc_oui is the last index and is included.
                 For j = 0 To cpt_doc_oui                                                                ' Boucler sur tous les enregistrements trouvés.
                     If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then                 ' Test SI l'enregistrement a été trouvé.
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         Dim reponse = MsgBox("INFORMATION:" + Chr(10) +
                                             "- Voulez-vous AFFICHER le Texte de cette RÉPONSE [OUI] ?:" + Chr(10) + Chr(10) +
                                             "     * Cliquez sur [OUI] pour Afficher." + Chr(10) +
@@ -808,7 +808,7 @@ Public Class Relances_Modifier
                         End If
                     End If
                 Next
-                My.Computer.Audio.Play("sons\679.wav")
+                My.Computer.Audio.Play("sons/679.wav")
                 Dim reponse2 = MsgBox("INFORMATION:" + Chr(10) + Chr(10) +
                                         "- Il n'y a pas encore de TEXTE de RÉPONSE [OUI] pour cette Offre." + Chr(10) + Chr(10) +
                                         "- Voulez-vous Ajouter un TEXTE de RÉPONSE [OUI] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
@@ -830,7 +830,7 @@ Public Class Relances_Modifier
                 Lire_DOC_REFUS()                                                                        ' Charger les Enregistrements des Textes [REFUS].
                 For j = 0 To cpt_doc_refus                                                              ' Boucler sur tous les enregistrements trouvés.
                     If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then                 ' Test SI l'enregistrement a été trouvé.
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         Dim reponse = MsgBox("INFORMATION:" + Chr(10) +
                                                 "- Voulez-vous AFFICHER le Texte de cette RÉPONSE [REFUS] ?:" + Chr(10) + Chr(10) +
                                             "     * Cliquez sur [OUI] pour Afficher." + Chr(10) +
@@ -844,7 +844,7 @@ Public Class Relances_Modifier
                         End If
                     End If
                 Next
-                My.Computer.Audio.Play("sons\679.wav")
+                My.Computer.Audio.Play("sons/679.wav")
                 Dim reponse2 = MsgBox("INFORMATION:" + Chr(10) + Chr(10) +
                                         "- Il n'y a pas encore de TEXTE de RÉPONSE [REFUS] pour cette Offre." + Chr(10) + Chr(10) +
                                     "- Voulez-vous Ajouter un TEXTE de RÉPONSE [REFUS] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
@@ -956,7 +956,7 @@ Public Class Relances_Modifier
             FileClose(1)
 
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Sauvegarde_Effectuee.wav")                                 ' Message Son.
+                My.Computer.Audio.Play("sons/Sauvegarde_Effectuee.wav")                                 ' Message Son.
                 ' My.Computer.Audio.Play returns at once and plays in the background, and a later
                 ' Play stops the sound already playing. The 4-second sleep holds the UI thread so
                 ' the message sound is heard in full.
@@ -969,7 +969,7 @@ Public Class Relances_Modifier
             '-------------------------------------------------------------------------------------------------------------
             If flag_sauve = 5 Then
                 If son = 1 Then
-                    My.Computer.Audio.Play("sons\Sauvegarde_Generale.wav")                              ' Message Son.
+                    My.Computer.Audio.Play("sons/Sauvegarde_Generale.wav")                              ' Message Son.
                 End If
                 Menu_Base.Label88.Text = "Pensez à effectuer une Sauvegarde"                            ' Ecrire dans les Labels.
                 message_sauve_clignotement()
@@ -1017,7 +1017,7 @@ Public Class Relances_Modifier
             FileOpen(1, "erreurs/log_Relances_Modifier_02.txt", OpenMode.Output)
             Print(1, Foutre)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
             Exit Sub
         End Try
@@ -1042,7 +1042,7 @@ Public Class Relances_Modifier
     ''' </summary>
     Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles bt_modifier_relances_fermer.Click
         If modif_ok = 1 Then
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Dim reponse = MsgBox("ATTENTION:" + Chr(10) + Chr(10) +
                                 "- VOUS AVEZ FAIT DES MODIFICATIONS:" + Chr(10) +
                                 "  * Si vous répondez OUI maintenant , vos MODIFICATIONS" + Chr(10) +
@@ -1148,7 +1148,7 @@ Public Class Relances_Modifier
                         ' cell is therefore made read-only here, so the user cannot type into it
                         ' after the message.
                         DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).ReadOnly = True                         ' Cellule en ReadOnly
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         MsgBox("Erreur:" + Chr(10) +
                                "- Vous ne pouvez pas Modifier cette Cellule ici:" + Chr(10) +
                                "  * Vous devez aller dans [Offres] puis [Modifier Offres]." + Chr(10) + Chr(10) +
@@ -1159,7 +1159,7 @@ Public Class Relances_Modifier
                     ' cells.
                     If haxcolor = "FFD3D3D3" Then                                                                   ' si couleur de fond en Fond Gris
                         DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).ReadOnly = True                         ' Cellule en ReadOnly
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         MsgBox("Erreur:" + Chr(10) + Chr(10) +
                                "* Vous ne pouvez pas Modifier cette Cellule:" + Chr(10) +
                                "    - Cette Cellule est Grisée:" + Chr(10) +
@@ -1177,7 +1177,7 @@ Public Class Relances_Modifier
                     ' as due.
                     If haxcolor = "000000" Then
                         DataGridView1.Rows(e.RowIndex).Cells(9).ReadOnly = True                                     ' Cellule en ReadOnly
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         MsgBox("Erreur:" + Chr(10) +
                                "- Vous ne pouvez pas Modifier cette Cellule ici:" + Chr(10) +
                                "  * Vous devez aller dans [Offres] puis [Modifier Offres]." + Chr(10) + Chr(10) +
@@ -1205,7 +1205,7 @@ Public Class Relances_Modifier
                 ' The offer number is the key used to match data() in Button2_Click, so it is
                 ' never edited here.
                 If e.ColumnIndex = 0 Then                                               ' Si l'utilisateur décide de modifier le Numero OFFRE >> EXIT SUB....
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     MsgBox("Erreur:" + Chr(10) +
                            "- Vous ne pouvez pas Modifier cette Cellule:" + Chr(10) +
                            "  * Le NUMERO d'Offre n'est pas Modifiable." + Chr(10) + Chr(10) +
@@ -1213,7 +1213,7 @@ Public Class Relances_Modifier
                     Exit Sub
                 End If
                 If e.ColumnIndex = 1 Or e.ColumnIndex = 2 Or e.ColumnIndex = 3 Or e.ColumnIndex = 4 Or e.ColumnIndex = 5 Then
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     MsgBox("Erreur:" + Chr(10) +
                            "- Vous ne pouvez pas Modifier cette Cellule ici:" + Chr(10) +
                            "  * Vous devez aller dans [Offres] puis [Modifier Offres]." + Chr(10) + Chr(10) +
@@ -1221,7 +1221,7 @@ Public Class Relances_Modifier
                     Exit Sub
                 End If
                 If e.ColumnIndex = 6 Or e.ColumnIndex = 8 Or e.ColumnIndex = 10 Or e.ColumnIndex = 12 Then
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     MsgBox("Erreur:" + Chr(10) +
                            "- Vous ne pouvez pas Modifier cette Cellule ici:" + Chr(10) +
                            "  * Les DATES ne sont pas modfiables." + Chr(10) + Chr(10) +
@@ -1234,7 +1234,7 @@ Public Class Relances_Modifier
                     Lire_Doc()
                     For j = 0 To cpt_doc
                         If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then                 ' S'il y a déjâ un DOC pour cette OFFRE ALORS......
-                            My.Computer.Audio.Play("sons\679.wav")
+                            My.Computer.Audio.Play("sons/679.wav")
                             Dim reponse = MsgBox("Information:" + Chr(10) + Chr(10) +
                                                  "- Il y a déjà un Texte Original pour cette Offre." + Chr(10) +
                                                  "  Le Point est Vert..." + Chr(10) + Chr(10) +
@@ -1249,7 +1249,7 @@ Public Class Relances_Modifier
                             End If
                         End If
                     Next
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     Dim reponse2 = MsgBox("Information:" + Chr(10) + Chr(10) +
                                             "- Il n'y a pas encore de Texte d'Origine pour cette Offre." + Chr(10) +
                                             "  Le Point est rouge..." + Chr(10) + Chr(10) +
@@ -1273,7 +1273,7 @@ Public Class Relances_Modifier
                         Lire_DOC_OUI()                                                                      ' Charger les Texte OUI.
                         For j = 0 To cpt_doc_oui
                             If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                                My.Computer.Audio.Play("sons\679.wav")
+                                My.Computer.Audio.Play("sons/679.wav")
                                 Dim reponse = MsgBox("Information:" + Chr(10) + Chr(10) +
                                                      "- Il y a déjà une RÉPONSE [OUI] pour cette Offre." + Chr(10) +
                                                      "  Le Point est Vert..." + Chr(10) + Chr(10) +
@@ -1288,7 +1288,7 @@ Public Class Relances_Modifier
                                 End If
                             End If
                         Next
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         Dim reponse2 = MsgBox("Information:" + Chr(10) + Chr(10) +
                                                 "- Il n'y a pas encore de RÉPONSE [OUI] pour cette Offre." + Chr(10) +
                                                 "  Le Point est rouge..." + Chr(10) + Chr(10) +
@@ -1306,7 +1306,7 @@ Public Class Relances_Modifier
                         Lire_DOC_REFUS()                                                                    ' Charger les Texte REFUS.
                         For j = 0 To cpt_doc_refus
                             If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                                My.Computer.Audio.Play("sons\679.wav")
+                                My.Computer.Audio.Play("sons/679.wav")
                                 Dim reponse = MsgBox("Information:" + Chr(10) + Chr(10) +
                                                      "- Il y a déjà une RÉPONSE [REFUS] pour cette Offre." + Chr(10) +
                                                      "  Le Point est Vert..." + Chr(10) + Chr(10) +
@@ -1321,7 +1321,7 @@ Public Class Relances_Modifier
                                 End If
                             End If
                         Next
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         Dim reponse2 = MsgBox("Information:" + Chr(10) + Chr(10) +
                                                 "- Il n'y a pas encore de RÉPONSE [REFUS] pour cette Offre." + Chr(10) +
                                                 "  Le Point est rouge..." + Chr(10) + Chr(10) +
@@ -1346,7 +1346,7 @@ Public Class Relances_Modifier
                     Dim haxcolor As String = argb1.ToString("X6")                                                   ' Convertir en Hexadécimal ("X"= Hexa, 6 = Taille Mini).}
                     If haxcolor = "FFFF7F50" Then
                         DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).ReadOnly = True                         ' Cellule en ReadOnly
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         MsgBox("Erreur:" + Chr(10) +
                                "- Vous ne pouvez pas Modifier cette Cellule ici:" + Chr(10) +
                                "  * Vous devez aller dans [Offres] puis [Modifier Offres]." + Chr(10) + Chr(10) +
@@ -1355,7 +1355,7 @@ Public Class Relances_Modifier
                     End If
                     If haxcolor = "FFD3D3D3" Then                                                                   ' si couleur de fond en Fond Gris
                         DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).ReadOnly = True                         ' Cellule en ReadOnly
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         MsgBox("Erreur:" + Chr(10) + Chr(10) +
                                "* Vous ne pouvez pas Modifier cette Cellule:" + Chr(10) +
                                "    - Cette Cellule est Grisée:" + Chr(10) +
@@ -1371,7 +1371,7 @@ Public Class Relances_Modifier
                     Dim haxcolor As String = argb2.ToString("X6")                                                   ' Convertir en Hexadécimal ("X"= Hexa, 6 = Taille Mini).}
                     If haxcolor = "000000" Then
                         DataGridView1.Rows(e.RowIndex).Cells(9).ReadOnly = True                                     ' Cellule en ReadOnly
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         MsgBox("Erreur:" + Chr(10) +
                                "- Vous ne pouvez pas Modifier cette Cellule ici:" + Chr(10) +
                                "  * Vous devez aller dans [Offres] puis [Modifier Offres]." + Chr(10) + Chr(10) +
@@ -1395,7 +1395,7 @@ Public Class Relances_Modifier
                 End If
 
                 If e.ColumnIndex = 0 Then
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     MsgBox("Erreur:" + Chr(10) +
                            "- Vous ne pouvez pas Modifier cette Cellule:" + Chr(10) +
                            "  * Le NUMERO d'Offre n'est pas Modifiable." + Chr(10) + Chr(10) +
@@ -1403,7 +1403,7 @@ Public Class Relances_Modifier
                     Exit Sub
                 End If
                 If e.ColumnIndex = 0 Or e.ColumnIndex = 1 Or e.ColumnIndex = 2 Or e.ColumnIndex = 3 Or e.ColumnIndex = 4 Or e.ColumnIndex = 5 Then
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     MsgBox("Erreur:" + Chr(10) +
                            "- Vous ne pouvez pas Modifier cette Cellule ici:" + Chr(10) +
                            "  * Vous devez aller dans [Offres] puis [Modifier Offres]." + Chr(10) + Chr(10) +
@@ -1411,7 +1411,7 @@ Public Class Relances_Modifier
                     Exit Sub
                 End If
                 If e.ColumnIndex = 6 Or e.ColumnIndex = 8 Or e.ColumnIndex = 10 Or e.ColumnIndex = 12 Then
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     MsgBox("Erreur:" + Chr(10) +
                            "- Vous ne pouvez pas Modifier cette Cellule ici:" + Chr(10) +
                            "  * Les DATES ne sont pas modfiables." + Chr(10) + Chr(10) +
@@ -1422,7 +1422,7 @@ Public Class Relances_Modifier
                     Lire_Doc()
                     For j = 0 To cpt_doc
                         If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then                 ' S'il y a déjà un DOC pour cette OFFRE ALORS......
-                            My.Computer.Audio.Play("sons\679.wav")
+                            My.Computer.Audio.Play("sons/679.wav")
                             Dim reponse = MsgBox("Information:" + Chr(10) + Chr(10) +
                                                  "- Il y a déjà un Texte Original pour cette Offre." + Chr(10) +
                                                  "  Le Point est Vert..." + Chr(10) + Chr(10) +
@@ -1437,7 +1437,7 @@ Public Class Relances_Modifier
                             End If
                         End If
                     Next
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     Dim reponse2 = MsgBox("Information:" + Chr(10) + Chr(10) +
                                         "- Il n'y a pas encore de Texte d'Origine pour cette Offre." + Chr(10) +
                                         "  Le Point est rouge..." + Chr(10) + Chr(10) +
@@ -1460,7 +1460,7 @@ Public Class Relances_Modifier
                         Lire_DOC_OUI()                                                                      ' Charger les Texte OUI.
                         For j = 0 To cpt_doc_oui
                             If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                                My.Computer.Audio.Play("sons\679.wav")
+                                My.Computer.Audio.Play("sons/679.wav")
                                 Dim reponse = MsgBox("Information:" + Chr(10) + Chr(10) +
                                                      "- Il y a déjà une RÉPONSE [OUI] pour cette Offre." + Chr(10) +
                                                      "  Le Point est Vert..." + Chr(10) + Chr(10) +
@@ -1475,7 +1475,7 @@ Public Class Relances_Modifier
                                 End If
                             End If
                         Next
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         Dim reponse2 = MsgBox("Information:" + Chr(10) + Chr(10) +
                                                 "- Il n'y a pas encore de RÉPONSE [OUI] pour cette Offre." + Chr(10) +
                                                 "  Le Point est rouge..." + Chr(10) + Chr(10) +
@@ -1494,7 +1494,7 @@ Public Class Relances_Modifier
                         Lire_DOC_REFUS()                                                                    ' Charger les Texte REFUS.
                         For j = 0 To cpt_doc_refus
                             If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                                My.Computer.Audio.Play("sons\679.wav")
+                                My.Computer.Audio.Play("sons/679.wav")
                                 Dim reponse = MsgBox("Information:" + Chr(10) + Chr(10) +
                                                      "- Il y a déjà une RÉPONSE [REFUS] pour cette Offre." + Chr(10) +
                                                      "  Le Point est Vert..." + Chr(10) + Chr(10) +
@@ -1509,7 +1509,7 @@ Public Class Relances_Modifier
                                 End If
                             End If
                         Next
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         Dim reponse2 = MsgBox("Information:" + Chr(10) + Chr(10) +
                                                 "- Il n'y a pas encore de RÉPONSE [REFUS] pour cette Offre." + Chr(10) +
                                                 "  Le Point est rouge..." + Chr(10) + Chr(10) +
@@ -1531,7 +1531,7 @@ Public Class Relances_Modifier
             FileOpen(1, "erreurs/log_Relances_Modifier_03.txt", OpenMode.Output)
             Print(1, Foutre)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
             Exit Sub
         End Try
@@ -1608,7 +1608,7 @@ Public Class Relances_Modifier
     End Sub
 
     Private Sub ParamètresImpressionToolStripMenuItem_Click(sender As Object, e As EventArgs)
-        Dim impression As New Global.PrintControl.ControlPrint(DataGridView1)
+        Dim impression As New PrintControl.ControlPrint(DataGridView1)
         PageSetupDialog1.Document = impression
         PageSetupDialog1.ShowDialog()
     End Sub
@@ -1625,7 +1625,7 @@ Public Class Relances_Modifier
     ''' </summary>
     Private Sub FermerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FermerToolStripMenuItem.Click
         If modif_ok = 1 Then
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Dim reponse = MsgBox("ATTENTION:" + Chr(10) + Chr(10) +
                                 "- VOUS AVEZ FAIT DES MODIFICATIONS:" + Chr(10) +
                                 "  * Si vous répondez OUI maintenant , vos MODIFICATIONS" + Chr(10) +
@@ -1724,7 +1724,7 @@ Public Class Relances_Modifier
         AIDE.RichTextBox1.Text = "- Relances à faire à ces DATEs" + Chr(10) +
         "  ! ABSOLUMENT et MAINTENANT si possible !"
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -1740,7 +1740,7 @@ Public Class Relances_Modifier
         AIDE.RichTextBox1.Text = "- Modifier ces Cellules:" + Chr(10) +
         "  * En Cochant: [RELANCE FAITE]."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -1755,7 +1755,7 @@ Public Class Relances_Modifier
     Private Sub label2MouseMove(sender As Object, e As MouseEventArgs) Handles Label2.MouseMove
         AIDE.RichTextBox1.Text = "- Cellules Grisées donc Non Modifiables."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -1774,7 +1774,7 @@ Public Class Relances_Modifier
         "  REFUS = Refusée" + Chr(10) +
         "  Vider = Vider la Cellule"
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -1794,7 +1794,7 @@ Public Class Relances_Modifier
         Chr(10) +
         " * Cliquez sur les Icones Verts ou Rouges pour Afficher ou Ajouter des Documents."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -1814,7 +1814,7 @@ Public Class Relances_Modifier
         Chr(10) +
         " * Cliquez sur les Icones Verts ou Rouges pour Afficher ou Ajouter des Documents."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -1835,7 +1835,7 @@ Public Class Relances_Modifier
              "    c) Sur une Colonne Verte [OUI]:" + Chr(10) +
             "       * Afficher / Ajouter Un Texte RÉPONSE [OUI] à l'OFFRE."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -1853,7 +1853,7 @@ Public Class Relances_Modifier
         "    - Vous Pouvez Modifier en cliquant sur l'icône Rouge de l'offre." + Chr(10) + Chr(10) +
         "NOTA: Vous pouvez aussi Modifier en faisant Clic droit sur la ligne Concernée."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -1870,7 +1870,7 @@ Public Class Relances_Modifier
         "- Cliquez sur l'icône Vert de l'Offre pour afficher le ou les Documents." + Chr(10) + Chr(10) +
         "NOTA: Vous pouvez aussi Afficher en faisant Clic droit sur la ligne Concernée."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()

@@ -43,7 +43,7 @@ Public Class SOCIETES_Libelle_modifier
             Print(1, strings)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
 
             erreur()
 
@@ -60,7 +60,7 @@ Public Class SOCIETES_Libelle_modifier
             ' picked.
             If ComboBox1.Text = "" Then
 
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
 
                 MessageBox.Show("Erreur de Saisie sur le LIBELLÉ de l'OFFRE" & vbLf & "- Veuillez recommencer...")
                 ComboBox1.Text = ""
@@ -161,7 +161,7 @@ fin:
             Print(1, strings)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
 
             erreur()
 
@@ -183,7 +183,7 @@ fin:
         ' MouseLeave resets it.
         If flagson = 0 Then
 
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
 
         End If
@@ -205,7 +205,7 @@ fin:
 
         If flagson = 0 Then
 
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
 
         End If

@@ -94,7 +94,7 @@ Public Class SOCIETES_Lister
             FileOpen(1, "erreurs/log_Societe_Lister_01.txt", OpenMode.Output)
             Print(1, msg)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
     End Sub
@@ -112,7 +112,7 @@ Public Class SOCIETES_Lister
                 ' CurrentRow the clicked row for the Selected changes below.
                 DataGridView1.CurrentCell = DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex)
                 DataGridView1.CurrentRow.Selected = True
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 Dim rep As Integer
                 rep = MsgBox("INFORMATION:" & vbLf & "- Voulez-vous COPIER Cette SOCIÉTÉ Pour utiliser les Données ?:" & vbLf & "  Cliquez sur [OUI] pour Copier dans le presse papier l'offre." & vbLf & "- Cliquez sur [NON] pour Quitter cette option.", MsgBoxStyle.YesNo, "INFORMATION")
                 If rep = vbYes Then
@@ -136,7 +136,7 @@ Public Class SOCIETES_Lister
                     Clipboard.SetText(tout)
                     DataGridView1.CurrentRow.Selected = False
                     tout = ""
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
                     MessageBox.Show("COPIE:" & vbLf & "- La Copie a bien été effectuée:" & vbLf & "  * Vous pouvez l'utiliser en la Collant" & vbLf & "    dans votre Traitement de Texte Habituel" & vbLf & "    ou le NotePad de Windows." & vbLf & vbLf & "- Cliquez pour Fermer")
                 Else
                     DataGridView1.CurrentRow.Selected = False
@@ -213,7 +213,7 @@ Public Class SOCIETES_Lister
             numero = data(6)
             relance = CInt(data(7))
             nbr_relance = CInt(data(8))
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             ' Cells can only be changed from code, so every click on a data cell ends with this
             ' notice.
             MsgBox("Erreur:" & vbLf & "- Vous ne pouvez pas Modifier cette Cellule:" & vbLf & "  Vous devez faire les Modifications de Sociétés" & vbLf & "  dans [Sociétés] puis [Modifier Sociétés]." & vbLf & vbLf & "- Veuillez Recommencer...")
@@ -222,7 +222,7 @@ Public Class SOCIETES_Lister
             FileOpen(1, "erreurs/log_Societe_Lister_02.txt", OpenMode.Output)
             Print(1, msg)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
     End Sub
@@ -363,7 +363,7 @@ Public Class SOCIETES_Lister
             xlsApp = Nothing
             TextBox5.Visible = False
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Exportation_Terminee.wav")
+                My.Computer.Audio.Play("sons/Exportation_Terminee.wav")
             End If
             Menu_Base.Label89.Text = "! EXPORT RÉUSSI !"
             duree = 8
@@ -374,7 +374,7 @@ Public Class SOCIETES_Lister
             FileOpen(1, "erreurs/log_Societe_Lister_03.txt", OpenMode.Output)
             Print(1, msg)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
 
@@ -400,10 +400,10 @@ Public Class SOCIETES_Lister
             table.WidthPercentage = 100
             table.HorizontalAlignment = Element.ALIGN_MIDDLE
             table.DefaultCell.BorderWidth = 1
-            Dim ARIALMessage As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 12, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
-            Dim ARIAL_TITRE_indication As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 9, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
-            Dim ARIAL_COULEUR_indication As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 9, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
-            Dim ARIAL As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 8, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
+            Dim ARIALMessage As New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 12, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
+            Dim ARIAL_TITRE_indication As New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 9, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
+            Dim ARIAL_COULEUR_indication As New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 9, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
+            Dim ARIAL As New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 8, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
             ' Entete Table
             ProgressBar1.PerformStep()
             ' The header adds ColumnCount cells and each data row adds one cell per column, so the
@@ -465,7 +465,7 @@ Public Class SOCIETES_Lister
             End Using
             TextBox5.Visible = False
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Exportation_Terminee.wav")
+                My.Computer.Audio.Play("sons/Exportation_Terminee.wav")
             End If
             Menu_Base.Label89.Text = "! EXPORT RÉUSSI !"
             duree = 8
@@ -476,7 +476,7 @@ Public Class SOCIETES_Lister
             FileOpen(1, "erreurs/log_Societe_Lister_04.txt", OpenMode.Output)
             Print(1, msg)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
     End Sub
@@ -512,7 +512,7 @@ Public Class SOCIETES_Lister
             FileOpen(1, "erreurs/log_Societe_Lister_05.txt", OpenMode.Output)
             Print(1, msg)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
     End Sub
@@ -536,7 +536,7 @@ Public Class SOCIETES_Lister
             bt_lister_offres_fermer.Visible = True
             MenuStrip1.Visible = True
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Impression_Terminee.wav")
+                My.Computer.Audio.Play("sons/Impression_Terminee.wav")
             End If
             Menu_Base.Label89.Text = "! IMPRESSION RÉUSSIE !"
 
@@ -547,7 +547,7 @@ Public Class SOCIETES_Lister
             FileOpen(1, "erreurs/log_Societe_Lister_06.txt", OpenMode.Output)
             Print(1, msg)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
     End Sub
@@ -692,7 +692,7 @@ Public Class SOCIETES_Lister
             xlsApp = Nothing
             TextBox5.Visible = False
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Exportation_Terminee.wav")
+                My.Computer.Audio.Play("sons/Exportation_Terminee.wav")
             End If
             Menu_Base.Label89.Text = "! EXPORT RÉUSSI !"
             duree = 8
@@ -703,7 +703,7 @@ Public Class SOCIETES_Lister
             FileOpen(1, "erreurs/log_Societe_Lister_07.txt", OpenMode.Output)
             Print(1, msg)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
     End Sub
@@ -727,10 +727,10 @@ Public Class SOCIETES_Lister
             table.WidthPercentage = 100
             table.HorizontalAlignment = Element.ALIGN_MIDDLE
             table.DefaultCell.BorderWidth = 1
-            Dim ARIALMessage As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 12, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
-            Dim ARIAL_TITRE_indication As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 9, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
-            Dim ARIAL_COULEUR_indication As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 9, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
-            Dim ARIAL As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 8, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
+            Dim ARIALMessage As New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 12, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
+            Dim ARIAL_TITRE_indication As New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 9, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
+            Dim ARIAL_COULEUR_indication As New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 9, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
+            Dim ARIAL As New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 8, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
             ' Entete Table
             ProgressBar1.PerformStep()
             For Each column As DataGridViewColumn In DataGridView1.Columns
@@ -780,7 +780,7 @@ Public Class SOCIETES_Lister
             End Using
             TextBox5.Visible = False
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Exportation_Terminee.wav")
+                My.Computer.Audio.Play("sons/Exportation_Terminee.wav")
             End If
             Menu_Base.Label89.Text = "! EXPORT RÉUSSI !"
             duree = 8
@@ -791,7 +791,7 @@ Public Class SOCIETES_Lister
             FileOpen(1, "erreurs/log_Societe_Lister_08.txt", OpenMode.Output)
             Print(1, msg)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
     End Sub

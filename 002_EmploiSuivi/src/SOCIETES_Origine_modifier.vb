@@ -43,7 +43,7 @@ Public Class SOCIETES_Origine_modifier
             FileOpen(1, "erreurs/log_Origine_modifier_01.txt", OpenMode.Output)
             Print(1, log)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
 
         End Try
@@ -57,7 +57,7 @@ Public Class SOCIETES_Origine_modifier
             ' An empty source blocks the save. The red highlight and Label4 stay until an item is
             ' selected.
             If ComboBox2.Text = "" Then
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 MessageBox.Show("Erreur de Saisie sur l'ORIGINE de l'OFFRE" & vbLf & "- Veuillez recommencer...")
                 ComboBox2.Text = ""
                 ComboBox2.BackColor = Color.Red
@@ -130,7 +130,7 @@ derop:
             FileOpen(1, "erreurs/log_Origine_modifier_02.txt", OpenMode.Output)
             Print(1, log)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
 
         End Try
@@ -155,7 +155,7 @@ derop:
 
         ' flagson makes the help sound play once per hover; MouseLeave resets it.
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
 
@@ -176,7 +176,7 @@ derop:
         AIDE.RichTextBox1.Text = "- Choisissez dans la liste l'ORIGINE de l'Offre et la Sélectionner. Si l'ORIGINE n'apparait pas alors Saisissez dans le champs le Nouvel ORIGINE et passez au champs suivant. Ce Nouvel ORIGINE sera automatiquement ajouté à la liste Origine au moment de la Validation de l'Offre."
 
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
 

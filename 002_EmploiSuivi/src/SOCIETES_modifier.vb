@@ -161,7 +161,7 @@ Public Class SOCIETES_modifier
             FileOpen(1, "erreurs/log_societe_modifier_01.txt", OpenMode.Output)
             Print(1, Quel_erreur)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
     End Sub
@@ -196,7 +196,7 @@ Public Class SOCIETES_modifier
                     .CurrentCell = .Rows(e.RowIndex).Cells(e.ColumnIndex)
                     .CurrentRow.Selected = True
 
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
 
                     If MsgBox("INFORMATION:" + vbLf + "- Voulez-vous COPIER Cette Offre Pour utiliser les Données ?:" + vbLf + "  Cliquez sur [OUI] pour Copier dans le presse papier l'offre." + vbLf + "- Cliquez sur [NON] pour Quitter cette option.", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.Yes Then
                         'Système de copie dans le press papier*
@@ -228,7 +228,7 @@ Public Class SOCIETES_modifier
                         ' tout is shared with the save code, so it is emptied after use.
                         tout = ""
 
-                        My.Computer.Audio.Play("sons\button-31.wav")
+                        My.Computer.Audio.Play("sons/button-31.wav")
                         MessageBox.Show("COPIE:" + vbLf + "- La Copie a bien été effectuée:" + vbLf + "  * Vous pouvez l'utiliser en la Collant" + vbLf + "    dans votre Traitement de Texte Habituel" + vbLf + "    ou le NotePad de Windows." + vbLf + vbLf + "- Cliquez pour Fermer")
 
                     Else
@@ -246,7 +246,7 @@ Public Class SOCIETES_modifier
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles bt_modifier_societes_fermer.Click
         If modif_ok = 1 Then
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             If MsgBox("ATTENTION:" + vbLf + vbLf + "- VOUS AVEZ FAIT DES MODIFICATIONS:" + vbLf + "  * Si vous répondez OUI maintenant , vos MODIFICATIONS" + vbLf + "    ne seront pas SAUVEGARDÉES..." + vbLf + vbLf + "- Voulez-vous vraiment Quitter sans SAUVEGARDER ?", MsgBoxStyle.YesNo, "ATTENTION") = MsgBoxResult.Yes Then
 
                 ' Cleared so the discarded edits are no longer flagged as unsaved.
@@ -369,7 +369,7 @@ Public Class SOCIETES_modifier
             FileClose(1)
 
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Sauvegarde_Effectuee.wav")
+                My.Computer.Audio.Play("sons/Sauvegarde_Effectuee.wav")
                 ' Play returns at once. The pause keeps the form up while the sound plays, and the
                 ' UI does not respond during those 4 s.
                 System.Threading.Thread.Sleep(4000)
@@ -383,7 +383,7 @@ Public Class SOCIETES_modifier
             'Pour faire clignoter le message Sauve
             If flag_sauve = 5 Then
                 If son = 1 Then
-                    My.Computer.Audio.Play("sons\Sauvegarde_Generale.wav")
+                    My.Computer.Audio.Play("sons/Sauvegarde_Generale.wav")
 
                 End If
                 Menu_Base.Label88.Text = "Pensez à effectuer une Sauvegarde"
@@ -398,7 +398,7 @@ Public Class SOCIETES_modifier
             FileOpen(1, "erreurs/log_societe_modifier_02.txt", OpenMode.Output)
             Print(1, Quel_erreur)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
     End Sub
@@ -423,7 +423,7 @@ Public Class SOCIETES_modifier
 
     Private Sub FermerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FermerToolStripMenuItem.Click
         If modif_ok = 1 Then
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             If MsgBox("ATTENTION:" + vbLf + vbLf + "- VOUS AVEZ FAIT DES MODIFICATIONS:" + vbLf + "  * Si vous répondez OUI maintenant , vos MODIFICATIONS" + vbLf + "    ne seront pas SAUVEGARDÉES..." + vbLf + vbLf + "- Voulez-vous vraiment Quitter sans SAUVEGARDER ?", MsgBoxStyle.YesNo, "ATTENTION") = MsgBoxResult.Yes Then
 
                 modif_ok = 0
@@ -473,7 +473,7 @@ Public Class SOCIETES_modifier
                     ' In mode 1 only ligne_a_modifier may show Save and set modif_ok. The other
                     ' rows are also ReadOnly.
                     If e.RowIndex <> ligne_a_modifier Then
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         MsgBox("Erreur:" + vbLf + vbLf + "* Vous ne pouvez pas Modifier cette Cellule:" + vbLf + vbLf + "- Veuillez Recommencer...")
                     Else
                         bt_modifier_societes_sauver.Visible = True
@@ -491,7 +491,7 @@ Public Class SOCIETES_modifier
             FileOpen(1, "erreurs/log_Modifier_Societes_03.txt", OpenMode.Output)
             Print(1, Quel_erreur)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
 
@@ -502,7 +502,7 @@ Public Class SOCIETES_modifier
         ' MouseMove fires repeatedly. flagson lets the sound play once per hover, and MouseLeave
         ' resets it.
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -517,7 +517,7 @@ Public Class SOCIETES_modifier
     Private Sub label8_MouseMove(sender As Object, e As MouseEventArgs) Handles Label8.MouseMove
         AIDE.RichTextBox1.Text = "- Ligne à MODIFIER." + vbLf + vbLf + "- Choisir l'élément à Modifier en Double Cliquant dans la Case et changez le contenu."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -533,7 +533,7 @@ Public Class SOCIETES_modifier
     Private Sub label4_MouseMove(sender As Object, e As MouseEventArgs) Handles Label4.MouseMove
         AIDE.RichTextBox1.Text = "- Cette Ligne ou Cette Case ne peut pas être MODIFÉE."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()

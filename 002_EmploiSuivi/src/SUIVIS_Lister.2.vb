@@ -29,7 +29,7 @@ Partial Public Class SUIVIS_Lister
                 Me.DataGridView1.CurrentRow.Selected = True ' / Sélection de la ligne.
 
                 ' Copier
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 ' Any answer other than Yes only deselects the row.
                 Dim ret As MsgBoxResult = MsgBox("INFORMATION:" + vbLf + _
             "- Voulez-vous COPIER Cette Offre Pour utiliser les Données ?:" + vbLf + _
@@ -58,7 +58,7 @@ Partial Public Class SUIVIS_Lister
                     tout = ""
 
                     ' Message.
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
                     MessageBox.Show("COPIE:" + vbLf + _
             "- La Copie a bien été effectuée:" + vbLf + _
                   "  * Vous pouvez l'utiliser en la Collant" + vbLf + _
@@ -104,7 +104,7 @@ Partial Public Class SUIVIS_Lister
                         If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
 
                             ' Demande à l'utilisateur de l'Afficher.
-                            My.Computer.Audio.Play("sons\679.wav")
+                            My.Computer.Audio.Play("sons/679.wav")
                             Dim ret As MsgBoxResult = MsgBox("INFORMATION:" + vbLf + _
                             "- Voulez-vous AFFICHER le Texte de cette RÉPONSE [OUI] ?:" + vbLf + vbLf + _
                             "     * Cliquez sur [OUI] pour Afficher." + vbLf + _
@@ -131,7 +131,7 @@ Partial Public Class SUIVIS_Lister
 
                     ' Message Erreur
                     ' Il n'a pas d'enregistrement dans le fichier Doc_oui.dat pour cette Offre.
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     Dim ret1 As MsgBoxResult = MsgBox("INFORMATION:" + _
             vbLf + vbLf + _
             "- Il n'y a pas encore de TEXTE de RÉPONSE [OUI] pour cette Offre." + vbLf + vbLf + _
@@ -234,10 +234,10 @@ Partial Public Class SUIVIS_Lister
             pdftable.DefaultCell.BorderWidth = 1
 
             'Fonts 
-            Dim fonte As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 9, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
-            Dim fonte1 As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 8, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
-            Dim fonte_copyright As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 8, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
-            Dim fonte2 As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 8, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+            Dim fonte As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 9, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+            Dim fonte1 As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 8, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
+            Dim fonte_copyright As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 8, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+            Dim fonte2 As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 8, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
 
             ' Nom des Colonnes
             For Each column As DataGridViewColumn In DataGridView1.Columns
@@ -335,7 +335,7 @@ Partial Public Class SUIVIS_Lister
                 pdfDoc.Add(pdftable)
 
                 ' Ajout Page Informations en Image 100%
-                Dim image_legende = iTextSharp.text.Image.GetInstance("images/code_couleur_legende.jpg")
+                Dim image_legende = iTextSharp.text.Image.GetInstance(IO.Path.GetFullPath("images/code_couleur_legende.jpg"))
                 ' ScaleToFit sets the final size, fitting within 250 by 250 points with the ratio
                 ' kept. A 1000 by 500 image ends at 250 by 125.
                 image_legende.ScalePercent(50)
@@ -360,7 +360,7 @@ Partial Public Class SUIVIS_Lister
 
             ' Son de Lecture Lancée
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Exportation_Terminee.wav")
+                My.Computer.Audio.Play("sons/Exportation_Terminee.wav")
             End If
 
             ' ! Exportation du Document Terminée avec Succès. ! 
@@ -387,7 +387,7 @@ Partial Public Class SUIVIS_Lister
             Print(1, erreur)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Call Message_Erreur.erreur()
 
         End Try

@@ -246,7 +246,7 @@ Partial Public Class SUIVIS_Lister
             TextBox1.Visible = False
             ' The sound plays only when son is 1. The wav path is relative to the current
             ' directory.
-            If son = 1 Then My.Computer.Audio.Play("sons\Exportation_Terminee.wav")
+            If son = 1 Then My.Computer.Audio.Play("sons/Exportation_Terminee.wav")
             Menu_Base.Label89.Text = "! EXPORT RÉUSSI !"
             duree = 8
             sauve_reussie_clignotement()
@@ -258,7 +258,7 @@ Partial Public Class SUIVIS_Lister
             FileOpen(1, "erreurs/log_Lister_Suivis_03.txt", OpenMode.Output)
             Print(1, message_erreur)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
     End Sub

@@ -45,7 +45,7 @@ Partial Public Class SUIVIS_Lister
             Print(1, result)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
             Exit Sub
         End Try
@@ -75,7 +75,7 @@ Partial Public Class SUIVIS_Lister
 
             ' impression réussite : son et petit message bas à gauche
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Impression_Terminee.wav")
+                My.Computer.Audio.Play("sons/Impression_Terminee.wav")
             End If
             Menu_Base.Label89.Text = "! IMPRESSION RÉUSSIE !"
             duree = 8
@@ -89,7 +89,7 @@ Partial Public Class SUIVIS_Lister
             Print(1, result)
             FileClose(1)
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
             Exit Sub
         End Try

@@ -234,7 +234,7 @@ Partial Public Class SUIVIS_Lister
             xlApp = Nothing
             ProgressBar1.PerformStep()
             TextBox1.Visible = False
-            If son = 1 Then My.Computer.Audio.Play("sons\Exportation_Terminee.wav")
+            If son = 1 Then My.Computer.Audio.Play("sons/Exportation_Terminee.wav")
             Menu_Base.Label89.Text = "! EXPORT RÉUSSI !"
             duree = 8
             Fonction_CLIGNO_sauvegarde_reussie.sauve_reussie_clignotement()
@@ -246,7 +246,7 @@ Partial Public Class SUIVIS_Lister
             FileOpen(1, "erreurs/log_Lister_Suivis_06.txt", OpenMode.Output)
             Print(1, ecrire)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
     End Sub

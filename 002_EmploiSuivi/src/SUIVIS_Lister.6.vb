@@ -30,10 +30,10 @@ Partial Public Class SUIVIS_Lister
             table.HorizontalAlignment = Element.ALIGN_MIDDLE ''haligne
             table.DefaultCell.BorderWidth = 1 ''largeur des bordures
             ''---------------------
-            Dim fontTitre As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 9, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
-            Dim font6 As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 8, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
-            Dim font7 As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 8, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
-            Dim font8 As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 8, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
+            Dim fontTitre As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 9, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
+            Dim font6 As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 8, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
+            Dim font7 As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 8, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
+            Dim font8 As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 8, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
 
             ''construire l'entête du tableau
             For Each column As DataGridViewColumn In DataGridView1.Columns
@@ -110,7 +110,7 @@ Partial Public Class SUIVIS_Lister
                 pdfdoc.Add(table) ''le tableau
                 ' Relative paths here and below resolve against the current directory, while the
                 ' export folder uses the application directory.
-                Dim imageEntete As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance("images/code_couleur_legende.jpg")
+                Dim imageEntete As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(IO.Path.GetFullPath("images/code_couleur_legende.jpg"))
                 imageEntete.ScalePercent(50.0F) '' Scale by 50% of the original size
                 ' ScaleToFit sets the final size, within 250 x 250 points with the ratio kept.
                 imageEntete.ScaleToFit(250.0F, 250.0F) ''limitation de la taille
@@ -127,7 +127,7 @@ Partial Public Class SUIVIS_Lister
             End Using
             TextBox1.Visible = False
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Exportation_Terminee.wav", AudioPlayMode.Background)
+                My.Computer.Audio.Play("sons/Exportation_Terminee.wav", AudioPlayMode.Background)
             End If
             ''label clignotant de résultat
             Menu_Base.Label89.Text = "! EXPORT RÉUSSI !"
@@ -143,7 +143,7 @@ Partial Public Class SUIVIS_Lister
             FileOpen(1, "erreurs/log_Lister_Suivis_07.txt", OpenMode.Output)
             Print(1, Error_Rapport)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav", AudioPlayMode.Background)
+            My.Computer.Audio.Play("sons/679.wav", AudioPlayMode.Background)
             erreur()
         End Try
     End Sub

@@ -62,7 +62,7 @@ Partial Public Class SUIVIS_Lister
                     ' which refuses every click there. Grey or orange cells get the [Offres]
                     ' message instead of the [Suivis] one.
                     If mycolorHTML = "FFD3D3D3" Or mycolorHTML = "FFFF7F50" Then
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         MsgBox("Erreur:" & vbLf & "- Vous ne pouvez pas Modifier cette Cellule:" & vbLf & "  * Vous devez allez dans [Offres] puis [Modifier Offres].." & vbLf & vbLf & "- Veuillez Recommencer...")
                         Exit Sub
                     End If
@@ -72,21 +72,21 @@ Partial Public Class SUIVIS_Lister
                 If e.ColumnIndex = 7 Or e.ColumnIndex = 9 Then
                     ' Reached for any click on column 7 or 9 whose colour is neither grey nor
                     ' orange. That includes cells with no style colour.
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     MsgBox("Erreur:" & vbLf & "- Vous ne pouvez pas Modifier cette Cellule ici:" & vbLf & "  * Vous devez passer par le Menu Général et cliquer" & vbLf & "    sur [Suivis]." & vbLf & vbLf & "- Veuillez Recommencer...")
                     Exit Sub
 
                 ElseIf e.ColumnIndex = 0 Then
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     MsgBox("Erreur:" & vbLf & "- Vous ne pouvez pas Modifier cette Cellule:" & vbLf & "   * Le NUMÉRO d'offre n'est pas Modifiable." & vbLf & vbLf & "- Veuillez Recommencer...")
                     Exit Sub
                 ElseIf e.ColumnIndex = 1 Or e.ColumnIndex = 2 Or e.ColumnIndex = 3 Or e.ColumnIndex = 4 Or e.ColumnIndex = 5 Then
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     MsgBox("Erreur:" & vbLf & "- Vous ne pouvez pas Modifier cette Cellule" & vbLf & "- * Vous devez utiliser le Menu [Offres] puis [Modifier Offres]." & vbLf & vbLf & "- Veuillez Recommencer...")
                     Exit Sub
 
                 ElseIf e.ColumnIndex = 6 Or e.ColumnIndex = 8 Or e.ColumnIndex = 12 Then
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     MsgBox("Erreur:" & vbLf & "- Vous ne pouvez pas Modifier cette Cellule:" & vbLf & "  * Les DATES ne sont pas Modifiables." & vbLf & vbLf & "- Veuillez Recommencer...")
                     Exit Sub
 
@@ -102,7 +102,7 @@ Partial Public Class SUIVIS_Lister
                     j = 0
                     Do While j <= maxi
                         If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                            My.Computer.Audio.Play("sons\679.wav")
+                            My.Computer.Audio.Play("sons/679.wav")
                             Dim rep_doc2 As MsgBoxResult = MsgBox("Information:" & vbLf & vbLf & "- Il y a déjà un Texte Original pour cette Offre." & vbLf & "  Le Point est Vert..." & vbLf & vbLf & "  * Vous ne pouvez plus le Modifier, mais vous pouvez l'Afficher." & vbLf & vbLf & "- Voulez-vous Afficher le Texte Original de cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
                             If rep_doc2 = vbNo Then Exit Sub
                             ' numero_doc_offre is set before Show, so it holds this row's offer
@@ -113,7 +113,7 @@ Partial Public Class SUIVIS_Lister
                         End If
                         j = j + 1
                     Loop
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     Dim rep_doc As MsgBoxResult = MsgBox("Information:" & vbLf & vbLf & "- Il n'y a pas encore de Texte d'Origine pour cette Offre." & vbLf & "  Le Point est rouge..." & vbLf & vbLf & "- Voulez-vous Ajouter un Texte Original pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
                     If rep_doc = vbNo Then Exit Sub
                     ' Set only after the user answers Yes; on No the previous value of
@@ -146,7 +146,7 @@ Partial Public Class SUIVIS_Lister
                         j = 0
                         Do While j <= maxi
                             If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                                My.Computer.Audio.Play("sons\679.wav")
+                                My.Computer.Audio.Play("sons/679.wav")
                                 Dim rep_doc_OUI2 As MsgBoxResult = MsgBox("Information:" & vbLf & vbLf & "- Il y a déjà une RÉPONSE [OUI] pour cette Offre." & vbLf & "  Le Point est Vert..." & vbLf & vbLf & "  * Vous ne pouvez plus le Modifier, mais vous pouvez l'Afficher." & vbLf & vbLf & "- Voulez-vous Afficher cette RÉPONSE [OUI] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
                                 If rep_doc_OUI2 = vbNo Then Exit Sub
                                 numero_doc_offre = DataGridView1.Rows(e.RowIndex).Cells(0).Value
@@ -155,7 +155,7 @@ Partial Public Class SUIVIS_Lister
                             End If
                             j = j + 1
                         Loop
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         Dim rep_doc_OUI As MsgBoxResult = MsgBox("Information:" & vbLf & vbLf & "- Il n'y a pas encore de RÉPONSE [OUI] pour cette Offre." & vbLf & "  Le Point est rouge..." & vbLf & vbLf & "- Voulez-vous Ajouter une RÉPONSE [OUI] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
                         If rep_doc_OUI = vbNo Then Exit Sub
                         numero_doc_offre = (DataGridView1.Rows(e.RowIndex).Cells(0).Value)
@@ -177,7 +177,7 @@ Partial Public Class SUIVIS_Lister
                         j = 0
                         Do While j <= maxi
                             If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                                My.Computer.Audio.Play("sons\679.wav")
+                                My.Computer.Audio.Play("sons/679.wav")
                                 Dim rep_doc_refus2 As MsgBoxResult = MsgBox("Information:" & vbLf & vbLf & "- Il y a déjà une RÉPONSE [REFUS] pour cette Offre." & vbLf & "  Le Point est Vert..." & vbLf & vbLf & "  * Vous ne pouvez plus le Modifier, mais vous pouvez l'Afficher." & vbLf & vbLf & "- Voulez-vous Afficher cette RÉPONSE [REFUS] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
                                 If rep_doc_refus2 = vbNo Then Exit Sub
                                 numero_doc_offre = DataGridView1.Rows(e.RowIndex).Cells(0).Value
@@ -186,7 +186,7 @@ Partial Public Class SUIVIS_Lister
                             End If
                             j = j + 1
                         Loop
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         Dim rep_doc_refus As MsgBoxResult = MsgBox("Information:" & vbLf & vbLf & "- Il n'y a pas encore de RÉPONSE [REFUS] pour cette Offre." & vbLf & "  Le Point est rouge..." & vbLf & vbLf & "- Voulez-vous Ajouter une RÉPONSE [REFUS] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
                         If rep_doc_refus = vbNo Then Exit Sub
                         numero_doc_offre = (DataGridView1.Rows(e.RowIndex).Cells(0).Value)
@@ -217,7 +217,7 @@ Partial Public Class SUIVIS_Lister
                     ' Same colour test as for one follow-up, now also covering column 11. It must
                     ' stay before the refusal below, for the same reason.
                     If mycolorHTML = "FFD3D3D3" Or mycolorHTML = "FFFF7F50" Then
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         MsgBox("AErreur:" & vbLf & "- Vous ne pouvez pas Modifier cette Cellule:" & vbLf & "  * Vous devez allez dans [Offres] puis [Modifier Offres].." & vbLf & vbLf & "- Veuillez Recommencer...")
                         Exit Sub
                     End If
@@ -229,21 +229,21 @@ Partial Public Class SUIVIS_Lister
 
                     ' With two follow-ups, column 11 joins 7 and 9 as a reply column that cannot
                     ' be edited here.
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     MsgBox("Erreur:" & vbLf & "- Vous ne pouvez pas Modifier cette Cellule ici:" & vbLf & "  * Vous devez passer par le Menu Général et cliquer" & vbLf & "    sur [Suivis]." & vbLf & vbLf & "- Veuillez Recommencer...")
                     Exit Sub
 
                 ElseIf e.ColumnIndex = 0 Then
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     MsgBox("Erreur:" & vbLf & "- Vous ne pouvez pas Modifier cette Cellule:" & vbLf & "   * Le NUMÉRO d'offre n'est pas Modifiable." & vbLf & vbLf & "- Veuillez Recommencer...")
                     Exit Sub
                 ElseIf e.ColumnIndex = 1 Or e.ColumnIndex = 2 Or e.ColumnIndex = 3 Or e.ColumnIndex = 4 Or e.ColumnIndex = 5 Then
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     MsgBox("Erreur:" & vbLf & "- Vous ne pouvez pas Modifier cette Cellule:" & vbLf & "   * Vous devez utiliser le Menu [Offres] puis [Modifier Offres]." & vbLf & vbLf & "- Veuillez Recommencer...")
                     Exit Sub
 
                 ElseIf e.ColumnIndex = 6 Or e.ColumnIndex = 8 Or e.ColumnIndex = 10 Or e.ColumnIndex = 12 Then
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     MsgBox("Erreur:" & vbLf & "- Vous ne pouvez pas Modifier cette Cellule:" & vbLf & "  * Les DATES ne sont pas Modifiables." & vbLf & vbLf & "- Veuillez Recommencer...")
                     Exit Sub
 
@@ -258,7 +258,7 @@ Partial Public Class SUIVIS_Lister
                     j = 0
                     Do While j <= maxi
                         If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                            My.Computer.Audio.Play("sons\679.wav")
+                            My.Computer.Audio.Play("sons/679.wav")
                             Dim rep_doc2 As MsgBoxResult = MsgBox("Information:" & vbLf & vbLf & "- Il y a déjà un Texte Original pour cette Offre." & vbLf & "  Le Point est Vert..." & vbLf & vbLf & "  * Vous ne pouvez plus le Modifier, mais vous pouvez l'Afficher." & vbLf & vbLf & "- Voulez-vous Afficher le Texte Original de cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
                             If rep_doc2 = vbNo Then Exit Sub
                             numero_doc_offre = DataGridView1.Rows(e.RowIndex).Cells(0).Value
@@ -267,7 +267,7 @@ Partial Public Class SUIVIS_Lister
                         End If
                         j = j + 1
                     Loop
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     Dim rep_doc As MsgBoxResult = MsgBox("Information:" & vbLf & vbLf & "- Il n'y a pas encore de Texte d'Origine pour cette Offre." & vbLf & "  Le Point est rouge..." & vbLf & vbLf & "- Voulez-vous Ajouter un Texte Original pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
                     If rep_doc = vbNo Then Exit Sub
                     numero_doc_offre = (DataGridView1.Rows(e.RowIndex).Cells(0).Value)
@@ -292,7 +292,7 @@ Partial Public Class SUIVIS_Lister
                         j = 0
                         Do While j <= maxi
                             If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                                My.Computer.Audio.Play("sons\679.wav")
+                                My.Computer.Audio.Play("sons/679.wav")
                                 Dim rep_doc_OUI2 As MsgBoxResult = MsgBox("Information:" & vbLf & vbLf & "- Il y a déjà une RÉPONSE [OUI] pour cette Offre." & vbLf & "  Le Point est Vert..." & vbLf & vbLf & "  * Vous ne pouvez plus le Modifier, mais vous pouvez l'Afficher." & vbLf & vbLf & "- Voulez-vous Afficher cette RÉPONSE [OUI] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
                                 If rep_doc_OUI2 = vbNo Then Exit Sub
                                 numero_doc_offre = DataGridView1.Rows(e.RowIndex).Cells(0).Value
@@ -301,7 +301,7 @@ Partial Public Class SUIVIS_Lister
                             End If
                             j = j + 1
                         Loop
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         Dim rep_doc_OUI As MsgBoxResult = MsgBox("Information:" & vbLf & vbLf & "- Il n'y a pas encore de RÉPONSE [OUI] pour cette Offre." & vbLf & "  Le Point est rouge..." & vbLf & vbLf & "- Voulez-vous Ajouter une RÉPONSE [OUI] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
                         If rep_doc_OUI = vbNo Then Exit Sub
                         numero_doc_offre = (DataGridView1.Rows(e.RowIndex).Cells(0).Value)
@@ -319,7 +319,7 @@ Partial Public Class SUIVIS_Lister
                         j = 0
                         Do While j <= maxi
                             If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                                My.Computer.Audio.Play("sons\679.wav")
+                                My.Computer.Audio.Play("sons/679.wav")
                                 Dim rep_doc_refus2 As MsgBoxResult = MsgBox("Information:" & vbLf & vbLf & "- Il y a déjà une RÉPONSE [REFUS] pour cette Offre." & vbLf & "  Le Point est Vert..." & vbLf & vbLf & "  * Vous ne pouvez plus le Modifier, mais vous pouvez l'Afficher." & vbLf & vbLf & "- Voulez-vous Afficher cette RÉPONSE [REFUS] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
                                 If rep_doc_refus2 = vbNo Then Exit Sub
                                 numero_doc_offre = DataGridView1.Rows(e.RowIndex).Cells(0).Value
@@ -328,7 +328,7 @@ Partial Public Class SUIVIS_Lister
                             End If
                             j = j + 1
                         Loop
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         Dim rep_doc_refus As MsgBoxResult = MsgBox("Information:" & vbLf & vbLf & "- Il n'y a pas encore de RÉPONSE [REFUS] pour cette Offre." & vbLf & "  Le Point est rouge..." & vbLf & vbLf & "- Voulez-vous Ajouter une RÉPONSE [REFUS] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION")
                         If rep_doc_refus = vbNo Then Exit Sub
                         numero_doc_offre = (DataGridView1.Rows(e.RowIndex).Cells(0).Value)
@@ -352,7 +352,7 @@ Partial Public Class SUIVIS_Lister
             FileOpen(1, "erreurs/log_Lister_Suivis_08.txt", OpenMode.Output)
             Print(1, result)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur() : Exit Sub
         End Try
 

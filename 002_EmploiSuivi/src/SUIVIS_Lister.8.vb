@@ -216,7 +216,7 @@ Partial Public Class SUIVIS_Lister
             FileOpen(1, "erreurs/log_Lister_Suivis_09.txt", OpenMode.Output)
             Print(1, variable_erreur)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
 
         End Try
@@ -252,7 +252,7 @@ Partial Public Class SUIVIS_Lister
         ' MouseMove fires again and again while the pointer is over the label. The flag plays the
         ' help sound once per visit, and MouseLeave resets it.
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -272,7 +272,7 @@ Partial Public Class SUIVIS_Lister
 
         AIDE.RichTextBox1.Text = "- Date Dépassée:" & vbLf & "  * Vous devez Saisir (RELANCE FAITE)" & vbLf & "    dans le Menu Principal puis [Suivis]."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -291,7 +291,7 @@ Partial Public Class SUIVIS_Lister
 
         AIDE.RichTextBox1.Text = "- La Durée entre la Date Butoir et votre choix de Durée entre Relances est atteinte:" & vbLf & "  Donc vous devez Saisir (OUI, NON ou REFUS)" & vbLf & "  dans le Menu Principal puis [Suivis]." & vbLf & "  Regardez, L'indicateur de Suivis doit clignoter."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -310,7 +310,7 @@ Partial Public Class SUIVIS_Lister
 
         AIDE.RichTextBox1.Text = "Colonne O.Doc:" & vbLf & " * Cette colonne contient le Texte Original de l'Offre." & vbLf & "   - Si icone Vert = Document Consultable." & vbLf & "   - Si icone Rouge = Document Non Consultable." & vbLf & vbLf & " * Cliquez sur les Icones Verts ou Rouges pour Afficher ou Ajouter des Documents."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -329,7 +329,7 @@ Partial Public Class SUIVIS_Lister
 
         AIDE.RichTextBox1.Text = "Colonne R.Doc:" & vbLf & " * Cette colonne contient laRÉPONSE [OUI] ou [REFUS] obtenue pour cette Offre." & vbLf & "   - Si icone vert = Document Consultable." & vbLf & "   - Si icone Rouge = Document Non Consultable." & vbLf & vbLf & " * Cliquez sur les Icones Verts ou Rouges pour Afficher ou Ajouter des Documents."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -348,7 +348,7 @@ Partial Public Class SUIVIS_Lister
 
         AIDE.RichTextBox1.Text = "- CLIC DROIT:" & vbLf & vbLf & "    a) Sur le Numéro de l'OFFRE:" & vbLf & "       * Permet de Copier les Données de l'OFFRE." & vbLf & "    b) Sur une Colonne Rouge [REFUS]:" & vbLf & "       * Afficher / Ajouter Un Texte RÉPONSE [REFUS] à l'OFFRE." & vbLf & "    c) Sur une Colonne Verte [OUI]:" & vbLf & "       * Afficher / Ajouter Un Texte RÉPONSE [OUI] à l'OFFRE."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -367,7 +367,7 @@ Partial Public Class SUIVIS_Lister
 
         AIDE.RichTextBox1.Text = "- Icône Rouge: Il n'y a pas de Document(s) Consultable(s)." & vbLf & "  * Vous n'avez pas encore Ajouter de Document(s) pour cette offre." & vbLf & "    - Vous Pouvez Modifier en cliquant sur l'icône Rouge de l'offre." & vbLf & vbLf & "NOTA: Vous pouvez aussi Modifier en faisant Clic droit sur la ligne Concernée."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -386,7 +386,7 @@ Partial Public Class SUIVIS_Lister
 
         AIDE.RichTextBox1.Text = "- Icône Vert: Document(s) Consultable(s) ici:" & vbLf & "- Cliquez sur l'icône Vert de l'Offre pour afficher le ou les Documents." & vbLf & vbLf & "NOTA: Vous pouvez aussi Afficher en faisant Clic droit sur la ligne Concernée."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()

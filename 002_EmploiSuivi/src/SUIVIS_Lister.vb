@@ -395,7 +395,7 @@ Partial Public Class SUIVIS_Lister
             FileClose(1)
             ' Audio.Play returns while the sound is still playing, so erreur() runs without
             ' waiting for it.
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             erreur()
         End Try
 

@@ -473,7 +473,7 @@ Public Class SUIVIS_Modifier
             FileOpen(1, "erreurs/log_Modifier_Suivis_01.txt", OpenMode.Output)
             Print(1, description)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
 
 
@@ -492,7 +492,7 @@ Public Class SUIVIS_Modifier
                 DataGridView1.CurrentCell = DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex)
                 DataGridView1.CurrentRow.Selected = True
 
-                My.Computer.Audio.Play("sons\button-31.wav")
+                My.Computer.Audio.Play("sons/button-31.wav")
                 If MsgBox("INFORMATION:" & vbLf & "- Voulez-vous COPIER Cette Offre Pour utiliser les Données ?:" & vbLf & "  Cliquez sur [OUI] pour Copier dans le presse papier l'offre." & vbLf & "- Cliquez sur [NON] pour Quitter cette option.", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.Yes Then
                     '== Sauvegarde du Texte Sélectionné Dans Une Variable ==
 
@@ -514,7 +514,7 @@ Public Class SUIVIS_Modifier
                     Clipboard.SetText(tout)
                     DataGridView1.CurrentRow.Selected = False
                     tout = ""
-                    My.Computer.Audio.Play("sons\button-31.wav")
+                    My.Computer.Audio.Play("sons/button-31.wav")
                     MessageBox.Show("COPIE:" & vbLf & "- La Copie a bien été effectuée:" & vbLf & "  * Vous pouvez l'utiliser en la Collant" & vbLf & "    dans votre Traitement de Texte Habituel" & vbLf & "    ou le NotePad de Windows." & vbLf & vbLf & "- Cliquez pour Fermer")
                 Else
                     DataGridView1.CurrentRow.Selected = False
@@ -532,7 +532,7 @@ Public Class SUIVIS_Modifier
                 Fonction_DOC_OUI_Lire.Lire_DOC_OUI()
                 For j = 0 To cpt_doc_oui
                     If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         If MsgBox("INFORMATION:" & vbLf & "- Voulez-vous AFFICHER le Texte de cette RÉPONSE [OUI] ?:" & vbLf & vbLf & "     * Cliquez sur [OUI] pour Afficher." & vbLf & "     * Cliquez sur [NON] pour Quitter cette option.", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.Yes Then
                             numero_doc_offre = DataGridView1.Rows(e.RowIndex).Cells(0).Value
                             Call DOC_OUI_Affichage.Show()
@@ -541,7 +541,7 @@ Public Class SUIVIS_Modifier
                         End If
                     End If
                 Next
-                My.Computer.Audio.Play("sons\679.wav")
+                My.Computer.Audio.Play("sons/679.wav")
                 If MsgBox("INFORMATION:" & vbLf & vbLf & "- Il n'y a pas encore de TEXTE de RÉPONSE [OUI] pour cette Offre." & vbLf & vbLf & "- Voulez-vous Ajouter un TEXTE de RÉPONSE [OUI] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.No Then
                     Exit Sub
                 End If
@@ -558,7 +558,7 @@ Public Class SUIVIS_Modifier
                 Fonction_DOC_REFUS_Lire.Lire_DOC_REFUS()
                 For j = 0 To cpt_doc_refus
                     If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         If MsgBox("INFORMATION:" & vbLf & "- Voulez-vous AFFICHER le Texte de cette RÉPONSE [REFUS] ?:" & vbLf & vbLf & "     * Cliquez sur [OUI] pour Afficher." & vbLf & "     * Cliquez sur [NON] pour Quitter cette option.", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.Yes Then
                             numero_doc_offre = DataGridView1.Rows(e.RowIndex).Cells(0).Value
                             Call DOC_REFUS_Affichage.Show()
@@ -567,7 +567,7 @@ Public Class SUIVIS_Modifier
                         End If
                     End If
                 Next
-                My.Computer.Audio.Play("sons\679.wav")
+                My.Computer.Audio.Play("sons/679.wav")
                 If MsgBox("INFORMATION:" & vbLf & vbLf & "- Il n'y a pas encore de TEXTE de RÉPONSE [REFUS] pour cette Offre." & vbLf & vbLf & "- Voulez-vous Ajouter un TEXTE de RÉPONSE [REFUS] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.No Then
                     Exit Sub
                 End If
@@ -598,7 +598,7 @@ Public Class SUIVIS_Modifier
         ' modif_ok is 1 after any answer change. Closing then needs a Yes, where 6 is
         ' MsgBoxResult.Yes. A No keeps the form open with the changes.
         If modif_ok = 1 Then
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             If MsgBox("ATTENTION:" & vbLf & vbLf & "- VOUS AVEZ FAIT DES MODIFICATIONS:" & vbLf & "  * Si vous répondez OUI maintenant , vos MODIFICATIONS" & vbLf & "    ne seront pas SAUVEGARDÉES..." & vbLf & vbLf & "- Voulez-vous vraiment Quitter sans SAUVEGARDER ?", MsgBoxStyle.YesNo, "ATTENTION") = 6 Then
                 modif_ok = 0
 
@@ -617,7 +617,7 @@ Public Class SUIVIS_Modifier
 
     Private Sub bt_modif_suivis_fermer_Click(sender As Object, e As EventArgs) Handles bt_modif_suivis_fermer.Click
         If modif_ok = 1 Then
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             If MsgBox("ATTENTION:" & vbLf & vbLf & "- VOUS AVEZ FAIT DES MODIFICATIONS:" & vbLf & "  * Si vous répondez OUI maintenant , vos MODIFICATIONS" & vbLf & "    ne seront pas SAUVEGARDÉES..." & vbLf & vbLf & "- Voulez-vous vraiment Quitter sans SAUVEGARDER ?", MsgBoxStyle.YesNo, "ATTENTION") = 6 Then
                 modif_ok = 0
 
@@ -689,25 +689,25 @@ Or e.ColumnIndex = 9 Or e.ColumnIndex = 11 Then DataGridView1.Rows(e.RowIndex).C
                     ' the Offres menu. The cell is made read-only before the message.
                     If HexValue = "FFFF7F50" Or HexValue = "FFD3D3D3" Or HexValue = "FFDDA0DD" Then
                         DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).ReadOnly = True
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         MsgBox("Erreur:" & vbLf & "- Vous ne pouvez pas Modifier cette Cellule:" & vbLf & "  * Vous devez utiliser le Menu [Offres] puis [Modifier Offres]." & vbLf & vbLf & "- Veuillez Recommencer...")
 
                         Exit Sub
                     End If
                 End If
                 If e.ColumnIndex = 6 Or e.ColumnIndex = 8 Or e.ColumnIndex = 10 Then
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     MsgBox("Erreur:" & vbLf & "- Vous ne pouvez pas Modifier cette Cellule:" & vbLf & "  * Cette Case contient une DATE et n'est pas Modifiable." & vbLf & vbLf & "- Veuillez Recommencer...")
                     Exit Sub
                 End If
                 If e.ColumnIndex = 0 Then
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     MsgBox("Erreur:" & vbLf & "- Vous ne pouvez pas Modifier cette Cellule:" & vbLf & "   * Le NUMÉRO d'offre n'est pas Modifiable." & vbLf & vbLf & "- Veuillez Recommencer...")
                     Exit Sub
                 End If
                 If e.ColumnIndex = 1 Or e.ColumnIndex = 2 Or _
 e.ColumnIndex = 3 Or e.ColumnIndex = 4 Or e.ColumnIndex = 5 Or e.ColumnIndex = 12 Then
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     MsgBox("Erreur:" & vbLf & "- Vous ne pouvez pas Modifier cette Cellule" & vbLf & "  * Vous devez utiliser le Menu [Offres] puis [Modifier Offres]." & vbLf & vbLf & "- Veuillez Recommencer...")
                     Exit Sub
                 End If
@@ -730,7 +730,7 @@ e.ColumnIndex = 3 Or e.ColumnIndex = 4 Or e.ColumnIndex = 5 Or e.ColumnIndex = 1
 
                     For j = 0 To cpt_doc
                         If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                            My.Computer.Audio.Play("sons\679.wav")
+                            My.Computer.Audio.Play("sons/679.wav")
                             If MsgBox("Information:" & vbLf & vbLf & "- Il y a déjà un Texte Original pour cette Offre." & vbLf & "  Le Point est Vert..." & vbLf & vbLf & "  * Vous ne pouvez plus le Modifier, mais vous pouvez l'Afficher." & vbLf & vbLf & "- Voulez-vous Afficher le Texte Original de cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.No Then
                                 Exit Sub
                             End If
@@ -740,7 +740,7 @@ e.ColumnIndex = 3 Or e.ColumnIndex = 4 Or e.ColumnIndex = 5 Or e.ColumnIndex = 1
                         End If
                     Next
 
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     If MsgBox("Information:" & vbLf & vbLf & "- Il n'y a pas encore de Texte d'Origine pour cette Offre." & vbLf & "  Le Point est rouge..." & vbLf & vbLf & "- Voulez-vous Ajouter un Texte Original pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.No Then
                         Exit Sub
                     End If
@@ -762,7 +762,7 @@ e.ColumnIndex = 3 Or e.ColumnIndex = 4 Or e.ColumnIndex = 5 Or e.ColumnIndex = 1
                         Fonction_DOC_OUI_Lire.Lire_DOC_OUI()
                         For j = 0 To cpt_doc_oui
                             If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                                My.Computer.Audio.Play("sons\679.wav")
+                                My.Computer.Audio.Play("sons/679.wav")
                                 If MsgBox("Information:" & vbLf & vbLf & "- Il y a déjà une RÉPONSE [OUI] pour cette Offre." & vbLf & "  Le Point est Vert..." & vbLf & vbLf & "  * Vous ne pouvez plus le Modifier, mais vous pouvez l'Afficher." & vbLf & vbLf & "- Voulez-vous Afficher cette RÉPONSE [OUI] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.No Then
                                     Exit Sub
                                 End If
@@ -772,7 +772,7 @@ e.ColumnIndex = 3 Or e.ColumnIndex = 4 Or e.ColumnIndex = 5 Or e.ColumnIndex = 1
                             End If
                         Next
 
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         If MsgBox("Information:" & vbLf & vbLf & "- Il n'y a pas encore de RÉPONSE [OUI] pour cette Offre." & vbLf & "  Le Point est rouge..." & vbLf & vbLf & "- Voulez-vous Ajouter une RÉPONSE [OUI] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.No Then
                             Exit Sub
                         End If
@@ -785,7 +785,7 @@ e.ColumnIndex = 3 Or e.ColumnIndex = 4 Or e.ColumnIndex = 5 Or e.ColumnIndex = 1
                         Fonction_DOC_REFUS_Lire.Lire_DOC_REFUS()
                         For j = 0 To cpt_doc_refus
                             If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                                My.Computer.Audio.Play("sons\679.wav")
+                                My.Computer.Audio.Play("sons/679.wav")
                                 If MsgBox("Information:" & vbLf & vbLf & "- Il y a déjà une RÉPONSE [REFUS] pour cette Offre." & vbLf & "  Le Point est Vert..." & vbLf & vbLf & "  * Vous ne pouvez plus le Modifier, mais vous pouvez l'Afficher." & vbLf & vbLf & "- Voulez-vous Afficher cette RÉPONSE [REFUS] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.No Then
                                     Exit Sub
                                 End If
@@ -795,7 +795,7 @@ e.ColumnIndex = 3 Or e.ColumnIndex = 4 Or e.ColumnIndex = 5 Or e.ColumnIndex = 1
                             End If
                         Next
 
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         If MsgBox("Information:" & vbLf & vbLf & "- Il n'y a pas encore de RÉPONSE [REFUS] pour cette Offre." & vbLf & "  Le Point est rouge..." & vbLf & vbLf & "- Voulez-vous Ajouter une RÉPONSE [REFUS] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.No Then
                             Exit Sub
                         End If
@@ -815,23 +815,23 @@ e.ColumnIndex = 3 Or e.ColumnIndex = 4 Or e.ColumnIndex = 5 Or e.ColumnIndex = 1
                     ' Same locked colours as in simple mode, now also for answer 2 in column 11.
                     If HexValue = "FFFF7F50" Or HexValue = "FFD3D3D3" Or HexValue = "FFDDA0DD" Then
                         DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).ReadOnly = True
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         MsgBox("Erreur" & vbLf & "- Vous ne pouvez pas Modifier cette Cellule" & vbLf & "  * Vous devez utiliser le Menu [Offres] puis [Modifier Offres]." & vbLf & vbLf & "- Veuillez Recommencer...")
                         Exit Sub
                     End If
                 End If
                 If e.ColumnIndex = 6 Or e.ColumnIndex = 8 Or e.ColumnIndex = 10 Or e.ColumnIndex = 12 Then
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     MsgBox("Erreur" & vbLf & "- Vous ne pouvez pas Modifier cette Cellule" & vbLf & "  * Cette Case contient une DATE et n'est pas Modifiable." & vbLf & vbLf & "- Veuillez Recommencer...")
                     Exit Sub
                 End If
                 If e.ColumnIndex = 0 Then
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     MsgBox("Erreur:" & vbLf & "- Vous ne pouvez pas Modifier cette Cellule:" & vbLf & "   * Le NUMÉRO d'offre n'est pas Modifiable." & vbLf & vbLf & "- Veuillez Recommencer...")
                     Exit Sub
                 End If
                 If e.ColumnIndex = 1 Or e.ColumnIndex = 2 Or e.ColumnIndex = 3 Or e.ColumnIndex = 4 Or e.ColumnIndex = 5 Or e.ColumnIndex = 12 Then
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     MsgBox("Erreur:" & vbLf & "- Vous ne pouvez pas Modifier cette Cellule" & vbLf & "  * Vous devez utiliser le Menu [Offres] puis [Modifier Offres]." & vbLf & vbLf & "- Veuillez Recommencer...")
                     Exit Sub
                 End If
@@ -849,7 +849,7 @@ e.ColumnIndex = 3 Or e.ColumnIndex = 4 Or e.ColumnIndex = 5 Or e.ColumnIndex = 1
 
                     For j = 0 To cpt_doc
                         If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                            My.Computer.Audio.Play("sons\679.wav")
+                            My.Computer.Audio.Play("sons/679.wav")
                             If MsgBox("Information:" & vbLf & vbLf & "- Il y a déjà un Texte Original pour cette Offre." & vbLf & "  Le Point est Vert..." & vbLf & vbLf & "  * Vous ne pouvez plus le Modifier, mais vous pouvez l'Afficher." & vbLf & vbLf & "- Voulez-vous Afficher le Texte Original de cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.No Then
                                 Exit Sub
                             End If
@@ -860,7 +860,7 @@ e.ColumnIndex = 3 Or e.ColumnIndex = 4 Or e.ColumnIndex = 5 Or e.ColumnIndex = 1
                     Next
 
 
-                    My.Computer.Audio.Play("sons\679.wav")
+                    My.Computer.Audio.Play("sons/679.wav")
                     If MsgBox("Information:" & vbLf & vbLf & "- Il n'y a pas encore de Texte d'Origine pour cette Offre." & vbLf & "  Le Point est rouge..." & vbLf & vbLf & "- Voulez-vous Ajouter un Texte Original pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.No Then
                         Exit Sub
                     End If
@@ -879,7 +879,7 @@ DataGridView1.Rows(e.RowIndex).Cells(11).Value = "OUI" Then
                         Fonction_DOC_OUI_Lire.Lire_DOC_OUI()
                         For j = 0 To cpt_doc_oui
                             If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                                My.Computer.Audio.Play("sons\679.wav")
+                                My.Computer.Audio.Play("sons/679.wav")
                                 If MsgBox("Information:" & vbLf & vbLf & "- Il y a déjà une RÉPONSE [OUI] pour cette Offre." & vbLf & "  Le Point est Vert..." & vbLf & vbLf & "  * Vous ne pouvez plus le Modifier, mais vous pouvez l'Afficher." & vbLf & vbLf & "- Voulez-vous Afficher cette RÉPONSE [OUI] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.No Then
                                     Exit Sub
                                 End If
@@ -889,7 +889,7 @@ DataGridView1.Rows(e.RowIndex).Cells(11).Value = "OUI" Then
                             End If
                         Next
 
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         If MsgBox("Information:" & vbLf & vbLf & "- Il n'y a pas encore de RÉPONSE [OUI] pour cette Offre." & vbLf & "  Le Point est rouge..." & vbLf & vbLf & "- Voulez-vous Ajouter une RÉPONSE [OUI] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.No Then
                             Exit Sub
                         End If
@@ -903,7 +903,7 @@ DataGridView1.Rows(e.RowIndex).Cells(11).Value = "REFUS" Then
                         Fonction_DOC_REFUS_Lire.Lire_DOC_REFUS()
                         For j = 0 To cpt_doc_refus
                             If data_doc(j) = DataGridView1.Rows(e.RowIndex).Cells(0).Value Then
-                                My.Computer.Audio.Play("sons\679.wav")
+                                My.Computer.Audio.Play("sons/679.wav")
                                 If MsgBox("Information:" & vbLf & vbLf & "- Il y a déjà une RÉPONSE [REFUS] pour cette Offre." & vbLf & "  Le Point est Vert..." & vbLf & vbLf & "  * Vous ne pouvez plus le Modifier, mais vous pouvez l'Afficher." & vbLf & vbLf & "- Voulez-vous Afficher cette RÉPONSE [REFUS] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.No Then
                                     Exit Sub
                                 End If
@@ -913,7 +913,7 @@ DataGridView1.Rows(e.RowIndex).Cells(11).Value = "REFUS" Then
                             End If
                         Next
 
-                        My.Computer.Audio.Play("sons\679.wav")
+                        My.Computer.Audio.Play("sons/679.wav")
                         If MsgBox("Information:" & vbLf & vbLf & "- Il n'y a pas encore de RÉPONSE [REFUS] pour cette Offre." & vbLf & "  Le Point est rouge..." & vbLf & vbLf & "- Voulez-vous Ajouter une RÉPONSE [REFUS] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.No Then
                             Exit Sub
                         End If
@@ -930,7 +930,7 @@ DataGridView1.Rows(e.RowIndex).Cells(11).Value = "REFUS" Then
             FileOpen(1, "erreurs/log_RModifier_Suivis_02.txt", OpenMode.Output)
             Print(1, description)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try
     End Sub
@@ -1064,7 +1064,7 @@ DataGridView1.Rows(e.RowIndex).Cells(11).Value = "REFUS" Then
             FileClose(1)
 
             If son = 1 Then
-                My.Computer.Audio.Play("sons\Sauvegarde_Effectuee.wav")
+                My.Computer.Audio.Play("sons/Sauvegarde_Effectuee.wav")
                 ' Play returns at once. The sleep then blocks the UI thread for 4 seconds while
                 ' the sound plays.
                 Threading.Thread.Sleep(4000)
@@ -1079,7 +1079,7 @@ DataGridView1.Rows(e.RowIndex).Cells(11).Value = "REFUS" Then
             ' The reminder shows only when the counter equals exactly 5.
             If flag_sauve = 5 Then
                 If son = 1 Then
-                    My.Computer.Audio.Play("sons\Sauvegarde_Generale.wav")
+                    My.Computer.Audio.Play("sons/Sauvegarde_Generale.wav")
                 End If
                 Menu_Base.Label88.Text = "Pensez à effectuer une Sauvegarde"
                 '== Appel Procédure : Clignotement Fond Label Lancé ==
@@ -1131,7 +1131,7 @@ DataGridView1.Rows(e.RowIndex).Cells(11).Value = "REFUS" Then
             FileOpen(1, "erreurs/log_Modifier_Suivis_03.txt", OpenMode.Output)
             Print(1, description)
             FileClose(1)
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
 
         End Try
@@ -1152,7 +1152,7 @@ DataGridView1.Rows(e.RowIndex).Cells(11).Value = "REFUS" Then
             ' Only the clicked answer cell is set. Unlike REFUS, the other answer cells are left
             ' as they are.
             DataGridView1.Item(ppcol, pplig).Value = "OUI"
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
 
             If MsgBox("Information:" & vbLf & vbLf & "- SAISIR un DOCUMENT de RÉPONSE [OUI]:" & vbLf & "  * Voulez-vous saisir un Texte de Réponse ?." & vbLf & "      - Reçu par Courrier,Mail ou autres..." & vbLf & vbLf & "- Voulez-vous SAISIR le Texte de RÉPONSE [OUI] ?", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.No Then
                 RadioButton_oui.Checked = False
@@ -1211,7 +1211,7 @@ DataGridView1.Rows(e.RowIndex).Cells(11).Value = "REFUS" Then
                 If DataGridView1.Item(ppcol - 2, pplig).Value <> "NON" Then DataGridView1.Item(ppcol - 2, pplig).Value = "/"
             End If
 
-            My.Computer.Audio.Play("sons\679.wav")
+            My.Computer.Audio.Play("sons/679.wav")
 
             If MsgBox("Information:" & vbLf & vbLf & "- SAISIR un DOCUMENT de RÉPONSE [REFUS]:" & vbLf & "  * Voulez-vous saisir un Texte de Réponse ?." & vbLf & "       - Reçu par Courrier, Mail ou autres..." & vbLf & vbLf & "- Voulez-vous SAISIR le Texte de RÉPONSE [REFUS] ?", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.No Then
                 RadioButton_refus.Checked = False
@@ -1355,7 +1355,7 @@ DataGridView1.Rows(e.RowIndex).Cells(11).Value = "REFUS" Then
         ' flagson lets the help sound play once per hover. MouseLeave resets it and hides the
         ' shared AIDE window.
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -1370,7 +1370,7 @@ DataGridView1.Rows(e.RowIndex).Cells(11).Value = "REFUS" Then
     Private Sub label13MouseMove(sender As Object, e As MouseEventArgs) Handles Label13.MouseMove
         AIDE.RichTextBox1.Text = "- Date Dépassée. Vous devez Saisir (OUI, NON ou REFUS) ici."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -1385,7 +1385,7 @@ DataGridView1.Rows(e.RowIndex).Cells(11).Value = "REFUS" Then
     Private Sub label14MouseMove(sender As Object, e As MouseEventArgs) Handles Label14.MouseMove
         AIDE.RichTextBox1.Text = "- La Durée entre la Date Butoir et votre choix de Durée entre Relances est atteinte:" & vbLf & "  Donc vous devez Saisir (OUI, NON ou REFUS)." & vbLf & "  Regardez, L'indicateur de Suivis doit clignoter."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -1400,7 +1400,7 @@ DataGridView1.Rows(e.RowIndex).Cells(11).Value = "REFUS" Then
     Private Sub label18MouseMove(sender As Object, e As MouseEventArgs) Handles Label18.MouseMove
         AIDE.RichTextBox1.Text = "Colonne O.Doc:" & vbLf & " * Cette colonne contient le Texte Original de l'Offre." & vbLf & "   - Si icone Vert = Document Consultable." & vbLf & "   - Si icone Rouge = Document Non Consultable." & vbLf & vbLf & " * Cliquez sur les Icones Verts ou Rouges pour Afficher ou Ajouter des Documents."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -1414,7 +1414,7 @@ DataGridView1.Rows(e.RowIndex).Cells(11).Value = "REFUS" Then
     Private Sub label19MouseMove(sender As Object, e As MouseEventArgs) Handles Label19.MouseMove
         AIDE.RichTextBox1.Text = "Colonne R.Doc:" & vbLf & " * Cette colonne contient laRÉPONSE [OUI] ou [REFUS] obtenue pour cette Offre." & vbLf & "   - Si icone vert = Document Consultable." & vbLf & "   - Si icone Rouge = Document Non Consultable." & vbLf & vbLf & " * Cliquez sur les Icones Verts ou Rouges pour Afficher ou Ajouter des Documents."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -1428,7 +1428,7 @@ DataGridView1.Rows(e.RowIndex).Cells(11).Value = "REFUS" Then
     Private Sub label25MouseMove(sender As Object, e As MouseEventArgs) Handles Label25.MouseMove
         AIDE.RichTextBox1.Text = "- CLIC DROIT:" & vbLf & vbLf & "    a) Sur le Numéro de l'OFFRE:" & vbLf & "       * Permet de Copier les Données de l'OFFRE." & vbLf & "    b) Sur une Colonne Rouge [REFUS]:" & vbLf & "       * Afficher / Ajouter Un Texte RÉPONSE [REFUS] à l'OFFRE." & vbLf & "    c) Sur une Colonne Verte [OUI]:" & vbLf & "       * Afficher / Ajouter Un Texte RÉPONSE [OUI] à l'OFFRE."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -1442,7 +1442,7 @@ DataGridView1.Rows(e.RowIndex).Cells(11).Value = "REFUS" Then
     Private Sub PictureBox1MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox1.MouseMove
         AIDE.RichTextBox1.Text = "- Icône Rouge: Il n'y a pas de Document(s) Consultable(s)." & vbLf & "  * Vous n'avez pas encore Ajouter de Document(s) pour cette offre." & vbLf & "    - Vous Pouvez Modifier en cliquant sur l'icône Rouge de l'offre." & vbLf & vbLf & "NOTA: Vous pouvez aussi Modifier en faisant Clic droit sur la ligne Concernée."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()
@@ -1457,7 +1457,7 @@ DataGridView1.Rows(e.RowIndex).Cells(11).Value = "REFUS" Then
     Private Sub PictureBox2MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox2.MouseMove
         AIDE.RichTextBox1.Text = "- Icône Vert: Document(s) Consultable(s) ici:" & vbLf & "- Cliquez sur l'icône Vert de l'Offre pour afficher le ou les Documents." & vbLf & vbLf & "NOTA: Vous pouvez aussi Afficher en faisant Clic droit sur la ligne Concernée."
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.Show()

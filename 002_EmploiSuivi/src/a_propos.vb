@@ -90,7 +90,7 @@ Public Class a_propos
         ' MouseMove fires again and again while hovering, so flagson lets the sound play once per
         ' hover. It is reset on MouseLeave.
         If flagson = 0 Then
-            My.Computer.Audio.Play("sons\aide.wav")
+            My.Computer.Audio.Play("sons/aide.wav")
             flagson = 1
         End If
         AIDE.BackColor = Color.Green
