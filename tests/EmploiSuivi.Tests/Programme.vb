@@ -1,0 +1,77 @@
+Imports System.Reflection
+
+''' <summary>
+''' Le programme tel qu'il est installé dans le dossier des tests (tests/run.sh en fait une copie
+''' dans un dossier temporaire) : il lit et écrit files, erreurs, export, Backup à côté de son exe.
+''' </summary>
+Public Module Programme
+
+    Public ReadOnly Dossier As String = Path.GetDirectoryName(GetType(CODE_Acceuil).Assembly.Location)
+
+    ''' <summary>Une installation neuve : dossiers de données vides, fenêtres neuves.</summary>
+    Public Sub Installer()
+        Directory.SetCurrentDirectory(Dossier)
+        NouvellesFenetres()
+        For Each d In {"files", "erreurs", "export", "Backup"}
+            If Directory.Exists(d) Then Directory.Delete(d, True)
+            Directory.CreateDirectory(d)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Cache les fenêtres ouvertes et jette les instances par défaut (My.Forms), sans les fermer :
+    ''' CODE_Acceuil et Menu_Base arrêtent le processus quand on les ferme.
+    ''' </summary>
+    Public Sub NouvellesFenetres()
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Hide()
+        Next
+        Dim formes = Emploi_Suivi.My.MyProject.Forms
+        For Each champ In formes.GetType().GetFields(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
+            If GetType(Form).IsAssignableFrom(champ.FieldType) Then champ.SetValue(formes, Nothing)
+        Next
+    End Sub
+
+    ''' <summary>Crée un compte par le bouton Nouvel Utilisateur de la fenêtre de connexion.</summary>
+    Public Sub CreerCompte(code As String, Optional relance As String = "7", Optional nbr_relances As String = "2")
+        Dim acceuil = Emploi_Suivi.My.MyProject.Forms.CODE_Acceuil
+        acceuil.Show()
+        acceuil.bt_code_nouvel_utilisateur.PerformClick()
+        With Emploi_Suivi.My.MyProject.Forms.Utilisateur_Nouveau
+            .mdp1.Text = code
+            .mdp2.Text = code
+            .nom_utilisateur_saisie.Text = "Durand"
+            .prenom_utilisateur_saisie.Text = "Paul"
+            .adresse_utilisateur_saisie.Text = "1 rue de la Paix"
+            .code_postal_utilisateur_saisie.Text = "75001"
+            .ville_utilisateur_saisie.Text = "Paris"
+            .mail_utilisateur_saisie.Text = "paul.durand@exemple.fr"
+            .telephone_utilisateur_saisie.Text = "0102030405"
+            .relance_utilisateur_saisie.Text = relance
+            .nbr_relances_utilisateur_saisie.Text = nbr_relances
+            .bt_valider.PerformClick()
+        End With
+    End Sub
+
+    ''' <summary>Se connecte avec le code, comme l'utilisateur : la fenêtre principale s'ouvre.</summary>
+    Public Function SeConnecter(code As String) As Menu_Base
+        Dim acceuil = Emploi_Suivi.My.MyProject.Forms.CODE_Acceuil
+        acceuil.Show()
+        acceuil.code_utilisateur.Text = code
+        acceuil.bt_code_ok.PerformClick()
+        Ui.Attendre(100)
+        Return Emploi_Suivi.My.MyProject.Forms.Menu_Base
+    End Function
+
+    ''' <summary>Installation neuve, un compte créé et connecté.</summary>
+    Public Function Connecte(Optional code As String = "ABCD1234") As Menu_Base
+        Installer()
+        CreerCompte(code)
+        Return SeConnecter(code)
+    End Function
+
+    Public Function Fichier(code As String, suffixe As String) As String
+        Return Path.Combine(Dossier, "files", code, code & suffixe)
+    End Function
+
+End Module
