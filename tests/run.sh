@@ -2,6 +2,8 @@
 # Runs every test project's built tests under Mono and Xvfb, each from a copy of its output
 # folder in a new temporary directory (the program reads and writes beside its exe).
 set -u
+# The program is French: its backups name the weekday folders by the culture's day names.
+export LANG=fr_FR.UTF-8
 cd "$(dirname "$0")"
 runner="$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 passed=0; failed=0; status=0

@@ -18,7 +18,9 @@ Public Class CODE_Acceuil
         Label7.Visible = False
         ' The hide and blend flags fade the window out over 1000 ms before the application exits.
         AnimateWindow(Me.Handle.ToInt32, 1000, winHide Or winBlend)
-        Application.Exit()
+        ' Application.Exit would first raise CODE_Acceuil's FormClosing, which calls End: End
+        ' itself, as Mono deadlocks on an End raised inside Application.Exit.
+        End
 
     End Sub
 
@@ -308,7 +310,9 @@ SortirAvecErreur2:
     Private Sub FermerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FermerToolStripMenuItem.Click
 
         AnimateWindow(Me.Handle.ToInt32, 1000, winHide Or winBlend)
-        Application.Exit()
+        ' Application.Exit would first raise CODE_Acceuil's FormClosing, which calls End: End
+        ' itself, as Mono deadlocks on an End raised inside Application.Exit.
+        End
 
     End Sub
 

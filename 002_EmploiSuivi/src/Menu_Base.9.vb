@@ -949,10 +949,12 @@ Partial Public Class Menu_Base
             ' window fades out, and it blocks the UI thread meanwhile.
             System.Threading.Thread.Sleep(2000)
         End If
-        ' The window fades out over 1000 ms before Application.Exit runs.
+        ' The window fades out over 1000 ms before the process ends.
         AnimateWindow(Me.Handle.ToInt32, 1000, winHide Or winBlend)
 
-        Application.Exit()
+        ' Application.Exit would first raise CODE_Acceuil's FormClosing, which calls End: End
+        ' itself, as Mono deadlocks on an End raised inside Application.Exit.
+        End
 
     End Sub
 

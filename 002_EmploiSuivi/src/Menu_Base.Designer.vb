@@ -658,11 +658,10 @@ Partial Class Menu_Base
         '
         'LinkLabel1
         '
-        Me.LinkLabel1.AutoSize = True
         Me.LinkLabel1.LinkColor = System.Drawing.Color.White
-        Me.LinkLabel1.Location = New System.Drawing.Point(1130, 724)
+        Me.LinkLabel1.Location = New System.Drawing.Point(1100, 724)
         Me.LinkLabel1.Name = "LinkLabel1"
-        Me.LinkLabel1.Size = New System.Drawing.Size(120, 14)
+        Me.LinkLabel1.Size = New System.Drawing.Size(160, 14)
         Me.LinkLabel1.TabIndex = 13
         Me.LinkLabel1.Text = "Site EMPLOI Suivi"
         '
