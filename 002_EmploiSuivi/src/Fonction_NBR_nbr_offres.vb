@@ -1,6 +1,6 @@
 Module Fonction_NBR_nbr_offres
     ''' <summary>
-    ''' Reads the user code, loads the parameters, counts offers in blocks of 14 lines, then
+    ''' Reads the user code, loads the parameters, counts offers in blocks of 13 lines, then
     ''' normalises status values in data.
     ''' </summary>
     Public Function nombre_offres_offres()
@@ -32,8 +32,8 @@ Module Fonction_NBR_nbr_offres
             chemin_offres = "files/" & numero_code & "/" & numero_code & "_offres.fic"
             nom_fichier = chemin_offres
             cpt = 0
-            ' This gives 0 lines → 0 (set below), 13 → 1, 14 → 2 and 28 → 3.
-            cpt_offres = 1
+            ' One offer every 13 lines: 0 lines → 0, 13 → 1, 26 → 2.
+            cpt_offres = 0
             XX = 0
             offres = ""
             FileOpen(1, nom_fichier, OpenMode.Input)
@@ -41,7 +41,7 @@ Module Fonction_NBR_nbr_offres
                 cpt = cpt + 1
                 XX = XX + 1
 
-                If cpt = 14 Then
+                If cpt = 13 Then
                     cpt_offres = cpt_offres + 1
                     cpt = 0
                 End If
