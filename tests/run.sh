@@ -2,9 +2,9 @@
 # Runs every test project's built tests under Mono and Xvfb, each from a copy of its output
 # folder in a new temporary directory (the program reads and writes beside its exe).
 set -u
-# The program is French (as on a French Windows: culture fr-FR, files in Windows-1252): its
-# backups name the weekday folders by the day names, its files are read back as iso-8859-1.
-export LANG=fr_FR.ISO-8859-1
+# The program is French (culture fr-FR; its files in the default encoding, UTF-8 here): its
+# backups name the weekday folders by the day names.
+export LANG=fr_FR.UTF-8
 cd "$(dirname "$0")"
 runner="$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 passed=0; failed=0; status=0

@@ -50,7 +50,7 @@ Partial Public Class Menu_Base
         List_Nom_Societes.Items.Clear()
         ' This encoding must match the one Print used to write the file, or accented names will
         ' not read back the same.
-        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export/listbox.fic", System.Text.Encoding.Default))
         File.Delete("export/listbox.fic")
 
         ' trouve is also 0 when the company file is empty (cpt = -1), because then the loop never
@@ -99,7 +99,7 @@ Partial Public Class Menu_Base
         Print(1, tout)
         FileClose(1)
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export/listbox.fic", System.Text.Encoding.Default))
         File.Delete("export/listbox.fic")
 
         If trouve = 0 Then
@@ -203,7 +203,7 @@ Partial Public Class Menu_Base
         Print(1, tout)
         FileClose(1)
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export/listbox.fic", System.Text.Encoding.Default))
         File.Delete("export/listbox.fic")
 
         If trouve = 0 Then
@@ -275,7 +275,7 @@ Partial Public Class Menu_Base
         Print(1, tout)
         FileClose(1)
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export/listbox.fic", System.Text.Encoding.Default))
         File.Delete("export/listbox.fic")
 
         If trouve = 0 Then
@@ -324,7 +324,7 @@ Partial Public Class Menu_Base
         Print(1, tout)
         FileClose(1)
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export/listbox.fic", System.Text.Encoding.Default))
         File.Delete("export/listbox.fic")
 
         If trouve = 0 Then
@@ -372,7 +372,7 @@ Partial Public Class Menu_Base
         Print(1, tout)
         FileClose(1)
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export/listbox.fic", System.Text.Encoding.Default))
         File.Delete("export/listbox.fic")
 
         If trouve = 0 Then
@@ -421,7 +421,7 @@ Partial Public Class Menu_Base
         Print(1, tout)
         FileClose(1)
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        List_Nom_Societes.Items.AddRange(File.ReadAllLines("export/listbox.fic", System.Text.Encoding.Default))
         File.Delete("export/listbox.fic")
 
         If trouve = 0 Then

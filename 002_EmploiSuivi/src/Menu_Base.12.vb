@@ -80,9 +80,9 @@ Partial Public Class Menu_Base
         List_Nom_Societes.Items.Clear()
         ' AddRange appends, which is why the Clear just above is needed. ReadAllLines drops the
         ' terminator after the last name, so no blank entry is added. With no matches the file is
-        ' empty and the list stays empty. The bytes are read as iso-8859-1, one byte per
-        ' character.
-        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        ' empty and the list stays empty. The bytes are read in the default encoding, the one
+        ' Print wrote them in.
+        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export/listbox.fic", System.Text.Encoding.Default))
         '
         '----- suppression du fichier provisoire -----
         '
@@ -163,7 +163,7 @@ Partial Public Class Menu_Base
         '------- copie du fichier provisoire dans la listbox -----
         '
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export/listbox.fic", System.Text.Encoding.Default))
         '
         '----- suppression du fichier provisoire -----
         '
@@ -243,7 +243,7 @@ Partial Public Class Menu_Base
         '------- copie du fichier provisoire dans la listbox -----
         '
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export/listbox.fic", System.Text.Encoding.Default))
         '
         '----- suppression du fichier provisoire -----
         '
@@ -321,7 +321,7 @@ Partial Public Class Menu_Base
         '------- copie du fichier provisoire dans la listbox -----
         '
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export/listbox.fic", System.Text.Encoding.Default))
         '
         '----- suppression du fichier provisoire -----
         '
@@ -399,7 +399,7 @@ Partial Public Class Menu_Base
         '------- copie du fichier provisoire dans la listbox -----
         '
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export/listbox.fic", System.Text.Encoding.Default))
         '
         '----- suppression du fichier provisoire -----
         '
@@ -478,7 +478,7 @@ Partial Public Class Menu_Base
         '------- copie du fichier provisoire dans la listbox -----
         '
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export/listbox.fic", System.Text.Encoding.Default))
         '
         '----- suppression du fichier provisoire -----
         '
@@ -555,7 +555,7 @@ Partial Public Class Menu_Base
         '------- copie du fichier provisoire dans la listbox -----
         '
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export/listbox.fic", System.Text.Encoding.Default))
         '
         '----- suppression du fichier provisoire -----
         '
@@ -633,7 +633,7 @@ Partial Public Class Menu_Base
         '------- copie du fichier provisoire dans la listbox -----
         '
         List_Nom_Societes.Items.Clear()
-        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+        List_Nom_Societes.Items.AddRange(System.IO.File.ReadAllLines("export/listbox.fic", System.Text.Encoding.Default))
         '
         '----- suppression du fichier provisoire -----
         '

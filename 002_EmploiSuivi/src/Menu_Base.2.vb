@@ -66,7 +66,7 @@ Partial Public Class Menu_Base
             Next
 
             ' The names take a round trip through a file, so that AddRange gets one item per line.
-            ' The file is read back as ISO-8859-1 and deleted straight after.
+            ' The file is read back in the default encoding and deleted straight after.
             nom_fichier = "files/listbox.fic"
             FileOpen(1, nom_fichier, OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
             Print(1, texte)                                             '<texte> à imprimer
@@ -74,7 +74,7 @@ Partial Public Class Menu_Base
 
             nom_societe_offre.Items.Clear()                             'purge
 
-            nom_societe_offre.Items.AddRange(IO.File.ReadAllLines("files/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+            nom_societe_offre.Items.AddRange(IO.File.ReadAllLines("files/listbox.fic", System.Text.Encoding.Default))
 
             'Supprimer le fichier temporaire de la listbox
             File.Delete("files/listbox.fic")

@@ -879,7 +879,7 @@ Partial Public Class Menu_Base
 
             nom_societe_offre.Items.Clear()
             ' The list is rebuilt through a temporary file that is deleted right after loading.
-            nom_societe_offre.Items.AddRange(System.IO.File.ReadAllLines("files/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+            nom_societe_offre.Items.AddRange(System.IO.File.ReadAllLines("files/listbox.fic", System.Text.Encoding.Default))
 
             '----on efface le fichier-------
 

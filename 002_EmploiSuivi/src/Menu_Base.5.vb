@@ -561,7 +561,7 @@ suite:
                 tout = tout & ligne & vbNewLine
             Next
 
-            ' The selected lines pass through this temporary file. It is read back as ISO-8859-1
+            ' The selected lines pass through this temporary file. It is read back in the default encoding
             ' and deleted right away.
             nom_fichier = "export/listbox.fic"
 
@@ -570,7 +570,7 @@ suite:
             FileClose(1)
 
             nom_societe_offre.Items.Clear()
-            nom_societe_offre.Items.AddRange(File.ReadAllLines("export/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+            nom_societe_offre.Items.AddRange(File.ReadAllLines("export/listbox.fic", System.Text.Encoding.Default))
             System.IO.File.Delete("export/listbox.fic")
 
             '-----------------------------------------------------------------

@@ -191,9 +191,9 @@ Partial Public Class Menu_Base
 
                 Folder_del = My.Application.Info.DirectoryPath & "/Backup/" & numero_code
                 ' This Delete is not recursive, so any weekday folder still present makes it
-                ' throw. A weekday folder stays when its .fic file was not found above. A missing
-                ' Backup\numero_code folder also makes it throw, and End is then never reached.
-                Directory.Delete(Folder_del)
+                ' throw. A weekday folder stays when its .fic file was not found above. An account
+                ' never saved has no Backup/numero_code folder.
+                If Directory.Exists(Folder_del) Then Directory.Delete(Folder_del)
                 My.Computer.Audio.Play("sons/button-31.wav", AudioPlayMode.Background)
                 ' The message is shown before End, which stops the process at once without raising
                 ' form closing events. The user therefore has to restart and choose another
@@ -488,15 +488,15 @@ Partial Public Class Menu_Base
                 Next
 
                 ' The list is written to a temporary file and read back with ReadAllLines, so each
-                ' CR LF appended above becomes one list entry. The file is read as ISO-8859-1 and
-                ' deleted right after loading.
+                ' CR LF appended above becomes one list entry. The file is read in the default
+                ' encoding, the one Print wrote it in, and deleted right after loading.
                 nom_fichier = "files/listbox.fic"
                 FileOpen(1, nom_fichier, OpenMode.Output)
                 Print(1, tout)
                 FileClose(1)
 
                 ListBox1.Items.Clear()
-                ListBox1.Items.AddRange(IO.File.ReadAllLines("files/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1")))
+                ListBox1.Items.AddRange(IO.File.ReadAllLines("files/listbox.fic", System.Text.Encoding.Default))
                 IO.File.Delete("files/listbox.fic")
 
                 ' The menu and the offers panel are hidden before the animation runs and the

@@ -173,7 +173,7 @@ Partial Public Class Menu_Base
             FileClose(1)
             'Pour Liste Box 2 !!!'
             ListBox2.Items.Clear()
-            ListBox2.Items.AddRange(File.ReadAllLines("files/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1"))) ' Lie la listbox2 au fichier des origines'
+            ListBox2.Items.AddRange(File.ReadAllLines("files/listbox.fic", System.Text.Encoding.Default)) ' Lie la listbox2 au fichier des origines'
             ' If an exception is raised between FileOpen and this line, the file stays on disk.
             ' The next search opens it in Output mode and overwrites it.
             File.Delete("files/listbox.fic")
@@ -335,7 +335,7 @@ Partial Public Class Menu_Base
             FileClose(1)
             'Pour Liste Box 3 !!!'
             ListBox3.Items.Clear()
-            ListBox3.Items.AddRange(File.ReadAllLines("files/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1"))) ' Lie la listbox3 au fichier des sociétés'
+            ListBox3.Items.AddRange(File.ReadAllLines("files/listbox.fic", System.Text.Encoding.Default)) ' Lie la listbox3 au fichier des sociétés'
             File.Delete("files/listbox.fic")
 
             'GOSUB hide_panel
@@ -501,7 +501,7 @@ Partial Public Class Menu_Base
             FileClose(1)
             'Pour Liste Box 5 !!!'
             ListBox5.Items.Clear()
-            ListBox5.Items.AddRange(File.ReadAllLines("files/listbox.fic", System.Text.Encoding.GetEncoding("iso-8859-1"))) ' Lie la listbox5 au fichier des dates'
+            ListBox5.Items.AddRange(File.ReadAllLines("files/listbox.fic", System.Text.Encoding.Default)) ' Lie la listbox5 au fichier des dates'
             File.Delete("files/listbox.fic")
 
             'GOSUB hide_panel

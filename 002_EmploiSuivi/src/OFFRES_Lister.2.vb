@@ -204,7 +204,7 @@ Partial Public Class OFFRES_Lister
                         Me.DataGridView1.Rows(j).Cells(14).Value = w
                     End If
                     For k = 0 To cpt_doc_oui
-                        If hexValue = "FF90EE90" And data(i).ToString = data_doc(k + 1).ToString Then
+                        If hexValue = "FF90EE90" And data(i).ToString = data_doc(k + 1) Then
                             Me.DataGridView1.Rows(j).Cells(14).Value = w_o
                         End If
                     Next
@@ -230,7 +230,7 @@ Partial Public Class OFFRES_Lister
                     End If
 
                     For k = 0 To cpt_doc_refus
-                        If hexValue = "FFFF0000" And data(i).ToString = data_doc(k + 1).ToString Then
+                        If hexValue = "FFFF0000" And data(i).ToString = data_doc(k + 1) Then
                             Me.DataGridView1.Rows(j).Cells(14).Value = w_o
                         End If
                     Next

@@ -12,6 +12,13 @@ Class PrintControl
             Me.ctrl = ctrl
         End Sub
 
+        ' Les formulaires donnent PageSetupDialog1.PageSettings, vide tant qu'aucune mise en page
+        ' n'a été choisie : .NET prend alors la page par défaut de l'imprimante, Mono la laisse vide.
+        Protected Overrides Sub OnBeginPrint(e As System.Drawing.Printing.PrintEventArgs)
+            If DefaultPageSettings Is Nothing Then DefaultPageSettings = New System.Drawing.Printing.PageSettings(PrinterSettings)
+            MyBase.OnBeginPrint(e)
+        End Sub
+
         ' Dessine le contrôle dans une image puis l'image dans les marges de la page.
         Protected Overrides Sub OnPrintPage(e As System.Drawing.Printing.PrintPageEventArgs)
             MyBase.OnPrintPage(e)

@@ -49,7 +49,7 @@ Partial Public Class Relances_Lister
                 .Columns("date3_offre").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
                 .Columns("reponse3_offre").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
                 .Columns("date_buttoir_offre").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
-                .Columns("doc_offre").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
+                .Columns("Doc_offre").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
                 .Columns("Doc_Reponse").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
 
             End With
@@ -740,7 +740,7 @@ Partial Public Class Relances_Lister
 
                 ' recherche de la ligne et de la colonne sur laquelle doit figurer l'image
                 For j = 0 To cpt_doc_oui
-                    If hex_value = "FF90EE90" And DataGridView1.Rows(i).Cells(0).Value.ToString() = data_doc(j).ToString() Then
+                    If hex_value = "FF90EE90" And DataGridView1.Rows(i).Cells(0).Value.ToString() = data_doc(j) Then
                         DataGridView1.Rows(i).Cells(14).Value = img_doc_recup
                     End If
                 Next
@@ -761,7 +761,7 @@ Partial Public Class Relances_Lister
 
                 ' recherche de la ligne et de la colonne sur laquelle doit figurer l'image
                 For j = 0 To cpt_doc_refus
-                    If hex_value = "FFFF0000" And DataGridView1.Rows(i).Cells(0).Value.ToString() = data_doc(j).ToString() Then
+                    If hex_value = "FFFF0000" And DataGridView1.Rows(i).Cells(0).Value.ToString() = data_doc(j) Then
                         DataGridView1.Rows(i).Cells(14).Value = img_doc_recup
                     End If
                 Next

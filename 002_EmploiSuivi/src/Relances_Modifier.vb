@@ -69,7 +69,7 @@ Public Class Relances_Modifier
                 .Columns("date3_offre").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
                 .Columns("reponse3_offre").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
                 .Columns("date_buttoir_offre").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
-                .Columns("doc_offre").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
+                .Columns("Doc_offre").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
                 .Columns("doc_reponse").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             End With
             '-----------------------------------------------------------------------------------------------------------------------------------------------------
@@ -684,7 +684,7 @@ Public Class Relances_Modifier
                 End If
 
                 For C = 0 To cpt_doc_oui
-                    If haxcolor = "FF90EE90" And DataGridView1.Rows(Row).Cells(0).Value.ToString = data_doc(C).ToString Then                                                ' Trouver l'offre dans data_doc().
+                    If haxcolor = "FF90EE90" And DataGridView1.Rows(Row).Cells(0).Value.ToString = data_doc(C) Then                                                ' Trouver l'offre dans data_doc().
                         DataGridView1.Rows(Row).Cells(14).Value = r_icon                                                                                                    ' Le point Vert.
                     End If
                 Next
@@ -701,7 +701,7 @@ Public Class Relances_Modifier
                 End If
 
                 For C = 0 To cpt_doc_refus
-                    If haxcolor = "FFFF0000" And DataGridView1.Rows(Row).Cells(0).Value.ToString = data_doc(C).ToString Then                                                ' Trouver l'offre dans data_doc().
+                    If haxcolor = "FFFF0000" And DataGridView1.Rows(Row).Cells(0).Value.ToString = data_doc(C) Then                                                ' Trouver l'offre dans data_doc().
                         DataGridView1.Rows(Row).Cells(14).Value = r_icon                                                                                                    ' Le point Vert.
                     End If
                 Next

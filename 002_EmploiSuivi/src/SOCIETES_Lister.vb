@@ -81,7 +81,7 @@ Public Class SOCIETES_Lister
             ' rows are added. An empty file leaves cpt at -1 and no row is added.
             For i = 0 To cpt Step 6
                 j = j + 1
-                DataGridView1.Rows.Insert(j, data(i + 0), data(i + 1), data(i + 2), data(i + 3), data(i + 4), data(i + 5), data(i + 6))
+                DataGridView1.Rows.Insert(j, data(i + 0), data(i + 1), data(i + 2), data(i + 3), data(i + 4), data(i + 5))
             Next
             Timer1.Enabled = True
             ' The form starts almost transparent, and Timer1 raises Opacity by 0.1 per tick. The
@@ -267,9 +267,8 @@ Public Class SOCIETES_Lister
                     .Cells(3, col.Index + 1) = col.HeaderText.ToString()
                     ' The row loop sits inside the header loop, so every data cell is written once
                     ' per column, six times in all, and only the last write remains. f runs from 1
-                    ' to RowCount - 1, so grid rows 0 to RowCount - 2 go to sheet rows 4 onward.
-                    ' The last grid row is not exported, as in the PDF export.
-                    For f = 1 To DataGridView1.RowCount - 1
+                    ' to RowCount, so grid rows 0 to RowCount - 1 go to sheet rows 4 onward.
+                    For f = 1 To DataGridView1.RowCount
                         .cells(f + 3, 1) = DataGridView1.Rows(f - 1).Cells("societe_nom").Value
                         For c = 0 To DataGridView1.Columns.Count - 1
                             ' The text format "@" is set before the value so Excel keeps the text
@@ -286,9 +285,8 @@ Public Class SOCIETES_Lister
             End With
             Dim cell1, cell2, Plage As String
             cell1 = "A3"
-            ' The header is row 3 and data ends at row RowCount + 2, while this range reaches row
-            ' 3 + RowCount. With 5 grid rows, data fills rows 4 to 7 and the bordered range is
-            ' A3:F8.
+            ' The header is row 3 and data ends at row 3 + RowCount, where this range ends. With 5
+            ' grid rows, data fills rows 4 to 8 and the bordered range is A3:F8.
             cell2 = ("F" & 3 + (DataGridView1.RowCount)) & ""
             Plage = cell1 & ":" & cell2
             With xlsSheet.Range(Plage)
@@ -414,10 +412,9 @@ Public Class SOCIETES_Lister
                 table.AddCell(cellule)
                 ProgressBar1.PerformStep()
             Next
-            ' nb_col ends at RowCount - 1, and the next loop stops when its index reaches that
-            ' value, so rows 0 to RowCount - 2 go to the PDF. Example: 5 grid rows give nb_col =
-            ' 4, and rows 0 to 3 are exported. An empty grid leaves both loops with nothing to do.
-            nb_col = -1
+            ' nb_col ends at RowCount, an index the next loop never reaches, so every row goes to
+            ' the PDF. An empty grid leaves both loops with nothing to do.
+            nb_col = 0
             For Each row As DataGridViewRow In DataGridView1.Rows
                 nb_col = nb_col + 1
                 ProgressBar1.PerformStep()
@@ -607,7 +604,7 @@ Public Class SOCIETES_Lister
                     .Cells(3, col.Index + 1).Font.Color = ColorTranslator.ToOle(Color.White)
                     .Cells(3, col.Index + 1).Interior.Color = ColorTranslator.ToOle(Color.Black)
                     .Cells(3, col.Index + 1) = col.HeaderText.ToString()
-                    For f = 1 To DataGridView1.RowCount - 1
+                    For f = 1 To DataGridView1.RowCount
                         .cells(f + 3, 1) = DataGridView1.Rows(f - 1).Cells("societe_nom").Value
                         For c = 0 To DataGridView1.Columns.Count - 1
                             .cells(f + 3, c + 1).NumberFormat = "@"
@@ -620,9 +617,9 @@ Public Class SOCIETES_Lister
             End With
             Dim cell1, cell2, Plage As String
             cell1 = "A3"
-            ' With 5 grid rows, data fills rows 4 to 7 and this range is A3:F7, which is the
+            ' With 5 grid rows, data fills rows 4 to 8 and this range is A3:F8, which is the
             ' header row plus the written rows.
-            cell2 = ("F" & 3 + (DataGridView1.RowCount - 1)) & ""
+            cell2 = ("F" & 3 + (DataGridView1.RowCount)) & ""
             Plage = cell1 & ":" & cell2
             With xlsSheet.Range(Plage)
                 With .Borders(Excel.XlBordersIndex.xlEdgeLeft)
@@ -739,7 +736,7 @@ Public Class SOCIETES_Lister
                 table.AddCell(cellule)
                 ProgressBar1.PerformStep()
             Next
-            nb_col = -1
+            nb_col = 0
             For Each row As DataGridViewRow In DataGridView1.Rows
                 nb_col = nb_col + 1
                 ProgressBar1.PerformStep()

@@ -69,9 +69,7 @@ Partial Public Class SUIVIS_Lister
                 DataGridView1.Columns("relance2_offre").Visible = False
                 DataGridView1.Columns("reponse2_offre").Visible = False
 
-                ' Column lookup by name ignores case, so "origine" finds the column named
-                ' "Origine".
-                DataGridView1.Columns("origine").ReadOnly = True
+                DataGridView1.Columns("Origine").ReadOnly = True
                 DataGridView1.Columns("nom_societe_offre").ReadOnly = True
                 DataGridView1.Columns("contact_offre").ReadOnly = True
                 DataGridView1.Columns("type_contact_offre").ReadOnly = True
@@ -97,7 +95,7 @@ Partial Public Class SUIVIS_Lister
                 DataGridView1.Columns("relance2_offre").Visible = True
                 DataGridView1.Columns("reponse2_offre").Visible = True
 
-                DataGridView1.Columns("origine").ReadOnly = True
+                DataGridView1.Columns("Origine").ReadOnly = True
                 DataGridView1.Columns("nom_societe_offre").ReadOnly = True
                 DataGridView1.Columns("contact_offre").ReadOnly = True
                 DataGridView1.Columns("type_contact_offre").ReadOnly = True
@@ -355,7 +353,7 @@ Partial Public Class SUIVIS_Lister
                 End If
 
                 For j = 0 To cpt_doc_oui
-                    If ColorAsHex = "FF90EE90" And DataGridView1.Rows(i).Cells(0).Value.ToString = data_doc(j).ToString Then
+                    If ColorAsHex = "FF90EE90" And DataGridView1.Rows(i).Cells(0).Value.ToString = data_doc(j) Then
                         DataGridView1.Rows(i).Cells(14).Value = Diso2
                     End If
                 Next
@@ -373,7 +371,7 @@ Partial Public Class SUIVIS_Lister
                 End If
 
                 For j = 0 To cpt_doc_refus
-                    If ColorAsHex = "FFFF0000" And DataGridView1.Rows(i).Cells(0).Value.ToString = data_doc(j).ToString Then
+                    If ColorAsHex = "FFFF0000" And DataGridView1.Rows(i).Cells(0).Value.ToString = data_doc(j) Then
                         DataGridView1.Rows(i).Cells(14).Value = Diso2
                     End If
                 Next

@@ -60,7 +60,7 @@ Public Class SUIVIS_Modifier
                 .Columns("relance2_offre").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
                 .Columns("reponse2_offre").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
                 .Columns("date_buttoir_offre").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
-                .Columns("doc_offre").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
+                .Columns("Doc_offre").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
                 .Columns("Doc_Reponse").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             End With
             '==============================================================================================================
@@ -88,7 +88,7 @@ Public Class SUIVIS_Modifier
                 DataGridView1.Columns("reponse1_offre").Visible = True
                 DataGridView1.Columns("relance2_offre").Visible = False
                 DataGridView1.Columns("reponse2_offre").Visible = False
-                DataGridView1.Columns("origine").ReadOnly = True
+                DataGridView1.Columns("Origine").ReadOnly = True
                 DataGridView1.Columns("nom_societe_offre").ReadOnly = True
                 DataGridView1.Columns("contact_offre").ReadOnly = True
                 DataGridView1.Columns("type_contact_offre").ReadOnly = True
@@ -112,7 +112,7 @@ Public Class SUIVIS_Modifier
                 DataGridView1.Columns("reponse1_offre").Visible = True
                 DataGridView1.Columns("relance2_offre").Visible = True
                 DataGridView1.Columns("reponse2_offre").Visible = True
-                DataGridView1.Columns("origine").ReadOnly = True
+                DataGridView1.Columns("Origine").ReadOnly = True
                 DataGridView1.Columns("nom_societe_offre").ReadOnly = True
                 DataGridView1.Columns("contact_offre").ReadOnly = True
                 DataGridView1.Columns("type_contact_offre").ReadOnly = True
@@ -435,7 +435,7 @@ Public Class SUIVIS_Modifier
                 For x As Integer = 0 To cpt_doc_oui
                     ' data_doc now holds the list from Lire_DOC_OUI, so the Lire_Doc list read
                     ' above is gone by this point.
-                    If HexValue = "FF90EE90" And DataGridView1.Rows(i).Cells(0).Value.ToString = data_doc(x).ToString Then
+                    If HexValue = "FF90EE90" And DataGridView1.Rows(i).Cells(0).Value.ToString = data_doc(x) Then
                         DataGridView1.Rows(i).Cells(14).Value = rouge
                     End If
                 Next
@@ -453,7 +453,7 @@ Public Class SUIVIS_Modifier
                 End If
                 '== Icône DOC_OFFRE pour Selectionnée Sans Cliquer
                 For x As Integer = 0 To cpt_doc_refus
-                    If HexValue = "FFFF0000" And DataGridView1.Rows(i).Cells(0).Value.ToString = data_doc(x).ToString Then
+                    If HexValue = "FFFF0000" And DataGridView1.Rows(i).Cells(0).Value.ToString = data_doc(x) Then
                         DataGridView1.Rows(i).Cells(14).Value = rouge
                     End If
                 Next

@@ -353,8 +353,6 @@ Partial Class a_propos
         Me.Panel3.Controls.Add(Me.Label4)
         Me.Panel3.Controls.Add(Me.Label5)
         Me.Panel3.Location = New System.Drawing.Point(12, 12)
-        Me.Panel3.MaximumSize = New System.Drawing.Size(355, 616)
-        Me.Panel3.MinimumSize = New System.Drawing.Size(355, 616)
         Me.Panel3.Name = "Panel3"
         Me.Panel3.Size = New System.Drawing.Size(355, 616)
         Me.Panel3.TabIndex = 17

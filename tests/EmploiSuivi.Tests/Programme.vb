@@ -74,4 +74,32 @@ Public Module Programme
         Return Path.Combine(Dossier, "files", code, code & suffixe)
     End Function
 
+    ''' <summary>Enregistre une société par le panneau Sociétés de la fenêtre principale.</summary>
+    Public Sub SaisirSociete(menu As Menu_Base, nom As String)
+        menu.bt_societes.PerformClick()
+        menu.nom_societe.Text = nom
+        menu.adresse_societe.Text = "2 rue Haute"
+        menu.ville_societe.Text = "Lyon"
+        menu.telephone_societe.Text = "0401020304"
+        menu.mail_societe.Text = "rh@exemple.fr"
+        menu.contact_societe.Text = "M. Martin"
+        menu.bt_valider_societes.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Enregistre une offre par le panneau Offres : société choisie dans sa liste, date au
+    ''' calendrier (pas celle du jour, déjà choisie : le calendrier ne signale rien). surSite : le
+    ''' contact se fait sur le site de l'offre, pas par le mail de la société.
+    ''' </summary>
+    Public Sub SaisirOffre(menu As Menu_Base, numero As String, origine As String, libelle As String, societe As String, jour As Date, Optional surSite As Boolean = False)
+        menu.bt_offres.PerformClick()
+        menu.numero_offre.Text = numero
+        menu.ComboBox2.Text = origine
+        menu.ComboBox1.Text = libelle
+        menu.nom_societe_offre.SelectedItem = societe
+        If surSite Then menu.contact_sur_site.Checked = True
+        menu.MonthCalendar1.SetDate(jour)
+        menu.bt_valider_les_offres.PerformClick()
+    End Sub
+
 End Module
