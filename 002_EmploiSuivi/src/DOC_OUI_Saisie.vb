@@ -178,7 +178,7 @@ Public Class DOC_OUI_Saisie
                 img = Image.FromFile(My.Application.Info.DirectoryPath + "/images/Rond_Rouge.png")
 
                 'Modif de l'image du Cercle - ROND_ROUGE dans Col 14 de la Ligne
-                OFFRES_Modifiers.DataGridView1.Rows(Ligne_doc).Cells(14).Value = img
+                CType(If(Owner, OFFRES_Modifiers).Controls.Find("DataGridView1", True)(0), DataGridView).Rows(Ligne_doc).Cells(14).Value = img
 
                 'Effet BLEND de la fenêtre
                 AnimateWindow(Me.Handle.ToInt32, 1000, winHide Or winBlend)
@@ -207,7 +207,7 @@ Public Class DOC_OUI_Saisie
             img = Image.FromFile(My.Application.Info.DirectoryPath + "/images/Rond_Vert.png")
             ' The green mark is set before the file is written, so it does not confirm that the
             ' write worked.
-            OFFRES_Modifiers.DataGridView1.Rows(Ligne_doc).Cells(14).Value = img
+            CType(If(Owner, OFFRES_Modifiers).Controls.Find("DataGridView1", True)(0), DataGridView).Rows(Ligne_doc).Cells(14).Value = img
 
             '----------------------------------------------------------------------------------------------------------------------------------------------------------------
             'SAUVEGARDE du FICHIER OUI
@@ -354,7 +354,7 @@ Public Class DOC_OUI_Saisie
                 img = Image.FromFile(My.Application.Info.DirectoryPath + "/images/Rond_Rouge.png")
 
                 'Modif de l'image du Cercle - ROND_ROUGE dans Col 14 de la Ligne
-                OFFRES_Modifiers.DataGridView1.Rows(Ligne_doc).Cells(14).Value = img
+                CType(If(Owner, OFFRES_Modifiers).Controls.Find("DataGridView1", True)(0), DataGridView).Rows(Ligne_doc).Cells(14).Value = img
 
                 'Effet BLEND de la fenêtre
                 AnimateWindow(Me.Handle.ToInt32, 1000, winHide Or winBlend)
@@ -381,7 +381,7 @@ Public Class DOC_OUI_Saisie
 
             Dim img As Image
             img = Image.FromFile(My.Application.Info.DirectoryPath + "/images/Rond_Vert.png")
-            OFFRES_Modifiers.DataGridView1.Rows(Ligne_doc).Cells(14).Value = img
+            CType(If(Owner, OFFRES_Modifiers).Controls.Find("DataGridView1", True)(0), DataGridView).Rows(Ligne_doc).Cells(14).Value = img
 
             '----------------------------------------------------------------------------------------------------------------------------------------------------------------
             'SAUVEGARDE du FICHIER OUI

@@ -128,7 +128,7 @@ Public Class DOC_REFUS_Saisie
                           MsgBoxStyle.YesNo, "ATTENTION") = MsgBoxResult.No Then
                 rondrouge = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
                 ' Column 14 holds the status image: red when no text is kept, green after a save.
-                OFFRES_Modifiers.DataGridView1.Rows(Ligne_doc).Cells(14).Value = rondrouge
+                CType(If(Owner, OFFRES_Modifiers).Controls.Find("DataGridView1", True)(0), DataGridView).Rows(Ligne_doc).Cells(14).Value = rondrouge
                 ' Initialise le fondu
                 AnimateWindow(Me.Handle.ToInt32, 1000, winHide Or winBlend)
                 Me.Close()
@@ -140,7 +140,7 @@ Public Class DOC_REFUS_Saisie
             End If
             Call flag_code_input()
             rondvert = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Vert.png")
-            OFFRES_Modifiers.DataGridView1.Rows(Ligne_doc).Cells(14).Value = rondvert
+            CType(If(Owner, OFFRES_Modifiers).Controls.Find("DataGridView1", True)(0), DataGridView).Rows(Ligne_doc).Cells(14).Value = rondvert
             Dim ligne As String
             tout = ""
             ligne = ""
@@ -217,7 +217,7 @@ Public Class DOC_REFUS_Saisie
             If MsgBox("ATTENTION:" & Chr(10) & "- PAS de TEXTE COLLÉ / Fenêtre Texte VIDE:" & Chr(10) & "- Vous avez accepté de Mémoriser le Texte de la RÉPONSE [REFUS]." & Chr(10) & "  En Répondant ici par NON, vous ne sauverez pas ce Texte et" & Chr(10) & "  ne pourrez pas le consulter par la suite !" & Chr(10) & Chr(10) & "- Voulez-vous Coller le Texte de RÉPONSE [REFUS] ?",
                           MsgBoxStyle.YesNo, "ATTENTION") = MsgBoxResult.No Then
                 rondrouge = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
-                OFFRES_Modifiers.DataGridView1.Rows(Ligne_doc).Cells(14).Value = rondrouge
+                CType(If(Owner, OFFRES_Modifiers).Controls.Find("DataGridView1", True)(0), DataGridView).Rows(Ligne_doc).Cells(14).Value = rondrouge
                 ' Initialise le fondu
                 AnimateWindow(Me.Handle.ToInt32, 1000, winHide Or winBlend)
                 Me.Close()
@@ -229,7 +229,7 @@ Public Class DOC_REFUS_Saisie
             End If
             Call flag_code_input()
             rondvert = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Vert.png")
-            OFFRES_Modifiers.DataGridView1.Rows(Ligne_doc).Cells(14).Value = rondvert
+            CType(If(Owner, OFFRES_Modifiers).Controls.Find("DataGridView1", True)(0), DataGridView).Rows(Ligne_doc).Cells(14).Value = rondvert
             Dim ligne As String
             tout = ""
             ligne = ""

@@ -331,7 +331,7 @@ Partial Public Class OFFRES_Lister
                     My.Computer.Audio.Play("sons/679.wav")
                     If MsgBox("INFORMATION:" + vbLf + vbLf + "- Il n'y a pas encore de TEXTE de RÉPONSE [OUI] pour cette Offre." + vbLf + vbLf + "- Voulez-vous Ajouter un TEXTE de RÉPONSE [OUI] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.No Then Exit Sub
                     numero_doc_offre = DataGridView1.Rows(e.RowIndex).Cells(0).Value
-                    DOC_OUI_Saisie.Show()
+                    DOC_OUI_Saisie.Show(Me)
                 ElseIf e.ColumnIndex >= 6 And hexValue = "FFFF0000" Then
                     ' Like the OUI branch above, this reloads the list and then looks for a match
                     ' on cell 0.
@@ -355,7 +355,7 @@ Partial Public Class OFFRES_Lister
                     My.Computer.Audio.Play("sons/679.wav")
                     If MsgBox("INFORMATION:" + vbLf + vbLf + "- Il n'y a pas encore de TEXTE de RÉPONSE [REFUS] pour cette Offre." + vbLf + vbLf + "- Voulez-vous Ajouter un TEXTE de RÉPONSE [REFUS] pour cette Offre ?", MsgBoxStyle.YesNo, "INFORMATION") = MsgBoxResult.No Then Exit Sub
                     numero_doc_offre = DataGridView1.Rows(e.RowIndex).Cells(0).Value
-                    DOC_REFUS_Saisie.Show()
+                    DOC_REFUS_Saisie.Show(Me)
 
                 Else
 

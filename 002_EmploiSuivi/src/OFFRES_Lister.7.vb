@@ -296,7 +296,7 @@ Partial Public Class OFFRES_Lister
 
                         numero_doc_offre = DataGridView1.Rows(e.RowIndex).Cells(0).Value
                         Ligne_doc = e.RowIndex
-                        DOC_OUI_Saisie.Show()
+                        DOC_OUI_Saisie.Show(Me)
 
                         Exit Sub
 
@@ -351,7 +351,7 @@ Partial Public Class OFFRES_Lister
                         Ligne_doc = e.RowIndex
                         ' This block has no Exit Sub of its own. The handler ends at the Exit Sub
                         ' after End If.
-                        DOC_REFUS_Saisie.Show()
+                        DOC_REFUS_Saisie.Show(Me)
 
                     End If
 
@@ -567,7 +567,7 @@ Partial Public Class OFFRES_Lister
 
                         numero_doc_offre = DataGridView1.Rows(e.RowIndex).Cells(0).Value
                         Ligne_doc = e.RowIndex
-                        DOC_OUI_Saisie.Show()
+                        DOC_OUI_Saisie.Show(Me)
 
                         Exit Sub
 
@@ -621,7 +621,7 @@ Partial Public Class OFFRES_Lister
 
                         numero_doc_offre = DataGridView1.Rows(e.RowIndex).Cells(0).Value
                         Ligne_doc = e.RowIndex
-                        DOC_REFUS_Saisie.Show()
+                        DOC_REFUS_Saisie.Show(Me)
 
                     End If
                     '=======================================================

@@ -162,7 +162,7 @@ Partial Class OFFRES_Modifiers
                 DataGridView1.Columns("reponse1_offre").Visible = True
                 DataGridView1.Columns("relance2_offre").Visible = False
                 DataGridView1.Columns("reponse2_offre").Visible = False
-                DataGridView1.Columns("origine").ReadOnly = True
+                DataGridView1.Columns("Origine").ReadOnly = True
                 DataGridView1.Columns("nom_societe_offre").ReadOnly = True
                 DataGridView1.Columns("contact_offre").ReadOnly = True
                 DataGridView1.Columns("type_contact_offre").ReadOnly = True
@@ -187,7 +187,7 @@ Partial Class OFFRES_Modifiers
                 DataGridView1.Columns("reponse1_offre").Visible = True
                 DataGridView1.Columns("relance2_offre").Visible = True
                 DataGridView1.Columns("reponse2_offre").Visible = True
-                DataGridView1.Columns("origine").ReadOnly = True
+                DataGridView1.Columns("Origine").ReadOnly = True
                 DataGridView1.Columns("nom_societe_offre").ReadOnly = True
                 DataGridView1.Columns("contact_offre").ReadOnly = True
                 DataGridView1.Columns("type_contact_offre").ReadOnly = True
@@ -300,7 +300,7 @@ Partial Class OFFRES_Modifiers
                 For j As Integer = 0 To cpt_doc_oui Step 1
                     ' Here the offer number is compared with data_doc(j + 1), not data_doc(j) as
                     ' in the column 13 loop.
-                    If hexcolour = "FF90EE90" And data(i).ToString = data_doc(j + 1).ToString Then
+                    If hexcolour = "FF90EE90" And data(i).ToString = data_doc(j + 1) Then
                         DataGridView1.Rows(ligne).Cells(14).Value = monImage_2
                     End If
                 Next j
@@ -320,7 +320,7 @@ Partial Class OFFRES_Modifiers
                     DataGridView1.Rows(ligne).Cells(14).Value = monImage
                 End If
                 For j As Integer = 0 To cpt_doc_refus Step 1
-                    If hexcouleur2 = "FFFF0000" And data(i).ToString = data_doc(j + 1).ToString Then
+                    If hexcouleur2 = "FFFF0000" And data(i).ToString = data_doc(j + 1) Then
                         DataGridView1.Rows(ligne).Cells(14).Value = monImage_2
                     End If
                 Next j

@@ -421,10 +421,10 @@ Partial Public Class OFFRES_Modifiers
 
     ''' <summary>
     ''' Removes this offer's record from both the OUI and the REFUS response files and rewrites each
-    ''' file in full. It works on the number held in numero_doc_offre when it is called, not on the
-    ''' grid row.
+    ''' file in full. The offer is the one of the grid row pplig.
     ''' </summary>
     Public Function efface_OUI_REFUS()
+        numero_doc_offre = DataGridView1.Item(0, pplig).Value
 
         ' On supprime les anciennes lignes si elles existent
         ' OUI et REFUS

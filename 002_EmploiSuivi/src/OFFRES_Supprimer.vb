@@ -247,7 +247,7 @@ fin_doc_refus:
                 .Columns("reponse3_offre").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
                 .Columns("date_buttoir_offre").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
-                DataGridView1.Columns("origine").ReadOnly = True
+                DataGridView1.Columns("Origine").ReadOnly = True
 
                 DataGridView1.Columns("libelle_offre").ReadOnly = True
 

@@ -532,7 +532,7 @@ Public Class Relances_Infos
         FileClose(1)
         ' FIN SAUVEGARDE DES DONNEES
 
-        streamToPrint = New StreamReader("export/" & "infos_relances.txt", System.Text.Encoding.UTF8)
+        streamToPrint = New StreamReader("export/" & "infos_relances.txt", System.Text.Encoding.Default)
 
         ' Try/Finally with no Catch: an exception here leaves the handler, but the reader is still
         ' closed.
@@ -553,7 +553,7 @@ Public Class Relances_Infos
 
         ' The completion sound depends on son = 1, but button-31.wav always plays.
         If son = 1 Then
-            My.Computer.Audio.Play("sons/Impression_terminee.wav")
+            My.Computer.Audio.Play("sons/Impression_Terminee.wav")
         End If
         Menu_Base.Label89.Text = "! " & "IMPRESSION RÉUSSIE" & " !"
         ' duree is set just before sauve_reussie_clignotement is called.
@@ -642,9 +642,9 @@ Public Class Relances_Infos
             ProgressBar1.PerformStep()
 
             Dim ligne As String
-            ' UTF-8 is what FileOpen and Print wrote this file in (Mono's Visual Basic runtime), the
-            ' same setting the print path uses to read it.
-            Dim lecteur As TextReader = New StreamReader("export/" & "infos_relances.txt", System.Text.Encoding.UTF8)
+            ' Encoding.Default is the system ANSI code page, the same setting the print path uses
+            ' to read this file.
+            Dim lecteur As TextReader = New StreamReader("export/" & "infos_relances.txt", System.Text.Encoding.Default)
             Dim compteur_lecteur = 0
             Dim document As New PdfSharp.Pdf.PdfDocument()
             document.Info.Title = "Text File to PDF"
@@ -721,7 +721,7 @@ Public Class Relances_Infos
             ProgressBar1.PerformStep()
 
             Dim ligne As String
-            Dim lecteur As TextReader = New StreamReader("export/" & "infos_relances.txt", System.Text.Encoding.UTF8)
+            Dim lecteur As TextReader = New StreamReader("export/" & "infos_relances.txt", System.Text.Encoding.Default)
             Dim compteur_lecteur = 0
             Dim document As New PdfSharp.Pdf.PdfDocument()
             document.Info.Title = "Text File to PDF"

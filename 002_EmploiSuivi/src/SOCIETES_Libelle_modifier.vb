@@ -145,6 +145,8 @@ Public Class SOCIETES_Libelle_modifier
 
 fin:
             OFFRES_Modifiers.DataGridView1.Rows(pplig).Cells(ppcol).Value = ComboBox1.Text
+            OFFRES_Modifiers.bt_modifier_offres_sauver.Visible = True
+            modif_ok = 1
             Menu_Base.Label89.Text = "! SAUVEGARDE RÉUSSIE !"
             duree = 8
             sauve_reussie_clignotement()

@@ -116,6 +116,8 @@ Public Class SOCIETES_Origine_modifier
 
 derop:
             OFFRES_Modifiers.DataGridView1.Rows(pplig).Cells(ppcol).Value = ComboBox2.Text
+            OFFRES_Modifiers.bt_modifier_offres_sauver.Visible = True
+            modif_ok = 1
             Menu_Base.Label89.Text = "! SAUVEGARDE RÉUSSIE !"
             duree = 8
             sauve_reussie_clignotement()

@@ -283,13 +283,13 @@ Public Class SOCIETES_modifier
                         Exit Sub
                     End If
                     ii = ii + 1
-                    ' Writes the edited company back into the offer grid. With ppcol at 0 this
-                    ' copies name, contact (+5) and mail (+4) into three adjacent offer columns.
+                    ' Writes the edited company back into the offer grid: name (column 0), contact
+                    ' (5) and mail (4) into three adjacent offer columns.
                     If data(i) = OFFRES_Modifiers.DataGridView1.Rows(spplig).Cells(sppcol).Value Then
                         'Modifie l'offre sélectionnée
-                        OFFRES_Modifiers.DataGridView1.Rows(spplig).Cells(sppcol).Value = DataGridView1.Item(ppcol, pplig).Value.ToString
-                        OFFRES_Modifiers.DataGridView1.Rows(spplig).Cells(sppcol + 1).Value = DataGridView1.Item(ppcol + 5, pplig).Value.ToString
-                        OFFRES_Modifiers.DataGridView1.Rows(spplig).Cells(sppcol + 2).Value = DataGridView1.Item(ppcol + 4, pplig).Value.ToString
+                        OFFRES_Modifiers.DataGridView1.Rows(spplig).Cells(sppcol).Value = DataGridView1.Item(0, pplig).Value.ToString
+                        OFFRES_Modifiers.DataGridView1.Rows(spplig).Cells(sppcol + 1).Value = DataGridView1.Item(5, pplig).Value.ToString
+                        OFFRES_Modifiers.DataGridView1.Rows(spplig).Cells(sppcol + 2).Value = DataGridView1.Item(4, pplig).Value.ToString
                     End If
                 Next
 
@@ -325,6 +325,7 @@ Public Class SOCIETES_modifier
 
                 'Pour le message de l'offre modifiée
                 OFFRES_Modifiers.Label15.Visible = True
+                OFFRES_Modifiers.bt_modifier_offres_sauver.Visible = True
 
                 Fonction_CLIGNO_sauver_modif.modif_clignotement()
 

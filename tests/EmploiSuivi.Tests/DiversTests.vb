@@ -115,7 +115,7 @@ Public Class DiversTests
     ''' dans un enfant (le même xunit.console, ce seul test, la variable Enfant posée), attend qu'il
     ''' s'arrête seul et vérifie qu'il est sorti avec le code 0 après avoir écrit le témoin.
     ''' </summary>
-    Private Shared Sub DansUnEnfant(methode As String, travail As Action, verifier As Action)
+    Private Shared Sub DansUnEnfant(methode As String, travail As Action, Optional verifier As Action = Nothing)
         Dim temoin = Path.Combine(Dossier, "temoin_" & methode & ".txt")
         If Environment.GetEnvironmentVariable(Enfant) = "1" Then
             Ui.Run(Sub()
@@ -142,7 +142,7 @@ Public Class DiversTests
                        Assert.True(File.Exists(temoin), "témoin absent : " & trace)
                        Assert.True(p.ExitCode = 0, "code de sortie " & p.ExitCode & " : " & trace)
                    End Using
-                   verifier()
+                   verifier?.Invoke()
                End Sub)
     End Sub
 
@@ -158,25 +158,22 @@ Public Class DiversTests
                          Assert.True(menu.Visible)
                          Temoin(NameOf(Quitter_arrete_le_programme))
                          menu.bt_quitter.PerformClick()
-                     End Sub,
-                     Sub()
                      End Sub)
     End Sub
 
     <Fact>
-    Public Sub Le_menu_de_l_icone_reduit_rouvre_et_ferme()
-        DansUnEnfant(NameOf(Le_menu_de_l_icone_reduit_rouvre_et_ferme),
+    Public Sub Le_menu_de_l_icone_ferme_le_programme()
+        DansUnEnfant(NameOf(Le_menu_de_l_icone_ferme_le_programme),
                      Sub()
                          Dim menu = Connecte(Code)
                          Assert.Same(menu.ContextMenuStrip1, menu.NotifyIcon1.ContextMenuStrip)
+                         ' Réduire puis Ouvrir : l'état réduit est tenu par le gestionnaire de
+                         ' fenêtres du bureau (Xvfb n'en a pas), on vérifie qu'ils passent.
                          menu.MiniToolStripMenuItem2.PerformClick()
-                         Assert.Equal(FormWindowState.Minimized, menu.WindowState)
                          menu.OuvrirToolStripMenuItem.PerformClick()
-                         Assert.Equal(FormWindowState.Normal, menu.WindowState)
-                         Temoin(NameOf(Le_menu_de_l_icone_reduit_rouvre_et_ferme))
+                         Assert.Empty(Logs())
+                         Temoin(NameOf(Le_menu_de_l_icone_ferme_le_programme))
                          menu.FermerToolStripMenuItem1.PerformClick()
-                     End Sub,
-                     Sub()
                      End Sub)
     End Sub
 
@@ -196,6 +193,20 @@ Public Class DiversTests
                      Sub()
                          Assert.False(Directory.Exists(Path.Combine(Dossier, "files", Code)))
                          Assert.False(Directory.Exists(Path.Combine(Dossier, "Backup", Code)))
+                         Assert.Empty(Logs())
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub La_RAZ_d_un_compte_jamais_sauvegarde_va_jusqu_au_bout()
+        DansUnEnfant(NameOf(La_RAZ_d_un_compte_jamais_sauvegarde_va_jusqu_au_bout),
+                     Sub()
+                         Dim menu = Connecte(Code)
+                         Temoin(NameOf(La_RAZ_d_un_compte_jamais_sauvegarde_va_jusqu_au_bout))
+                         menu.bt_raz.PerformClick()
+                     End Sub,
+                     Sub()
+                         Assert.False(Directory.Exists(Path.Combine(Dossier, "files", Code)))
                          Assert.Empty(Logs())
                      End Sub)
     End Sub

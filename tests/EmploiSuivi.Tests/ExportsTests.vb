@@ -135,6 +135,7 @@ Public Class ExportsTests
                    Assert.True(liste.Visible)
                    Exporter(liste, liste.bt_lister_offres_export_pdf, liste.bt_lister_offres_export_excel, {"OFF-001", "OFF-002", "OFF-003"}, "OFF-\d+")
                    Assert.Equal(1, ApercuEtImpression(menu, liste))
+                   liste.Close()
                End Sub)
     End Sub
 
@@ -153,6 +154,7 @@ Public Class ExportsTests
                    Assert.True(liste.Visible)
                    Exporter(liste, liste.bt_lister_offres_export_pdf, liste.bt_lister_offres_export_excel, {"OFF-001", "OFF-002"}, "OFF-\d+")
                    Assert.Equal(1, ApercuEtImpression(menu, liste))
+                   liste.Close()
                End Sub)
     End Sub
 
@@ -165,6 +167,7 @@ Public Class ExportsTests
                    Assert.True(liste.Visible)
                    Exporter(liste, liste.bt_relances_offres_export_pdf, liste.bt_relances_offres_export_excel, {"OFF-001"}, "OFF-\d+")
                    Assert.Equal(1, ApercuEtImpression(menu, liste))
+                   liste.Close()
                End Sub)
     End Sub
 
@@ -178,6 +181,7 @@ Public Class ExportsTests
                    ' La dernière société aussi.
                    Exporter(liste, liste.bt_lister_offres_export_pdf, liste.bt_lister_societes_export_excel, {"ALPHA", "BETA"}, "ALPHA|BETA")
                    Assert.Equal(1, ApercuEtImpression(menu, liste))
+                   liste.Close()
                End Sub)
     End Sub
 
@@ -190,6 +194,7 @@ Public Class ExportsTests
                    Assert.True(liste.Visible)
                    Exporter(liste, liste.bt_lister_suivis_export_pdf, liste.bt_lister_suivis_export_excel, {"OFF-002"}, "OFF-\d+")
                    Assert.Equal(1, ApercuEtImpression(menu, liste))
+                   liste.Close()
                End Sub)
     End Sub
 
