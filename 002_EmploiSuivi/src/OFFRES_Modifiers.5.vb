@@ -433,7 +433,7 @@ Partial Public Class OFFRES_Modifiers
         ' to the next "NUMERO". For example, NUMERO,12,NOM,a,TEXTE,b,NUMERO,15,... with 12 removed
         ' leaves NUMERO,15,...
         For i = 0 To cpt_doc_oui
-            If data_doc(i).ToString = numero_doc_offre.ToString Then
+            If data_doc(i) = numero_doc_offre.ToString Then
                 ' This assumes the matched number is preceded by its "NUMERO" title. A match at
                 ' index 0 would index -1.
                 data_doc(i - 1) = "/"   ' on efface le titre "NUMERO"
@@ -452,7 +452,7 @@ Partial Public Class OFFRES_Modifiers
         ' disappears from the rewritten file.
         tout = ""   ' dans la chaine finale, on récupère tout , sauf les "/"
         For i = 0 To cpt_doc_oui
-            If data_doc(i) <> "/" Then tout = tout & data_doc(i).ToString & vbNewLine
+            If data_doc(i) <> "/" Then tout = tout & data_doc(i) & vbNewLine
         Next
         nom_fichier = "files/" & numero_code & "/" & numero_code & "_OUI.fic"
         ' OpenMode.Output truncates the file, so the file ends up holding exactly the entries
@@ -465,7 +465,7 @@ Partial Public Class OFFRES_Modifiers
         ' data_doc was refilled by Lire_DOC_REFUS, so this loop must use cpt_doc_refus, not the
         ' OUI count.
         For i = 0 To cpt_doc_refus
-            If data_doc(i).ToString = numero_doc_offre.ToString Then
+            If data_doc(i) = numero_doc_offre.ToString Then
                 data_doc(i - 1) = "/"   ' on efface le titre "NUMERO"
                 ' on mets dans toutes les cases contenant données 'NOM' et 'TEXTE' ,  un "/"
                 For j = i To cpt_doc_refus
@@ -480,7 +480,7 @@ Partial Public Class OFFRES_Modifiers
         Next
         tout = ""   ' dans la chaine finale, on récupère tout , sauf les "/"
         For i = 0 To cpt_doc_refus
-            If data_doc(i) <> "/" Then tout = tout & data_doc(i).ToString & vbNewLine
+            If data_doc(i) <> "/" Then tout = tout & data_doc(i) & vbNewLine
         Next
         nom_fichier = "files/" & numero_code & "/" & numero_code & "_REFUS.fic"
         FileOpen(1, (nom_fichier), OpenMode.Output)

@@ -263,15 +263,14 @@ Public Class RelancesSuivisSocietesTests
                    menu.Button24.PerformClick()
                    Dim modif = Formes.SUIVIS_Modifier
                    Dim rang = Ligne(modif.DataGridView1, "OF1").Index
-                   ' « Saisir le texte de la réponse ? » : non, les deux fois (sous Mono, le bouton
-                   ' No d'une boîte Oui/Non porte DialogResult.Cancel).
-                   Ui.Reponses.Enqueue(DialogResult.Cancel)
+                   ' « Saisir le texte de la réponse ? » : non, les deux fois.
+                   Ui.Reponses.Enqueue(DialogResult.No)
                    Cliquer(modif.DataGridView1, 9, rang)
                    modif.RadioButton_oui.Checked = True
                    Assert.Equal("OUI", modif.DataGridView1(9, rang).Value)
                    Assert.False(Formes.DOC_OUI_Saisie.Visible)
                    ' REFUS sur la même case : la relance faite avant (RF) est effacée.
-                   Ui.Reponses.Enqueue(DialogResult.Cancel)
+                   Ui.Reponses.Enqueue(DialogResult.No)
                    Cliquer(modif.DataGridView1, 9, rang)
                    modif.RadioButton_refus.Checked = True
                    Assert.Contains(Ui.Messages, Function(m) m.Contains("SAISIR le Texte de RÉPONSE [REFUS]"))

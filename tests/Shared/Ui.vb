@@ -67,7 +67,7 @@ Public Module Ui
             Messages.Add(f.Text & ": " & TexteDe(f))
             Dim voulu As DialogResult? = If(Reponses.Count > 0, Reponses.Dequeue(), CType(Nothing, DialogResult?))
             Dim boutons = f.Controls.OfType(Of Button)().ToList()
-            Dim bouton = If(voulu.HasValue, boutons.FirstOrDefault(Function(b) b.DialogResult = voulu.Value), boutons.OrderBy(Function(b) b.Left).FirstOrDefault())
+            Dim bouton = If(voulu.HasValue, boutons.FirstOrDefault(Function(b) b.DialogResult = voulu.Value OrElse b.Text.Replace("&", "") = voulu.Value.ToString()), boutons.OrderBy(Function(b) b.Left).FirstOrDefault())
             If bouton IsNot Nothing Then bouton.PerformClick() Else f.Close()
         Next
     End Sub
