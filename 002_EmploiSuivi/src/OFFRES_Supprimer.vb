@@ -73,7 +73,7 @@ Public Class OFFRES_Supprimer
         ' A matching number is preceded by its header line (i - 1). The header and every line up
         ' to the next "NUMERO" are marked "/". The GoTo leaves after the first matching record.
         For i = 0 To cpt_doc
-            If data_doc(i).ToString = numero_doc_offre.ToString Then
+            If data_doc(i) = numero_doc_offre.ToString Then
                 data_doc(i - 1) = "/"
                 For j = i To cpt_doc
                     If data_doc(j) = "NUMERO" Then
@@ -90,7 +90,7 @@ fin_doc:
         tout = ""
         ' Every line equal to "/" is dropped here, not only the lines marked above.
         For i = 0 To cpt_doc
-            If data_doc(i) <> "/" Then tout = tout & data_doc(i).ToString & vbNewLine
+            If data_doc(i) <> "/" Then tout = tout & data_doc(i) & vbNewLine
         Next
 
         nom_fichier = "files/" & numero_code & "/" & numero_code & "_Offre_Document.fic"
@@ -103,7 +103,7 @@ fin_doc:
         Call Lire_DOC_OUI()
 
         For i = 0 To cpt_doc_oui
-            If data_doc(i).ToString = numero_doc_offre.ToString Then
+            If data_doc(i) = numero_doc_offre.ToString Then
                 data_doc(i - 1) = "/"
                 For j = i To cpt_doc_oui
                     If data_doc(j) = "NUMERO" Then
@@ -118,7 +118,7 @@ fin_doc_oui:
 
         tout = ""
         For i = 0 To cpt_doc_oui
-            If data_doc(i) <> "/" Then tout = tout & data_doc(i).ToString & vbNewLine
+            If data_doc(i) <> "/" Then tout = tout & data_doc(i) & vbNewLine
         Next
 
         nom_fichier = "files/" & numero_code & "/" & numero_code & "_OUI.fic"
@@ -130,7 +130,7 @@ fin_doc_oui:
         Call Lire_DOC_REFUS()
 
         For i = 0 To cpt_doc_refus
-            If data_doc(i).ToString = numero_doc_offre.ToString Then
+            If data_doc(i) = numero_doc_offre.ToString Then
                 data_doc(i - 1) = "/"
                 For j = i To cpt_doc_refus
                     If data_doc(j) = "NUMERO" Then
@@ -145,7 +145,7 @@ fin_doc_refus:
 
         tout = ""
         For i = 0 To cpt_doc_refus
-            If data_doc(i) <> "/" Then tout = tout & data_doc(i).ToString & vbNewLine
+            If data_doc(i) <> "/" Then tout = tout & data_doc(i) & vbNewLine
         Next
 
         nom_fichier = "files/" & numero_code & "/" & numero_code & "_REFUS.fic"

@@ -24,6 +24,8 @@ Public Class OffresTests
     ''' </summary>
     Private Shared Function Compte() As Menu_Base
         Installer()
+        ' Le programme vient de démarrer : aucun texte de document n'a encore été lu.
+        Array.Clear(data_doc, 0, data_doc.Length)
         CreerCompte(Code)
         File.WriteAllText(Path.Combine(Dossier, "files", Code, "son.fic"), "0")
         Dim menu = SeConnecter(Code)
@@ -291,6 +293,21 @@ Public Class OffresTests
                    Assert.Equal({"NUMERO", "A1", "Comptable junior"}, File.ReadAllLines(Fichier(Code, "_Offre_Document.fic")))
                    Assert.Empty(File.ReadAllLines(Fichier(Code, "_OUI.fic")))
                    Assert.Equal({"NUMERO", "C3", "Refus de Acme"}, File.ReadAllLines(Fichier(Code, "_REFUS.fic")))
+                   Assert.Equal(" 2", menu.TextBox9.Text)
+                   Assert.False(Formes.OFFRES_Supprimer.Visible)
+                   Assert.Empty(Logs())
+               End Sub)
+    End Sub
+
+    ''' <summary>Au premier lancement, sans aucun texte enregistré : la suppression va à son terme.</summary>
+    <Fact>
+    Public Sub Offre_sans_texte_supprimee()
+        Ui.Run(Sub()
+                   Dim menu = Compte()
+                   menu.SupprimerDesOffresToolStripMenuItem.PerformClick()
+                   Dim grille = Formes.OFFRES_Supprimer.DataGridView1
+                   Cliquer(grille, 0, Ligne(grille, "C3"))
+                   Assert.Equal({"A1", "B2"}, File.ReadAllLines(Fichier(Code, "_offres.fic")).Where(Function(l, n) n Mod 13 = 0))
                    Assert.Equal(" 2", menu.TextBox9.Text)
                    Assert.False(Formes.OFFRES_Supprimer.Visible)
                    Assert.Empty(Logs())
