@@ -12,10 +12,6 @@ Public Class DiversTests
     ''' <summary>Posée dans le processus enfant qui rejoue un test dont le programme s'arrête (End).</summary>
     Private Const Enfant As String = "EMPLOI_TESTS_ENFANT"
 
-    Private Shared Function Logs() As String()
-        Return Directory.GetFiles(Path.Combine(Dossier, "erreurs"), "log_*")
-    End Function
-
     ''' <summary>Ce que le bureau fait d'un clic ou d'un survol : l'événement protégé du contrôle.</summary>
     Private Shared Sub Declencher(cible As Object, evenement As String, e As EventArgs)
         cible.GetType().GetMethod("On" & evenement, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, {e.GetType()}, Nothing).Invoke(cible, {e})

@@ -14,10 +14,6 @@ Public Class ExportsTests
     Private Shared ReadOnly Pdf As String = Path.Combine(Dossier, "export", "Export_Pdf.pdf")
     Private Shared ReadOnly Classeur As String = Path.Combine(Dossier, "export", "Export_Excel.xlsx")
 
-    Private Shared Function Formes() As Emploi_Suivi.My.MyProject.MyForms
-        Return Emploi_Suivi.My.MyProject.Forms
-    End Function
-
     ''' <summary>
     ''' Un compte avec deux sociétés et trois offres : OFF-001 par mail il y a 20 jours (à relancer),
     ''' OFF-002 sur site il y a 20 jours (à suivre), OFF-003 par mail il y a 3 jours.

@@ -6,10 +6,6 @@ Public Class MenuBaseTests
 
     Private Const Code As String = "ABCD1234"
 
-    Private Shared Function Logs() As String()
-        Return Directory.GetFiles(Path.Combine(Dossier, "erreurs"), "log_*")
-    End Function
-
     <Fact>
     Public Sub Chaque_panneau_s_ouvre_de_son_bouton()
         Ui.Run(Sub()

@@ -10,14 +10,6 @@ Public Class OffresTests
 
     Private Const Code As String = "ABCD1234"
 
-    Private Shared Function Formes() As Emploi_Suivi.My.MyProject.MyForms
-        Return Emploi_Suivi.My.MyProject.Forms
-    End Function
-
-    Private Shared Function J(n As Integer) As String
-        Return Date.Today.AddDays(n).ToString("dd/MM/yyyy")
-    End Function
-
     ''' <summary>
     ''' Un compte à 7 jours entre relances et deux relances, son coupé, deux sociétés et trois
     ''' offres : A1 il y a 14 jours (ses deux relances sont dues), B2 et C3 à venir.
@@ -47,21 +39,6 @@ Public Class OffresTests
     ''' <summary>Ce que le compte contient déjà : un texte rangé sous le numéro de son offre.</summary>
     Private Shared Sub Texte(suffixe As String, numero As String, contenu As String)
         File.AppendAllLines(Fichier(Code, suffixe), {"NUMERO", numero, contenu})
-    End Sub
-
-    Private Shared Function Offre(numero As String) As String()
-        Dim lignes = File.ReadAllLines(Fichier(Code, "_offres.fic"))
-        Return lignes.Skip(Array.IndexOf(lignes, numero)).Take(13).ToArray()
-    End Function
-
-    Private Shared Function Logs() As String()
-        Return Directory.GetFiles(Path.Combine(Dossier, "erreurs"), "log_*")
-    End Function
-
-    ''' <summary>Le clic du bureau sur une case d'une grille : la case devient courante, puis son événement.</summary>
-    Private Shared Sub Cliquer(grille As DataGridView, colonne As Integer, ligne As Integer)
-        grille.CurrentCell = grille.Rows(ligne).Cells(colonne)
-        grille.GetType().GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grille, {New DataGridViewCellEventArgs(colonne, ligne)})
     End Sub
 
     Private Shared Function Ligne(grille As DataGridView, numero As String) As Integer

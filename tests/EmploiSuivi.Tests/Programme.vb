@@ -102,4 +102,30 @@ Public Module Programme
         menu.bt_valider_les_offres.PerformClick()
     End Sub
 
+    Friend Function Formes() As Emploi_Suivi.My.MyProject.MyForms
+        Return Emploi_Suivi.My.MyProject.Forms
+    End Function
+
+    ''' <summary>Le jour d'aujourd'hui décalé de n jours, comme le programme l'écrit.</summary>
+    Public Function J(n As Integer) As String
+        Return Date.Today.AddDays(n).ToString("dd/MM/yyyy")
+    End Function
+
+    ''' <summary>Les journaux d'erreur qu'un Catch du programme a écrits.</summary>
+    Public Function Logs() As String()
+        Return Directory.GetFiles(Path.Combine(Dossier, "erreurs"), "log_*")
+    End Function
+
+    ''' <summary>Les 13 lignes de l'offre numero dans le fichier des offres du compte ABCD1234.</summary>
+    Public Function Offre(numero As String) As String()
+        Dim lignes = File.ReadAllLines(Fichier("ABCD1234", "_offres.fic"))
+        Return lignes.Skip(Array.IndexOf(lignes, numero)).Take(13).ToArray()
+    End Function
+
+    ''' <summary>Un clic de l'utilisateur dans une case de la grille.</summary>
+    Public Sub Cliquer(grille As DataGridView, colonne As Integer, ligne As Integer)
+        grille.CurrentCell = grille.Rows(ligne).Cells(colonne)
+        grille.GetType().GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grille, {New DataGridViewCellEventArgs(colonne, ligne)})
+    End Sub
+
 End Module

@@ -13,15 +13,6 @@ Public Class RelancesSuivisSocietesTests
 
     Private Const Code As String = "ABCD1234"
 
-    Private Shared Function Formes() As Emploi_Suivi.My.MyProject.MyForms
-        Return Emploi_Suivi.My.MyProject.Forms
-    End Function
-
-    ''' <summary>Le jour d'aujourd'hui décalé de n jours, comme le programme l'écrit.</summary>
-    Private Shared Function J(n As Integer) As String
-        Return Date.Today.AddDays(n).ToString("dd/MM/yyyy")
-    End Function
-
     ''' <summary>
     ''' Un compte à 3 jours entre relances et nbr relances (1 ou 2), son coupé, deux sociétés et
     ''' deux offres par mail : OF1 il y a 7 jours (1re relance il y a 4 jours, la suivante hier),
@@ -39,20 +30,6 @@ Public Class RelancesSuivisSocietesTests
         menu.HomeToolStripMenuItem.PerformClick()
         Return menu
     End Function
-
-    Private Shared Function Logs() As String()
-        Return Directory.GetFiles(Path.Combine(Dossier, "erreurs"), "log_*")
-    End Function
-
-    Private Shared Function Offre(numero As String) As String()
-        Dim lignes = File.ReadAllLines(Fichier(Code, "_offres.fic"))
-        Return lignes.Skip(Array.IndexOf(lignes, numero)).Take(13).ToArray()
-    End Function
-
-    ''' <summary>Le clic du bureau sur une case d'une grille : son événement protégé.</summary>
-    Private Shared Sub Cliquer(grille As DataGridView, colonne As Integer, ligne As Integer)
-        grille.GetType().GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grille, {New DataGridViewCellEventArgs(colonne, ligne)})
-    End Sub
 
     Private Shared Function Ligne(grille As DataGridView, numero As String) As DataGridViewRow
         Return grille.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = numero)

@@ -25,10 +25,6 @@ Public Class SaisiesTests
         Return SeConnecter(Code)
     End Function
 
-    Private Shared Function Logs() As String()
-        Return Directory.GetFiles(Path.Combine(Dossier, "erreurs"), "log_*")
-    End Function
-
     ''' <summary>Le panneau des offres rempli de haut en bas : numéro, origine, libellé, société, date.</summary>
     Private Shared Sub RemplirOffre(menu As Menu_Base, numero As String, origine As String, libelle As String, jour As Date?,
                                     Optional societe As Boolean = True)
