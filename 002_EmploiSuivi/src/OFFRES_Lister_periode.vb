@@ -17,9 +17,6 @@ Public Class OFFRES_Lister_periode
             MenuStrip1.Renderer = New OFFRES_Lister.MenuRendererDark()
             Label12.Text = copyright
             Me.Text = "Listing des Offres du " & date_debut & " au " & date_fin & " - EMPLOI Suivi"
-            ' Donne au dialogue ses réglages d'impression, que l'aperçu et l'impression recopient (Mono
-            ' refuse des réglages vides, que .NET remplace par ceux de l'imprimante par défaut).
-            PageSetupDialog1.Document = New PrintControl.ControlPrint(DataGridView1)
 
             flag_code_input()
             charger_parametres()
