@@ -121,7 +121,7 @@ Public Class Form1
                Chr(10) &
                " Merci de votre patience..." & Chr(10) &
                Chr(10) &
-               "    * EMPLOI Suivi se trouve maintenant ici : C:\EMPLOI Suivi" & Chr(10) &
+               "    * EMPLOI Suivi se trouve maintenant ici : " & My.Settings.Dossier_Installation & Chr(10) &
                "      Dans le Menu Principal d'EMPLOI Suivi, Lire [Portabilité]." & Chr(10) &
                Chr(10) &
                "- Quitter...")

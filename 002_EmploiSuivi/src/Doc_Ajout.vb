@@ -32,7 +32,7 @@ Public Class Doc_Ajout
             ' grid holds the saved/not-saved image.
             If flag_fenetre = 1 Then
                 Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")
-                OFFRES_Lister.DataGridView1.Rows(ppligne).Cells(13).Value = image2
+                OFFRES_Lister.DataGridView1.Rows(Ligne_doc).Cells(13).Value = image2
             End If
             If flag_fenetre = 2 Then
                 Dim image2 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/images/Rond_Rouge.png")

@@ -87,13 +87,15 @@ System.Windows.Forms.DateRangeEventArgs) Handles MonthCalendar2.DateChanged
         'récuperer les offres
         chargement_offres()
 
+        ' jj counts the offers in the period. Zero blocks opening the list. It is set before the
+        ' test below, so that with no offers at all it is zero and not what another routine left.
+        jj = 0
+
         ' When cpt is -1 there are no offers, so the loop is skipped.
         If cpt <> -1 Then
 
             k = -1
 
-            ' jj counts the offers in the period. Zero blocks opening the list.
-            jj = 0
             ' Offers are stored flat in data, 13 fields per offer, so i walks from one offer's
             ' first field to the next. Field 6 is the offer date, and cpt is the last index used.
             For i = 0 To cpt Step 13

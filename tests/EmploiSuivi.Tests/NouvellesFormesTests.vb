@@ -103,6 +103,14 @@ Public Class NouvellesFormesTests
         Ui.Run(Sub()
                    Dim menu = Ouvrir()
                    Dim aujourdhui = Date.Today
+                   ' Un compte sans offre : le message, pas une liste vide.
+                   menu.OffresParPériodeToolStripMenuItem.PerformClick()
+                   With Emploi_Suivi.My.MyProject.Forms.OFFRES_PERIODE
+                       .MonthCalendar1.SetDate(aujourdhui.AddDays(-60))
+                       .MonthCalendar2.SetDate(aujourdhui.AddDays(-20))
+                       .valider.PerformClick()
+                   End With
+                   Assert.Contains(Ui.Messages, Function(m) m.Contains("pas d'OFFRES pour cette PÉRIODE"))
                    SaisirSociete(menu, "Acme")
                    SaisirOffre(menu, "AVANT", "Indeed", "Comptable", "Acme", aujourdhui.AddDays(-90))
                    SaisirOffre(menu, "DEDANS1", "Indeed", "Comptable", "Acme", aujourdhui.AddDays(-40))

@@ -75,6 +75,11 @@ Public Class OffresTests
                    Assert.Equal({"NUMERO", "B2", "Vendeur en magasin"}, File.ReadAllLines(Fichier(Code, "_Offre_Document.fic")))
                    Cliquer(grille, 13, Ligne(grille, "B2"))
                    Assert.Contains("Vendeur en magasin", Formes.Doc_Affichage.TextBox1.Text)
+                   ' Sans texte pour C3, quitté par Fermer (Oui) : le rond rouge va sur la ligne de C3.
+                   Dim c3 = grille.Rows(Ligne(grille, "C3")).Cells(13), rond = c3.Value
+                   Cliquer(grille, 13, c3.RowIndex)
+                   Formes.Doc_Ajout.FermerToolStripMenuItem1.PerformClick()
+                   Assert.NotSame(rond, c3.Value)
 
                    ' R.Doc : les textes des réponses OUI et REFUS.
                    Cliquer(grille, 14, Ligne(grille, "B2"))

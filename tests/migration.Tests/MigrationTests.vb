@@ -39,7 +39,7 @@ Public Class MigrationTests
                    Assert.True(File.Exists(Path.Combine(nouvelle, "Backup", "ABCD1234", "lundi", "ABCD1234_offres.fic")))
                    Assert.False(File.Exists(Path.Combine(nouvelle, "files", "vide.fic")))
                    Assert.False(Directory.Exists(ancienne))
-                   Assert.Contains(Messages, Function(m) m.Contains("LA MIGRATION S'EST BIEN DÉROULÉE"))
+                   Assert.Contains(Messages, Function(m) m.Contains("LA MIGRATION S'EST BIEN DÉROULÉE") AndAlso m.Contains("ici : " & nouvelle & Chr(10)))
                End Sub)
     End Sub
 
