@@ -140,12 +140,7 @@ Public Class ExportsTests
         Ui.Run(Sub()
                    Dim menu = Compte()
                    menu.bt_offres.PerformClick()
-                   menu.OffresParPériodeToolStripMenuItem.PerformClick()
-                   With Formes.OFFRES_PERIODE
-                       .MonthCalendar1.SetDate(Date.Today.AddDays(-30))
-                       .MonthCalendar2.SetDate(Date.Today.AddDays(-10))
-                       .valider.PerformClick()
-                   End With
+                   ChoisirPeriode(menu, Date.Today.AddDays(-30), Date.Today.AddDays(-10))
                    Dim liste = Formes.OFFRES_Lister_periode
                    Assert.True(liste.Visible)
                    Exporter(liste, liste.bt_lister_offres_export_pdf, liste.bt_lister_offres_export_excel, {"OFF-001", "OFF-002"}, "OFF-\d+")

@@ -104,12 +104,7 @@ Public Class NouvellesFormesTests
                    Dim menu = Ouvrir()
                    Dim aujourdhui = Date.Today
                    ' Un compte sans offre : le message, pas une liste vide.
-                   menu.OffresParPériodeToolStripMenuItem.PerformClick()
-                   With Emploi_Suivi.My.MyProject.Forms.OFFRES_PERIODE
-                       .MonthCalendar1.SetDate(aujourdhui.AddDays(-60))
-                       .MonthCalendar2.SetDate(aujourdhui.AddDays(-20))
-                       .valider.PerformClick()
-                   End With
+                   ChoisirPeriode(menu, aujourdhui.AddDays(-60), aujourdhui.AddDays(-20))
                    Assert.Contains(Ui.Messages, Function(m) m.Contains("pas d'OFFRES pour cette PÉRIODE"))
                    SaisirSociete(menu, "Acme")
                    SaisirOffre(menu, "AVANT", "Indeed", "Comptable", "Acme", aujourdhui.AddDays(-90))
@@ -117,11 +112,7 @@ Public Class NouvellesFormesTests
                    SaisirOffre(menu, "APRES", "Indeed", "Comptable", "Acme", aujourdhui.AddDays(-10))
                    SaisirOffre(menu, "DEDANS2", "Indeed", "Comptable", "Acme", aujourdhui.AddDays(-30))
 
-                   menu.OffresParPériodeToolStripMenuItem.PerformClick()
-                   Dim periode = Emploi_Suivi.My.MyProject.Forms.OFFRES_PERIODE
-                   periode.MonthCalendar1.SetDate(aujourdhui.AddDays(-60))
-                   periode.MonthCalendar2.SetDate(aujourdhui.AddDays(-20))
-                   periode.valider.PerformClick()
+                   ChoisirPeriode(menu, aujourdhui.AddDays(-60), aujourdhui.AddDays(-20))
                    Dim liste = Emploi_Suivi.My.MyProject.Forms.OFFRES_Lister_periode
                    Assert.True(liste.Visible)
                    Dim grille = liste.DataGridView1
@@ -132,11 +123,7 @@ Public Class NouvellesFormesTests
 
                    ' Une période sans offre : refusée par un message, la liste ne s'ouvre pas.
                    Ui.Messages.Clear()
-                   menu.OffresParPériodeToolStripMenuItem.PerformClick()
-                   periode = Emploi_Suivi.My.MyProject.Forms.OFFRES_PERIODE
-                   periode.MonthCalendar1.SetDate(aujourdhui.AddDays(100))
-                   periode.MonthCalendar2.SetDate(aujourdhui.AddDays(120))
-                   periode.valider.PerformClick()
+                   Dim periode = ChoisirPeriode(menu, aujourdhui.AddDays(100), aujourdhui.AddDays(120))
                    Assert.Contains(Ui.Messages, Function(m) m.Contains("pas d'OFFRES pour cette PÉRIODE"))
                    Assert.True(periode.Visible)
                    Assert.DoesNotContain(Application.OpenForms.OfType(Of OFFRES_Lister_periode)(), Function(f) f.Visible)

@@ -128,4 +128,14 @@ Public Module Programme
         grille.GetType().GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grille, {New DataGridViewCellEventArgs(colonne, ligne)})
     End Sub
 
+    ''' <summary>Offres par Période du menu Offres : choisit le début et la fin, puis Valider ; rend la fenêtre de la période.</summary>
+    Public Function ChoisirPeriode(menu As Menu_Base, debut As Date, fin As Date) As OFFRES_PERIODE
+        menu.OffresParPériodeToolStripMenuItem.PerformClick()
+        Dim periode = Emploi_Suivi.My.MyProject.Forms.OFFRES_PERIODE
+        periode.MonthCalendar1.SetDate(debut)
+        periode.MonthCalendar2.SetDate(fin)
+        periode.valider.PerformClick()
+        Return periode
+    End Function
+
 End Module
