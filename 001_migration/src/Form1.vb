@@ -69,7 +69,7 @@ Public Class Form1
         End If
 
         Dim path2 As String = Dossier_Migrer
-        If System.IO.Directory.Exists(path2) Then
+        If System.IO.Directory.Exists(path2) AndAlso Not String.Equals(System.IO.Path.GetFullPath(path2), System.IO.Path.GetFullPath(My.Settings.Dossier_Installation).TrimEnd("\"c, "/"c), StringComparison.OrdinalIgnoreCase) Then
 
             Dossier_Migrer = My.Settings.Dossier_Installation & "/files"
 

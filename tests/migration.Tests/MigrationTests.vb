@@ -52,7 +52,13 @@ Public Class MigrationTests
                    For Each dossier In {"C:\EMPLOI", autre, Path.Combine(DossierTemporaire(), "absent", "EMPLOI Suivi")}
                        Migrer(dossier)
                    Next
-                   Assert.Equal(3, Messages.Count)
+                   ' Le dossier d'installation lui-même ne se migre pas sur lui-même.
+                   Dim installation = Path.Combine(DossierTemporaire(), "EMPLOI Suivi")
+                   Ecrire(Path.Combine(installation, "files", "y.fic"), "y")
+                   Global.migration.My.MySettings.Default("Dossier_Installation") = installation
+                   Migrer(installation)
+                   Assert.True(File.Exists(Path.Combine(installation, "files", "y.fic")))
+                   Assert.Equal(4, Messages.Count)
                    Assert.All(Messages, Sub(m) Assert.Contains("ERREUR sur le Dossier Choisi", m))
                    Assert.True(File.Exists(Path.Combine(nouvelle, "files", "vide.fic")))
                    Assert.True(File.Exists(Path.Combine(autre, "files", "x.fic")))
