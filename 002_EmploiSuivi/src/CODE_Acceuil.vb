@@ -227,6 +227,7 @@ SortirAvecErreur:
         End
 SortirAvecErreur2:
         System.Threading.Thread.Sleep(2000)
+        Resume SortirPasDeConnexion
     End Sub
 
     Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextBox1.TextChanged
