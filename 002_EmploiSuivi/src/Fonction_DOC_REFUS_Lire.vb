@@ -22,6 +22,7 @@ Module Fonction_DOC_REFUS_Lire
                 cpt_doc_refus = 0
             End If
         Catch ex As Exception
+            FileClose(1)
             Dim e As String = "! Erreur dans le code : log_Fonction_Doc_Refus_Lire  !" + vbNewLine + vbNewLine + "Description :" + vbNewLine + ex.ToString
             ' Output mode overwrites the shared log file, so only the latest error is kept.
             FileOpen(1, "erreurs/log_Fonction_offres_charger.txt", OpenMode.Output)
