@@ -23,6 +23,7 @@ Module Fonction_Doc_Lire
             End If
         Catch ex As Exception
             Dim e As String = "! Erreur dans le code : log_Fonction_Doc_Lire  !" + vbNewLine + vbNewLine + "Description :" + vbNewLine + ex.ToString
+            FileClose(1)
             FileOpen(1, "erreurs/log_Fonction_offres_charger.txt", OpenMode.Output)
             Print(1, e)
             FileClose(1)
