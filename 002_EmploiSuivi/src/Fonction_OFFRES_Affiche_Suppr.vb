@@ -20,11 +20,11 @@ Module Fonction_OFFRES_Affiche_Suppr
                 If data(i + 11) = "/" Then
                     data(i + 11) = ""
                 End If
-                If data(i + 13) = "/" Then
-                    data(i + 13) = ""
+                If data(i) = "/" Then
+                    data(i) = ""
                 End If
-                If data(i + 15) = "/" Then
-                    data(i + 15) = ""
+                If data(i + 2) = "/" Then
+                    data(i + 2) = ""
                 End If
 
                 cpt_eff = cpt_eff + 1
