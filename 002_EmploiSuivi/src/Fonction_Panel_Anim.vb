@@ -15,6 +15,7 @@ Module Fonction_Panel_Anim
 
             Menu_Base.Panel_Anim.BackColor = Color.Silver
             Menu_Base.Panel_Anim.Width = Menu_Base.Panel_Anim.Width + 1
+            Menu_Base.Panel_Anim.Refresh()
 
         End While
         Menu_Base.Panel_Anim.Hide()
