@@ -13,6 +13,7 @@ Module Fonction_Parametres_Charger
             End While
             FileClose(1)
         Catch ex As Exception
+            FileClose(1)
             Dim description As String
 
             description = "! Erreur dans le code : log_Fonction_Parametres_Charger !" + vbCrLf + vbCrLf _
