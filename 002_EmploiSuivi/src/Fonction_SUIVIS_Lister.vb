@@ -35,7 +35,7 @@ Module Fonction_SUIVIS_Lister
                     ' refused or empty steps are left to the grey passes.
                     If data1(i + 1) <> "NON" And data1(i + 1) <> "OUI" And data1(i + 1) <> "REFUS" And data1(i + 1) <> "" And data1(i - 1) <> "Site" Then
                         If data1(i + 1) = "RF" Then
-                            Dim dataz As String = data(i + 2)
+                            Dim dataz As String = data1(i + 2)
                             Dim datez As Date = Convert.ToDateTime(dataz)
 
                             Dim datey As Date = data1(i + 2)
@@ -56,8 +56,8 @@ Module Fonction_SUIVIS_Lister
                                 SUIVIS_Lister.DataGridView1(x + 1, y).Style.BackColor = LightGray
                             End If
                         End If
-
-                        If data1(i + 1) = "" And data(i - 1) <> "Site" Then
+                    Else
+                        If data1(i + 1) = "" And data1(i - 1) <> "Site" Then
                             x = 7
                             SUIVIS_Lister.DataGridView1(x, y).Style.BackColor = LightGray
                             SUIVIS_Lister.DataGridView1(x + 1, y).Style.BackColor = LightGray
@@ -72,7 +72,7 @@ Module Fonction_SUIVIS_Lister
                     y = y + 1
                     If data1(i + 1) <> "NON" And data1(i + 1) <> "OUI" And data1(i + 1) <> "REFUS" And data1(i + 1) <> "" And data1(i - 3) <> "Site" Then
                         If data1(i + 1) = "RF" Then
-                            Dim dataz As String = data(i + 4)
+                            Dim dataz As String = data1(i + 4)
                             Dim datez As Date = Convert.ToDateTime(dataz)
 
                             Dim datey As Date = data1(i + 4)
@@ -135,7 +135,7 @@ Module Fonction_SUIVIS_Lister
                     y = y + 1
                     If data1(i + 1) <> "NON" And data1(i + 1) <> "OUI" And data1(i + 1) <> "REFUS" And data1(i + 1) <> "" And data1(i - 1) <> "Site" Then
                         If data1(i + 1) = "RF" Then
-                            Dim dataz As String = data(i + 2)
+                            Dim dataz As String = data1(i + 2)
                             Dim datez As Date = Convert.ToDateTime(dataz)
 
                             Dim datey As Date = data1(i + 2)
@@ -152,7 +152,8 @@ Module Fonction_SUIVIS_Lister
                                 SUIVIS_Lister.DataGridView1(x + 1, y).Style.BackColor = LightGray
                             End If
                         End If
-                        If data1(i + 1) = "" And data(i - 1) <> "Site" Then
+                    Else
+                        If data1(i + 1) = "" And data1(i - 1) <> "Site" Then
                             x = 7
                             SUIVIS_Lister.DataGridView1(x, y).Style.BackColor = LightGray
                             SUIVIS_Lister.DataGridView1(x + 1, y).Style.BackColor = LightGray
@@ -166,7 +167,7 @@ Module Fonction_SUIVIS_Lister
                     y = y + 1
                     If data1(i + 1) <> "NON" And data1(i + 1) <> "OUI" And data1(i + 1) <> "REFUS" And data1(i + 1) <> "" And data1(i - 3) <> "Site" Then
                         If data1(i + 1) = "RF" Then
-                            Dim dataz As String = data(i + 2)
+                            Dim dataz As String = data1(i + 2)
                             Dim datez As Date = Convert.ToDateTime(dataz)
 
                             Dim datey As Date = data1(i + 2)
@@ -199,7 +200,7 @@ Module Fonction_SUIVIS_Lister
                     y = y + 1
                     If data1(i + 1) <> "NON" And data1(i + 1) <> "OUI" And data1(i + 1) <> "REFUS" And data1(i + 1) <> "" And data1(i - 5) <> "Site" Then
                         If data1(i + 1) = "RF" Then
-                            Dim dataz As String = data(i + 2)
+                            Dim dataz As String = data1(i + 2)
                             Dim datez As Date = Convert.ToDateTime(dataz)
 
                             Dim datey As Date = data1(i + 2)

@@ -231,6 +231,25 @@ Public Class RelancesSuivisSocietesTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Une offre à suivre rangée après une offre qui ne l'est pas (OF1, relance dans 3 jours) : ses
+    ''' cases de suivi en turquoise, d'après ses propres dates, dans la liste et dans Modifier.
+    ''' </summary>
+    <Fact>
+    Public Sub Suivi_d_une_offre_apres_une_autre_d_apres_ses_dates()
+        Ui.Run(Sub()
+                   Dim menu = Compte("1", jourOF1:=0)
+                   SaisirOffre(menu, "OF3", "Apec", "Vendeur", "Acme", Date.Today.AddDays(-10))
+                   menu.HomeToolStripMenuItem.PerformClick()
+                   RelanceFaite(menu, "OF3")
+                   menu.But_Saisies.PerformClick()
+                   Assert.Equal(Color.DarkTurquoise, Ligne(Formes.SUIVIS_Lister.DataGridView1, "OF3").Cells(7).Style.BackColor)
+                   menu.Button24.PerformClick()
+                   Assert.Equal(Color.DarkTurquoise, Ligne(Formes.SUIVIS_Modifier.DataGridView1, "OF3").Cells(7).Style.BackColor)
+                   Assert.Empty(Logs())
+               End Sub)
+    End Sub
+
     ''' <summary>Les réponses de SUIVIS_Modifier : OUI, puis REFUS qui efface la relance faite avant.</summary>
     <Fact>
     Public Sub Suivis_reponses_OUI_et_REFUS()
