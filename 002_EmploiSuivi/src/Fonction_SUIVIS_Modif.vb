@@ -31,14 +31,14 @@ Module Fonction_SUIVIS_Modif
                 ' is the field tested against "Site".
                 For i = 6 To cpt_data1 Step 13
                     cptligne = cptligne + 1
-                    ' Records whose status is NON, OUI, REFUS or empty, or that are marked Site,
-                    ' are skipped here and keep the colour they already had.
+                    ' Records whose status is NON, OUI or REFUS, or that are marked Site, keep the
+                    ' colour they already had; an empty status on a row not marked Site is greyed.
                     If data1(i + 1) <> "NON" And data1(i + 1) <> "OUI" And data1(i + 1) <> "REFUS" And data1(i + 1) <> "" And data1(i - 1) <> "Site" Then
 
 
                         If data1(i + 1) = "RF" Then
 
-                            date_relance_string = data(i + 2)
+                            date_relance_string = data1(i + 2)
                             ' An empty or unreadable date raises here and sends control to the
                             ' catch, so all later rows and the reset loops are skipped and keep
                             ' their previous colours.
@@ -69,12 +69,10 @@ Module Fonction_SUIVIS_Modif
                             End If
                         End If
 
-                        If data1(i + 1) = "" And data(i - 1) <> "Site" Then
-                            column = 7
-                            SUIVIS_Modifier.DataGridView1.Item(column, cptligne).Style.BackColor = Color.LightGray
-                            SUIVIS_Modifier.DataGridView1.Item(column + 1, cptligne).Style.BackColor = Color.LightGray
-                        End If
-
+                    ElseIf data1(i + 1) = "" And data(i - 1) <> "Site" Then
+                        column = 7
+                        SUIVIS_Modifier.DataGridView1.Item(column, cptligne).Style.BackColor = Color.LightGray
+                        SUIVIS_Modifier.DataGridView1.Item(column + 1, cptligne).Style.BackColor = Color.LightGray
                     End If
                 Next
 
@@ -88,7 +86,7 @@ Module Fonction_SUIVIS_Modif
 
                         If data1(i + 1) = "RF" Then
 
-                            date_relance_string = data(i + 4)
+                            date_relance_string = data1(i + 4)
                             date_rap = Convert.ToDateTime(date_relance_string)
                             date_depart = data1(i + 4)
 
@@ -164,7 +162,7 @@ Module Fonction_SUIVIS_Modif
 
                         If data1(i + 1) = "RF" Then
 
-                            date_relance_string = data(i + 2)
+                            date_relance_string = data1(i + 2)
                             date_rap = Convert.ToDateTime(date_relance_string)
                             date_depart = data1(i + 2)
 
@@ -184,13 +182,10 @@ Module Fonction_SUIVIS_Modif
                                 SUIVIS_Modifier.DataGridView1.Item(column + 1, cptligne).Style.BackColor = Color.LightGray
                             End If
                         End If
-
-                        If data1(i + 1) = "" And data(i - 1) <> "Site" Then
-                            column = 7
-                            SUIVIS_Modifier.DataGridView1.Item(column, cptligne).Style.BackColor = Color.LightGray
-                            SUIVIS_Modifier.DataGridView1.Item(column + 1, cptligne).Style.BackColor = Color.LightGray
-                        End If
-
+                    ElseIf data1(i + 1) = "" And data(i - 1) <> "Site" Then
+                        column = 7
+                        SUIVIS_Modifier.DataGridView1.Item(column, cptligne).Style.BackColor = Color.LightGray
+                        SUIVIS_Modifier.DataGridView1.Item(column + 1, cptligne).Style.BackColor = Color.LightGray
                     End If
                 Next
 
@@ -202,7 +197,7 @@ Module Fonction_SUIVIS_Modif
                         If data1(i + 1) = "RF" Then
 
 
-                            date_relance_string = data(i + 2)
+                            date_relance_string = data1(i + 2)
                             date_rap = Convert.ToDateTime(date_relance_string)
                             date_depart = data1(i + 2)
 
@@ -239,7 +234,7 @@ Module Fonction_SUIVIS_Modif
 
                         If data1(i + 1) = "RF" Then
 
-                            date_relance_string = data(i + 2)
+                            date_relance_string = data1(i + 2)
                             date_rap = Convert.ToDateTime(date_relance_string)
                             date_depart = data1(i + 2)
 
