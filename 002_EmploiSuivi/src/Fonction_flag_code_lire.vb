@@ -13,6 +13,7 @@ Module Fonction_flag_code_lire
 
 
         Catch ex As Exception
+            FileClose(1)
 
             Dim erreur = "! Erreur dans le code : log_Fonction_flag_code !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString()
             FileOpen(1, "erreurs/log_Fonction_flag_code.txt", OpenMode.Output)
