@@ -31,12 +31,12 @@ Partial Public Class Menu_Base
                 ' the message a second time.
                 nom_societe.Text = ""
                 nom_societe.BackColor = Color.Red
-                Label133.Visible = True
                 adresse_societe.Text = ""
                 ville_societe.Text = ""
                 telephone_societe.Text = ""
                 mail_societe.Text = ""
                 contact_societe.Text = ""
+                Label133.Visible = True
                 nom_societe.Select(numero_offre.Text.Length, 0)
                 nom_societe.Focus()
                 ' Stops at the first match, so the message and the clearing happen only once per
@@ -71,12 +71,12 @@ Partial Public Class Menu_Base
                 MessageBox.Show("Erreur:" + vbLf + "- Ce SOCIÉTÉ  existe déjà dans EMPLOI Suivi !" + vbLf + vbLf + "- Veuillez recommencer...")
                 nom_societe.Text = ""
                 nom_societe.BackColor = Color.Red
-                Label133.Visible = True
                 adresse_societe.Text = ""
                 ville_societe.Text = ""
                 telephone_societe.Text = ""
                 mail_societe.Text = ""
                 contact_societe.Text = ""
+                Label133.Visible = True
                 nom_societe.Select(numero_offre.Text.Length, 0)
                 nom_societe.Focus()
                 Exit For
@@ -105,12 +105,12 @@ Partial Public Class Menu_Base
                 MessageBox.Show("Erreur:" + vbLf + "- Ce SOCIÉTÉ  existe déjà dans EMPLOI Suivi !" + vbLf + vbLf + "- Veuillez recommencer...")
                 nom_societe.Text = ""
                 nom_societe.BackColor = Color.Red
-                Label133.Visible = True
                 adresse_societe.Text = ""
                 ville_societe.Text = ""
                 telephone_societe.Text = ""
                 mail_societe.Text = ""
                 contact_societe.Text = ""
+                Label133.Visible = True
                 nom_societe.Select(numero_offre.Text.Length, 0)
                 nom_societe.Focus()
                 Exit For
@@ -142,12 +142,12 @@ Partial Public Class Menu_Base
                 MessageBox.Show("Erreur:" + vbLf + "- Ce SOCIÉTÉ  existe déjà dans EMPLOI Suivi !" + vbLf + vbLf + "- Veuillez recommencer...")
                 nom_societe.Text = ""
                 nom_societe.BackColor = Color.Red
-                Label133.Visible = True
                 adresse_societe.Text = ""
                 ville_societe.Text = ""
                 telephone_societe.Text = ""
                 mail_societe.Text = ""
                 contact_societe.Text = ""
+                Label133.Visible = True
                 nom_societe.Select(numero_offre.Text.Length, 0)
                 nom_societe.Focus()
                 Exit For
@@ -176,12 +176,12 @@ Partial Public Class Menu_Base
                 MessageBox.Show("Erreur:" + vbLf + "- Ce SOCIÉTÉ  existe déjà dans EMPLOI Suivi !" + vbLf + vbLf + "- Veuillez recommencer...")
                 nom_societe.Text = ""
                 nom_societe.BackColor = Color.Red
-                Label133.Visible = True
                 adresse_societe.Text = ""
                 ville_societe.Text = ""
                 telephone_societe.Text = ""
                 mail_societe.Text = ""
                 contact_societe.Text = ""
+                Label133.Visible = True
                 nom_societe.Select(numero_offre.Text.Length, 0)
                 nom_societe.Focus()
                 Exit For
@@ -213,12 +213,12 @@ Partial Public Class Menu_Base
                 MessageBox.Show("Erreur:" + vbLf + "- Ce SOCIÉTÉ  existe déjà dans EMPLOI Suivi !" + vbLf + vbLf + "- Veuillez recommencer...")
                 nom_societe.Text = ""
                 nom_societe.BackColor = Color.Red
-                Label133.Visible = True
                 adresse_societe.Text = ""
                 ville_societe.Text = ""
                 telephone_societe.Text = ""
                 mail_societe.Text = ""
                 contact_societe.Text = ""
+                Label133.Visible = True
                 nom_societe.Select(numero_offre.Text.Length, 0)
                 nom_societe.Focus()
                 Exit For
