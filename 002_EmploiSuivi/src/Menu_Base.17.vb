@@ -29,9 +29,10 @@ Partial Class Menu_Base
         Protected Overrides Sub OnRenderSeparator(ByVal e As ToolStripSeparatorRenderEventArgs)
             ' The base drawing runs first but is then fully covered by the blue fill below.
             MyBase.OnRenderSeparator(e)
-            Dim brush As Brush = New SolidBrush(Color.DodgerBlue)
-            Dim rect As New Rectangle(0, 0, e.Item.Width, e.Item.Height)
-            e.Graphics.FillRectangle(brush, rect)
+            Using brush As Brush = New SolidBrush(Color.DodgerBlue)
+                Dim rect As New Rectangle(0, 0, e.Item.Width, e.Item.Height)
+                e.Graphics.FillRectangle(brush, rect)
+            End Using
 
             ' A black row at y=3 over a white row at y=4 forms a two-pixel etched line. It starts
             ' 32 pixels in and runs to the right edge, so a 200-pixel item gets a 168-pixel line.
