@@ -143,6 +143,12 @@ Partial Public Class Menu_Base
                 ts = New TimeSpan(val_periode, 0, 0, 0)
                 change = origine.Add(ts)
 
+                Label12.Text = change
+
+                origine = change
+                ts = New TimeSpan(val_periode, 0, 0, 0)
+                change = origine.Add(ts)
+
                 Label22.Text = change
 
             End If
