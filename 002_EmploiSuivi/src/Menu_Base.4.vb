@@ -350,13 +350,13 @@ Code_1:
 
             End If
 
-            ' A site contact stores "Site" as its mail and jumps straight to saving. This skips
-            ' both the mail check and the offer-date check.
+            ' A site contact stores "Site" as its mail and goes on to the checks. "Site" passes
+            ' the mail check, and the offer-date check still applies.
             If contact_sur_site.Checked = True Then
 
                 mail_offre.Text = "Site"
 
-                GoTo Site
+                GoTo Suite_1
 
             End If
 
@@ -389,7 +389,7 @@ Suite_1:
 
                 MessageBox.Show("Erreur:" + vbLf + "- Vous n'avez pas Sélectionné de DATE d'OFFRE." + vbLf + vbLf + "- Veuillez recommencer...")
 
-                Label9.Text = ""
+                Label9.Text = "00/00/0000"
 
                 Label9.Focus()
 
