@@ -137,7 +137,7 @@ Partial Public Class OFFRES_Lister
                     ' general message.
                     If (couleur = "FFFFFF00") Then
 
-                        DataGridView1.Rows(e.RowIndex).Cells(9).ReadOnly = True
+                        DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).ReadOnly = True
 
                         My.Computer.Audio.Play("sons/679.wav")
 
@@ -415,7 +415,7 @@ Partial Public Class OFFRES_Lister
 
                     If (couleur = "FFFFFF00") Then
 
-                        DataGridView1.Rows(e.RowIndex).Cells(9).ReadOnly = True
+                        DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).ReadOnly = True
 
                         My.Computer.Audio.Play("sons/679.wav")
 
