@@ -24,9 +24,10 @@ Partial Public Class OFFRES_Lister
             MyBase.OnRenderSeparator(e)
             ' The solid fill paints over whatever the base renderer drew, so only the two lines
             ' below stay visible.
-            Dim paint As Brush = New SolidBrush(Color.DodgerBlue)
-            Dim paintArea As New Rectangle(0, 0, e.Item.Width, e.Item.Height)
-            e.Graphics.FillRectangle(paint, paintArea)
+            Using paint As Brush = New SolidBrush(Color.DodgerBlue)
+                Dim paintArea As New Rectangle(0, 0, e.Item.Width, e.Item.Height)
+                e.Graphics.FillRectangle(paint, paintArea)
+            End Using
 
             ' The line starts 32 pixels in and its width is cut by the same 32, so it always ends
             ' at the item's right edge.
