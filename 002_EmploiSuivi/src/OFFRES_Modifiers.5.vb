@@ -88,8 +88,8 @@ Partial Public Class OFFRES_Modifiers
                 DataGridView1.Item((ppcol), (pplig)).Value = "REFUS"
                 ' On inscrit un "/" dans le REFUS
                 If DataGridView1.Item((ppcol) - 2, (pplig)).Value <> "NON" Then DataGridView1.Item((ppcol) - 2, (pplig)).Value = "/"
-                ' In this case the third column is emptied ("") rather than closed with "/".
-                DataGridView1.Item((ppcol) + 2, (pplig)).Value = ""
+                ' On inscrit un "/" dans NON
+                DataGridView1.Item((ppcol) + 2, (pplig)).Value = "/"
             End If
             If nbr_relance = 2 And ppcol = 11 Then
                 DataGridView1.Item((ppcol), (pplig)).Value = "REFUS"
