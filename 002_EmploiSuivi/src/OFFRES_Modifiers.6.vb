@@ -81,6 +81,7 @@ Partial Public Class OFFRES_Modifiers
             Dim sbrush As Brush = New SolidBrush(Color.DodgerBlue)
             Dim rect As Rectangle = New Rectangle(0, 0, e.Item.Width, e.Item.Height)
             e.Graphics.FillRectangle(sbrush, rect)
+            sbrush.Dispose()
             ' The black line at y 3 and the white line at y 4 start at x 32 and run to the item's
             ' right edge. For a 200-pixel item, each line spans 168 pixels.
             Dim rectSeparator As Rectangle = New Rectangle(32, 3, e.Item.Width - 32, 1)
