@@ -382,9 +382,10 @@ fin_doc_refus:
 
         Protected Overrides Sub OnRenderSeparator(ByVal e As System.Windows.Forms.ToolStripSeparatorRenderEventArgs)
             MyBase.OnRenderSeparator(e)
-            Dim brush As New SolidBrush(Color.DodgerBlue)
-            Dim rec As New Rectangle(0, 0, e.Item.Width, e.Item.Height)
-            e.Graphics.FillRectangle(brush, rec)
+            Using brush As New SolidBrush(Color.DodgerBlue)
+                Dim rec As New Rectangle(0, 0, e.Item.Width, e.Item.Height)
+                e.Graphics.FillRectangle(brush, rec)
+            End Using
 
             ' The lines start at x = 32 to leave the image margin clear. The black line at y = 3
             ' over the white line at y = 4 draws an etched separator.
