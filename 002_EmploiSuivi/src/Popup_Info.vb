@@ -18,9 +18,8 @@ Public Class Popup_Info
         Else
 
         End If
-        ' Rises 2 px per tick and stops only on exact equality, so the start row and the stop row
-        ' must differ by an even number.
-        If Me.Location.Y <> Screen.PrimaryScreen.WorkingArea.Height - 160 Then
+        ' Rises 2 px per tick and stops once it reaches or passes the stop row.
+        If Me.Location.Y > Screen.PrimaryScreen.WorkingArea.Height - 160 Then
 
             Me.Location = New Point(
             x:=Me.Location.X,
