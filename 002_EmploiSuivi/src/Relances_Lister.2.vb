@@ -214,7 +214,7 @@ Partial Public Class Relances_Lister
                                         ' left cpt_date2 on that row, so these cells colour the
                                         ' row already shown instead of adding a second one.
                                         DataGridView1(cpt_couleurs - 1, cpt_date2).Style.BackColor = Color.DarkTurquoise
-                                        DataGridView1(cpt_couleurs, cpt_date2).Style.BackColor = Color.Yellow
+                                        DataGridView1(cpt_couleurs + 2, cpt_date2).Style.BackColor = Color.Yellow
 
                                     End If
                                 End If

@@ -102,6 +102,8 @@ Public Class RelancesSuivisSocietesTests
                    Assert.Equal(J(-4), of1.Cells(8).Value)
                    Assert.Equal(Color.DarkTurquoise, of1.Cells(7).Style.BackColor)
                    Assert.Equal(Color.DarkTurquoise, of1.Cells(9).Style.BackColor)
+                   ' À relancer aussi à sa date butoir : la case de la date butoir, colonne 12, en jaune.
+                   Assert.Equal(Color.Yellow, of1.Cells(12).Style.BackColor)
                    Dim of2 = Ligne(grille, "OF2")
                    Assert.Equal(Color.DarkTurquoise, of2.Cells(7).Style.BackColor)
                    Assert.Equal(Color.LightGray, of2.Cells(9).Style.BackColor)
