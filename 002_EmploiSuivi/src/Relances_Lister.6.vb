@@ -6,6 +6,7 @@ Partial Public Class Relances_Lister
     'EXPORT VERS EXCEL DU LISTING DES OFFRES
     '########################################
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles bt_relances_offres_export_excel.Click
+        Dim app_export As Object = Nothing
         Try
             TextBox1.Visible = True
             Dim i, ii As Integer
@@ -23,6 +24,7 @@ Partial Public Class Relances_Lister
             ProgressBar1.Visible = True
 
             app = CreateObject("Excel.Application")
+            app_export = app
             Classeur = app.WorkBooks.Add
 
             Feuille = Classeur.WorkSheets(1)
@@ -226,6 +228,8 @@ Partial Public Class Relances_Lister
                 .FooterMargin = app_printing.InchesToPoints(0.05)
 
             End With
+            app_printing.Quit()
+            app_printing = Nothing
             ProgressBar1.PerformStep()
             With Feuille.PageSetup
                 .LeftFooter = "&8&I&D / &T"
@@ -240,6 +244,7 @@ Partial Public Class Relances_Lister
             Feuille = Nothing
             Classeur = Nothing
             app = Nothing
+            app_export = Nothing
             ProgressBar1.PerformStep()
             TextBox1.Visible = False
             If son = 1 Then
@@ -257,6 +262,14 @@ Partial Public Class Relances_Lister
             FileOpen(1, "erreurs/log_Relances_Lister_03.txt", OpenMode.Output)
             Print(1, Resultat)
             FileClose(1)
+            If app_export IsNot Nothing Then
+                Try
+                    app_export.DisplayAlerts = False
+                    app_export.Quit()
+                Catch
+                End Try
+                app_export = Nothing
+            End If
             My.Computer.Audio.Play("sons/679.wav")
             Message_Erreur.erreur()
         End Try

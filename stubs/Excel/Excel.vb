@@ -47,6 +47,8 @@ Public Class Application
         End Set
     End Property
 
+    Public Property DisplayAlerts As Boolean
+
     Public Function InchesToPoints(Inches As Double) As Double
         Return Inches * 72
     End Function
