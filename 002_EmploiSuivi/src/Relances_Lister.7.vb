@@ -55,6 +55,10 @@ Partial Public Class Relances_Lister
             bt_relances_offres_fermer.Visible = True ' affiche le bouton
             MenuStrip1.Visible = True
         Catch ex As Exception
+            bt_relances_offres_export_excel.Visible = True ' affiche le bouton
+            bt_relances_offres_export_pdf.Visible = True
+            bt_relances_offres_fermer.Visible = True ' affiche le bouton
+            MenuStrip1.Visible = True
             Dim message_erreur_log As String = "Erreur dans le code : log_Relances_Lister_04   -   " & ex.ToString
             ' OpenMode.Output overwrites the file, so the log holds only the last error of this
             ' handler, under a path relative to the current directory.
@@ -95,6 +99,10 @@ Partial Public Class Relances_Lister
             duree = 8
             Call sauve_reussie_clignotement()
         Catch ex As Exception
+            bt_relances_offres_export_excel.Visible = True 'affiche le bouton
+            bt_relances_offres_export_pdf.Visible = True
+            bt_relances_offres_fermer.Visible = True 'affiche le bouton
+            MenuStrip1.Visible = True
             Dim message_erreur_log As String = "! Erreur dans le code : log_Relances_Lister_05 !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
             ' Each handler writes to its own log file, 05 here and 04 for the preview.
             FileOpen(1, "erreurs/log_Relances_Lister_05.txt", OpenMode.Output)
