@@ -448,6 +448,7 @@ Partial Public Class Relances_Lister
             ' image margin, so only the two lines below remain visible.
             Dim rectangle1 As System.Drawing.Rectangle = New System.Drawing.Rectangle(0, 0, e.Item.Width, e.Item.Height)
             e.Graphics.FillRectangle(myBrush, rectangle1)
+            myBrush.Dispose()
 
             ' The black line at y 3 and the white line at y 4 run from x 32 to the right edge, for
             ' example 32 to 199 on an item 200 wide.
