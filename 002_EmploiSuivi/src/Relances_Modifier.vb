@@ -1176,7 +1176,7 @@ Public Class Relances_Modifier
                     ' "000000" means the cell has no colour at all: Load never marked this reply
                     ' as due.
                     If haxcolor = "000000" Then
-                        DataGridView1.Rows(e.RowIndex).Cells(9).ReadOnly = True                                     ' Cellule en ReadOnly
+                        DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).ReadOnly = True                         ' Cellule en ReadOnly
                         My.Computer.Audio.Play("sons/679.wav")
                         MsgBox("Erreur:" + Chr(10) +
                                "- Vous ne pouvez pas Modifier cette Cellule ici:" + Chr(10) +
@@ -1370,7 +1370,7 @@ Public Class Relances_Modifier
                     Dim argb2 = cStyle2.ToArgb()                                                                    ' Séparer les valeurs RGB
                     Dim haxcolor As String = argb2.ToString("X6")                                                   ' Convertir en Hexadécimal ("X"= Hexa, 6 = Taille Mini).}
                     If haxcolor = "000000" Then
-                        DataGridView1.Rows(e.RowIndex).Cells(9).ReadOnly = True                                     ' Cellule en ReadOnly
+                        DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).ReadOnly = True                         ' Cellule en ReadOnly
                         My.Computer.Audio.Play("sons/679.wav")
                         MsgBox("Erreur:" + Chr(10) +
                                "- Vous ne pouvez pas Modifier cette Cellule ici:" + Chr(10) +
@@ -1918,6 +1918,7 @@ Public Class Relances_Modifier
             Dim backBrush As Brush = New SolidBrush(Color.DodgerBlue)
             Dim rect As New Rectangle(0, 0, e.Item.Width, e.Item.Height)
             e.Graphics.FillRectangle(backBrush, rect)
+            backBrush.Dispose()
             ' Black line at y = 3, with the white line under it at y = 4.
             Dim bounds As New Rectangle(32, 3, e.Item.Width - 32, 1) ' inner color
             e.Graphics.FillRectangle(Brushes.Black, bounds)
