@@ -6,9 +6,10 @@ Partial Public Class SUIVIS_Lister
     Inherits System.Windows.Forms.Form
 
     Private Sub bt_lister_offres_export_excel_Click(sender As Object, e As EventArgs) Handles bt_lister_suivis_export_excel.Click
+        Dim xlapp As Object = Nothing
         Try
             TextBox1.Visible = True
-            Dim xlapp, xlwkb, xlsheet, doc
+            Dim xlwkb, xlsheet, doc
             Dim i, j, col_n, numl As Integer
             Dim titres As String
 
@@ -227,6 +228,8 @@ Partial Public Class SUIVIS_Lister
                 .HeaderMargin = xlapp2.InchesToPoints(0.05)
                 .FooterMargin = xlapp2.InchesToPoints(0.05)
             End With
+            xlapp2.Quit()
+            xlapp2 = Nothing
             ProgressBar1.PerformStep()
             With xlsheet.PageSetup
                 .LeftFooter = "&8&I&D / &T"
@@ -252,6 +255,14 @@ Partial Public Class SUIVIS_Lister
             sauve_reussie_clignotement()
             ProgressBar1.Visible = False
         Catch ex As Exception
+            If xlapp IsNot Nothing Then
+                Try
+                    xlapp.DisplayAlerts = False
+                    xlapp.Quit()
+                Catch
+                End Try
+                xlapp = Nothing
+            End If
             Dim message_erreur As String = "! Erreur dans le code : log_Lister_Suivis_03 !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString
             ' Output mode replaces the previous log each time. The path is relative to the current
             ' directory, so the erreurs folder must exist, or FileOpen throws out of this Catch.
