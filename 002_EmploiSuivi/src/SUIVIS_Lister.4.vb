@@ -37,6 +37,10 @@ Partial Public Class SUIVIS_Lister
             Me.MenuStrip1.Visible = True
 
         Catch ex As Exception
+            Me.bt_lister_suivis_export_excel.Visible = True ' bouton export excel    
+            Me.bt_lister_suivis_export_pdf.Visible = True ' bouton export pdf
+            Me.bt_modif_suivis_fermer.Visible = True ' bouton fermer
+            Me.MenuStrip1.Visible = True
             Dim result As String = "Erreur dans le code : log_Lister_Suivis_04" & "   -   " & ex.ToString()
 
             ' OpenMode.Output replaces the file each time, so only the last error from the preview
@@ -82,6 +86,10 @@ Partial Public Class SUIVIS_Lister
             Call sauve_reussie_clignotement()
 
         Catch ex As Exception
+            Me.bt_lister_suivis_export_excel.Visible = True ' bouton export excel    
+            Me.bt_lister_suivis_export_pdf.Visible = True ' bouton export pdf
+            Me.bt_modif_suivis_fermer.Visible = True ' bouton fermer
+            Me.MenuStrip1.Visible = True
             Dim result As String = "! " & "Erreur dans le code : log_Lister_Suivis_05" & " !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString()
 
             ' OpenMode.Output replaces the file each time, so only the last print error is kept.
