@@ -9,11 +9,12 @@ Partial Public Class SUIVIS_Lister
     Inherits System.Windows.Forms.Form
 
     Private Sub ExportExcelToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExportExcelToolStripMenuItem.Click
+        Dim xlApp As Object = Nothing
         Try
             Dim _
                 ii As Integer,
                 xlCelluleArrière As System.Drawing.Color,
-                couleur_arriere_plan As String, xlApp As Object, xlClasseur As Object, xlfeuille As Object,
+                couleur_arriere_plan As String, xlClasseur As Object, xlfeuille As Object,
                 Plage_Cellules As String, Hydre_A_1 As String, Hydre_A_2 As String, premiere_cellule As String,
                 derniere_cellule As String, HautCellules As Single
             TextBox1.Visible = True
@@ -117,7 +118,7 @@ Partial Public Class SUIVIS_Lister
                                         If IsDate(DataGridView1.Rows(ii - 1).Cells(Cellule).Value) Then
                                             .cells(ii + 3, jj + 1) = CDate(DataGridView1.Rows(ii - 1).Cells(Cellule).Value)
                                         Else
-                                            .cells(ii + 3, Cellule + 1).NumberFormat = "@"
+                                            .cells(ii + 3, jj + 1).NumberFormat = "@"
                                             .cells(ii + 3, jj + 1) = DataGridView1.Rows(ii - 1).Cells(Cellule).Value
                                         End If
                                         xlCelluleArrière = DataGridView1.Rows(ii - 1).Cells(Cellule).Style.BackColor
@@ -216,6 +217,8 @@ Partial Public Class SUIVIS_Lister
                 .HeaderMargin = xlAppli.InchesToPoints(0.05)
                 .FooterMargin = xlAppli.InchesToPoints(0.05)
             End With
+            xlAppli.Quit()
+            xlAppli = Nothing
 
             ProgressBar1.PerformStep()
             With xlfeuille.PageSetup
@@ -240,6 +243,13 @@ Partial Public Class SUIVIS_Lister
             Fonction_CLIGNO_sauvegarde_reussie.sauve_reussie_clignotement()
             ProgressBar1.Visible = False
         Catch ex As Exception
+            If xlApp IsNot Nothing Then
+                xlApp.DisplayAlerts = False
+                xlApp.Quit()
+                xlApp = Nothing
+            End If
+            ProgressBar1.Visible = False
+            TextBox1.Visible = False
             Dim ecrire As String = "! Erreur dans le code : log_Lister_Suivis_06 !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
             ' OpenMode.Output overwrites the file, so only the last error is kept. The path is
             ' relative to the current directory.
