@@ -459,6 +459,7 @@ Partial Public Class SUIVIS_Lister
             Dim brush As Brush = New SolidBrush(Color.DodgerBlue)
             Dim menuRectangle = New Rectangle(0, 0, e.Item.Width, e.Item.Height)
             e.Graphics.FillRectangle(brush, menuRectangle)
+            brush.Dispose()
 
             ' The separator is drawn as a black 1-pixel line at y = 3 with a white one under it at
             ' y = 4. Both start 32 pixels from the left and run to the right edge. For example, a
