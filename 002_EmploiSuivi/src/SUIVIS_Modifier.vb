@@ -486,6 +486,7 @@ Public Class SUIVIS_Modifier
     ''' </summary>
     Private Sub DataGridView1_CellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridView1.CellMouseDown
 
+        If e.RowIndex = -1 Or e.ColumnIndex = -1 Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             If e.ColumnIndex = 0 Then
                 ' Setting CurrentCell first makes CurrentRow the clicked row.
@@ -1184,7 +1185,7 @@ DataGridView1.Rows(e.RowIndex).Cells(11).Value = "REFUS" Then
         If RadioButton_refus.Checked = True Then
             ' nbr_relance is the value read in Load, not the one CellClick reads again. REFUS
             ' blanks the later reminders with "/" and clears an earlier answer unless it is NON.
-            ' For example, nbr_relance 2 and column 9 give REFUS in 9, "/" in 7 unless NON, and ""
+            ' For example, nbr_relance 2 and column 9 give REFUS in 9, "/" in 7 unless NON, and "/"
             ' in 11.
             If nbr_relance = 1 And ppcol = 7 Then
                 DataGridView1.Item(ppcol, pplig).Value = "REFUS"
@@ -1203,7 +1204,7 @@ DataGridView1.Rows(e.RowIndex).Cells(11).Value = "REFUS" Then
             If nbr_relance = 2 And ppcol = 9 Then
                 DataGridView1.Item(ppcol, pplig).Value = "REFUS"
                 If DataGridView1.Item(ppcol - 2, pplig).Value <> "NON" Then DataGridView1.Item(ppcol - 2, pplig).Value = "/"
-                DataGridView1.Item(ppcol + 2, pplig).Value = ""
+                DataGridView1.Item(ppcol + 2, pplig).Value = "/"
             End If
             If nbr_relance = 2 And ppcol = 11 Then
                 DataGridView1.Item(ppcol, pplig).Value = "REFUS"
@@ -1493,6 +1494,7 @@ DataGridView1.Rows(e.RowIndex).Cells(11).Value = "REFUS" Then
             Dim fond As Brush = New SolidBrush(Color.DodgerBlue)
             Dim rect As New Rectangle(0, 0, e.Item.Width, e.Item.Height)
             e.Graphics.FillRectangle(fond, rect)
+            fond.Dispose()
             Dim ligne_noire As New Rectangle(32, 3, e.Item.Width - 32, 1)
             e.Graphics.FillRectangle(Brushes.Black, ligne_noire)
             Dim ligne_blanche As New Rectangle(32, 4, e.Item.Width - 32, 1)
