@@ -41,10 +41,11 @@ Public Class a_propos
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles bt_propos_info_system.Click
-        Dim p As New Process
-        ' Indique le programme à exécuter 
-        p.StartInfo.FileName = "sys_info.exe"
-        p.Start()
+        Using p As New Process
+            ' Indique le programme à exécuter 
+            p.StartInfo.FileName = "sys_info.exe"
+            p.Start()
+        End Using
     End Sub
 
     Private Sub Panel3_Paint(sender As Object, e As PaintEventArgs) Handles Panel3.Paint
