@@ -23,6 +23,7 @@ Module FONCTION_DOC_OUI_Lire
                 cpt_doc_oui = 0
             End If
         Catch ex As Exception
+            FileClose(1)
             Dim e As String = "! Erreur dans le code : log_Fonction_Doc_Oui_Lire  !" + vbNewLine + vbNewLine + "Description :" + vbNewLine + ex.ToString
             FileOpen(1, "erreurs/log_Fonction_offres_charger.txt", OpenMode.Output)
             Print(1, e)

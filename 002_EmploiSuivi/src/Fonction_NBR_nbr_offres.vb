@@ -74,6 +74,7 @@ fin:        chargement_offres()
                 End If
             Next cpt
         Catch ex As Exception
+            FileClose(1)
             Dim aa As String
             aa = "! Erreur dans le code : log_Fonction_nbr_offres !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
             FileOpen(1, "erreurs/log_Fonction_nbr_offres.txt", OpenMode.Output)

@@ -284,6 +284,7 @@ Module Fonction_NBR_nbr_relances
 
 
         Catch ex As Exception
+            FileClose(1)
 
             ' ex.ToString adds the stack trace to the message.
             Dim message_err As String = "! Erreur dans le code : log_Fonction_nbr_relances !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString

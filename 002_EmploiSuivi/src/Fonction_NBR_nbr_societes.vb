@@ -54,6 +54,7 @@ Module Fonction_NBR_nbr_societes
             FileClose(1)
 
         Catch ex As Exception
+            FileClose(1)
 
             Dim log_erreur As String = "! Erreur dans le code : log_Fonction_nbr_societes !" & vbCrLf & vbCrLf & "Description :" & vbCrLf & ex.ToString()
 

@@ -20,6 +20,7 @@ Module Fonction_SOCIETES_charger
                     tout = ""
                 End If
         Catch ex As Exception
+            FileClose(1)
             Dim aa As String
             aa = "! Erreur dans le code : log_Fonction_societe_charger !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
             ' Output mode overwrites the log, so only the latest error is kept.

@@ -14,6 +14,7 @@ Module Fonction_offres_charger
             ' empty file leaves -1.
             cpt = i
         Catch ex As Exception
+            FileClose(1)
             Dim str1 As String = "! Erreur dans le code : log_Fonction_offres_charger !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
             FileOpen(1, "erreurs/log_Fonction_offres_charger.txt", OpenMode.Output)
             Print(1, str1)
