@@ -656,13 +656,12 @@ Partial Public Class Menu_Base
                 nom_societe.Text = ""
                 nom_societe.BackColor = Color.Red
 
-                Label133.Visible = True
-
                 adresse_societe.Text = ""
                 ville_societe.Text = ""
                 telephone_societe.Text = ""
                 mail_societe.Text = ""
                 contact_societe.Text = ""
+                Label133.Visible = True
 
                 nom_societe.Select(numero_offre.Text.Length, 0)
                 nom_societe.Focus()
@@ -715,8 +714,6 @@ Partial Public Class Menu_Base
                 nom_societe.Text = ""
                 nom_societe.BackColor = Color.Red
 
-                Label133.Visible = True
-
                 adresse_societe.Text = ""
                 ville_societe.Text = ""
                 ' Clearing these boxes raises their own TextChanged handlers, which run the check
@@ -724,6 +721,7 @@ Partial Public Class Menu_Base
                 telephone_societe.Text = ""
                 mail_societe.Text = ""
                 contact_societe.Text = ""
+                Label133.Visible = True
 
                 nom_societe.Select(numero_offre.Text.Length, 0)
                 nom_societe.Focus()
@@ -772,13 +770,12 @@ Partial Public Class Menu_Base
                 nom_societe.Text = ""
                 nom_societe.BackColor = Color.Red
 
-                Label133.Visible = True
-
                 adresse_societe.Text = ""
                 ville_societe.Text = ""
                 telephone_societe.Text = ""
                 mail_societe.Text = ""
                 contact_societe.Text = ""
+                Label133.Visible = True
 
                 nom_societe.Select(numero_offre.Text.Length, 0)
                 nom_societe.Focus()
@@ -831,13 +828,12 @@ Partial Public Class Menu_Base
                 nom_societe.Text = ""
                 nom_societe.BackColor = Color.Red
 
-                Label133.Visible = True
-
                 adresse_societe.Text = ""
                 ville_societe.Text = ""
                 telephone_societe.Text = ""
                 mail_societe.Text = ""
                 contact_societe.Text = ""
+                Label133.Visible = True
 
                 nom_societe.Select(numero_offre.Text.Length, 0)
                 nom_societe.Focus()
