@@ -17,6 +17,8 @@ Partial Public Class SUIVIS_Lister
     ''' </summary>
     Private Sub DataGridView1_CellMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridView1.CellMouseDown
 
+        If e.RowIndex = -1 Or e.ColumnIndex = -1 Then Exit Sub
+
         ' Click bouton droit de la sourie.
         If e.Button = MouseButtons.Right Then
 
