@@ -52,6 +52,7 @@ Public Class Relances_Infos
             Dim b As Brush = New SolidBrush(Color.DodgerBlue)
             Dim rect As New Rectangle(0, 0, e.Item.Width, e.Item.Height)
             e.Graphics.FillRectangle(b, rect)
+            b.Dispose()
             ' A black row at y=3 and a white row at y=4 form a two-pixel etched line. It starts 32
             ' pixels in from the left edge.
             Dim r As Rectangle = New Rectangle(32, 3, e.Item.Width - 32, 1)

@@ -831,6 +831,7 @@ Public Class SOCIETES_Lister
             Dim fond As Brush = New SolidBrush(Color.DodgerBlue)
             Dim rect As New System.Drawing.Rectangle(0, 0, e.Item.Width, e.Item.Height)
             e.Graphics.FillRectangle(fond, rect)
+            fond.Dispose()
             Dim ligneNoire As New System.Drawing.Rectangle(32, 3, e.Item.Width - 32, 1)
             e.Graphics.FillRectangle(Brushes.Black, ligneNoire)
             Dim ligneBlanche As New System.Drawing.Rectangle(32, 4, e.Item.Width - 32, 1)
