@@ -8,6 +8,7 @@ Partial Public Class OFFRES_Lister
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles bt_lister_offres_export_excel.Click
 
+        Dim appExcel As Object = Nothing
         Try
             TextBox1.Visible = True
             Dim i As Integer = 0
@@ -19,7 +20,7 @@ Partial Public Class OFFRES_Lister
             ProgressBar1.Step = 6
             ProgressBar1.Style = ProgressBarStyle.Continuous
             ProgressBar1.Visible = True
-            Dim appExcel, oWB, oSheet
+            Dim oWB, oSheet
             appExcel = CreateObject("Excel.Application")
             oWB = appExcel.WorkBooks.Add
             oSheet = oWB.WorkSheets(1)
@@ -235,6 +236,10 @@ Partial Public Class OFFRES_Lister
             ProgressBar1.Visible = False
 
         Catch ex As Exception
+            If appExcel IsNot Nothing AndAlso Not appExcel.Visible Then
+                appExcel.DisplayAlerts = False
+                appExcel.Quit()
+            End If
             Dim essai As String = "! Erreur dans le code : log_Lister_Offres_02 !" + vbNewLine + vbNewLine + "Description :" + vbNewLine + ex.ToString
             ' File number 1 in Output mode overwrites the log on each error. The erreurs folder
             ' must already exist under the current directory.

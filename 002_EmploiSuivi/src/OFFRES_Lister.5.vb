@@ -17,6 +17,7 @@ Partial Public Class OFFRES_Lister
         ' Exports the grid to a new Excel workbook with the name in A1, headers on row 3 and data
         ' from row 4, then adds borders, the legend image, page setup and footers. Any exception
         ' is written to the error log instead of propagating.
+        Dim oExcel As Object = Nothing
         Try
             TextBox1.Visible = True
 
@@ -32,7 +33,6 @@ Partial Public Class OFFRES_Lister
             ProgressBar1.Visible = True
 
             ' ajouter Excel
-            Dim oExcel As Object
             Dim oBook As Object
             Dim oSheet As Object
             oExcel = CreateObject("Excel.Application")
@@ -315,6 +315,10 @@ suivant2:
             ProgressBar1.Visible = False
             Exit Sub
         Catch ex As Exception
+            If oExcel IsNot Nothing AndAlso Not oExcel.Visible Then
+                oExcel.DisplayAlerts = False
+                oExcel.Quit()
+            End If
             Dim texte As String = "! Erreur dans le code : log_Lister_Offres_06 !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
             ' Output mode truncates the file, so the log keeps only the latest error, and file
             ' number 1 must not already be open.

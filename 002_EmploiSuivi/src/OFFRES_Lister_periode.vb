@@ -95,9 +95,10 @@ Public Class OFFRES_Lister_periode
     End Function
 
     Private Sub Export_Excel_Click(sender As Object, e As EventArgs) Handles bt_lister_offres_export_excel.Click, ExportExcelToolStripMenuItem.Click
+        Dim appExcel As Object = Nothing
         Try
             TextBox1.Visible = True
-            Dim appExcel, oWB, oSheet
+            Dim oWB, oSheet
             appExcel = CreateObject("Excel.Application")
             oWB = appExcel.WorkBooks.Add
             oSheet = oWB.WorkSheets(1)
@@ -133,6 +134,10 @@ Public Class OFFRES_Lister_periode
             duree = 8
             sauve_reussie_clignotement()
         Catch ex As Exception
+            If appExcel IsNot Nothing AndAlso Not appExcel.Visible Then
+                appExcel.DisplayAlerts = False
+                appExcel.Quit()
+            End If
             Dim description_erreur As String = "! Erreur dans le code : log_Lister_Offres_periode_02 !" + vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
             FileOpen(1, "erreurs/log_Lister_Offres_periode_02.txt", OpenMode.Output)
             Print(1, description_erreur)

@@ -232,6 +232,7 @@ Public Class SOCIETES_Lister
     ''' headers in row 3 and data from row 4.
     ''' </summary>
     Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles bt_lister_societes_export_excel.Click
+        Dim xlsApp As Object = Nothing
         Try
             TextBox5.Visible = True
             ProgressBar1.Minimum = 0
@@ -244,7 +245,6 @@ Public Class SOCIETES_Lister
             ProgressBar1.Style = ProgressBarStyle.Continuous
             ProgressBar1.Visible = True
 
-            Dim xlsApp As Object
             Dim xlsBook As Object
             Dim xlsSheet As Object
 
@@ -368,6 +368,10 @@ Public Class SOCIETES_Lister
             sauve_reussie_clignotement()
             ProgressBar1.Visible = False
         Catch ex As Exception
+            If xlsApp IsNot Nothing AndAlso Not xlsApp.Visible Then
+                xlsApp.DisplayAlerts = False
+                xlsApp.Quit()
+            End If
             Dim msg As String = "! Erreur dans le code : log_Societe_Lister_03 !" + vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString
             FileOpen(1, "erreurs/log_Societe_Lister_03.txt", OpenMode.Output)
             Print(1, msg)
@@ -575,6 +579,7 @@ Public Class SOCIETES_Lister
     ''' earlier.
     ''' </summary>
     Private Sub ExportExcelToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ExportExcelToolStripMenuItem.Click
+        Dim xlsApp As Object = Nothing
         Try
             TextBox5.Visible = True
             ProgressBar1.Minimum = 0
@@ -583,7 +588,6 @@ Public Class SOCIETES_Lister
             ProgressBar1.Style = ProgressBarStyle.Continuous
             ProgressBar1.Visible = True
 
-            Dim xlsApp As Object
             Dim xlsBook As Object
             Dim xlsSheet As Object
 
@@ -696,6 +700,10 @@ Public Class SOCIETES_Lister
             sauve_reussie_clignotement()
             ProgressBar1.Visible = False
         Catch ex As Exception
+            If xlsApp IsNot Nothing AndAlso Not xlsApp.Visible Then
+                xlsApp.DisplayAlerts = False
+                xlsApp.Quit()
+            End If
             Dim msg As String = "! Erreur dans le code : log_Societe_Lister_07 !" + vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString
             FileOpen(1, "erreurs/log_Societe_Lister_07.txt", OpenMode.Output)
             Print(1, msg)
