@@ -1,11 +1,11 @@
 Imports System.Drawing
 
 ''' <summary>
-''' Les cinq fenêtres de l'issue 6, ouvertes par leurs appelants : Nouvel Utilisateur (refus),
+''' Cinq fenêtres annexes, ouvertes par leurs appelants : Nouvel Utilisateur (refus),
 ''' Recherche des offres, Offres d'une période, Statistiques, rappel des Dons.
 ''' </summary>
 <Collection("Ui")>
-Public Class NouvellesFormesTests
+Public Class FenetresAnnexesTests
 
     Private Const Code As String = "ABCD1234"
 
