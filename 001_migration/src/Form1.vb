@@ -34,7 +34,7 @@ Public Class Form1
 
         Dim Dossier_Migrer As String = ""
         Dim Dossier_destinaire As String
-        Dim Icodat As String = ""
+        Dim Nom_Dossier As String = ""
 
         Dossier_destinaire = My.Settings.Dossier_Installation & "/"
 
@@ -55,9 +55,9 @@ Public Class Form1
 
         ' The folder must end with exactly "EMPLOI Suivi", case included. For example, "C:\Program
         ' Files (x86)\EMPLOI Suivi" passes, but a path ending in a backslash does not.
-        Icodat = Dossier_Migrer.Substring(Dossier_Migrer.Length - 12, 12)
+        Nom_Dossier = Dossier_Migrer.Substring(Dossier_Migrer.Length - 12, 12)
 
-        If Icodat <> "EMPLOI Suivi" Then
+        If Nom_Dossier <> "EMPLOI Suivi" Then
             MsgBox("ATTENTION:       " & Chr(10) &
                    "- ERREUR sur le Dossier Choisi:" & Chr(10) &
                    "    * Vous n'avez pas choisi le bon Dossier d'EMPLOI Suivi !!!" & Chr(10) &

@@ -15,7 +15,7 @@ Partial Public Class SUIVIS_Lister
                 ii As Integer,
                 xlCelluleArrière As System.Drawing.Color,
                 couleur_arriere_plan As String, xlClasseur As Object, xlfeuille As Object,
-                Plage_Cellules As String, Hydre_A_1 As String, Hydre_A_2 As String, premiere_cellule As String,
+                Plage_Cellules As String, Plage_Tableau As String, premiere_cellule As String,
                 derniere_cellule As String, HautCellules As Single
             TextBox1.Visible = True
             Dim _
@@ -153,8 +153,8 @@ Partial Public Class SUIVIS_Lister
             If nbr_relance = 2 Then
                 derniere_cellule = "M" & (3 + DataGridView1.RowCount) & ""
             End If
-            Hydre_A_1 = premiere_cellule & ":" & derniere_cellule
-            With xlfeuille.Range(Hydre_A_1)
+            Plage_Tableau = premiere_cellule & ":" & derniere_cellule
+            With xlfeuille.Range(Plage_Tableau)
                 With .Borders(Microsoft.Office.Interop.Excel.XlBordersIndex.xlEdgeLeft)
                     .LineStyle = Microsoft.Office.Interop.Excel.XlLineStyle.xlContinuous
                     .ColorIndex = 0
