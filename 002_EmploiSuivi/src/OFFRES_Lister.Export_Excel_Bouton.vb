@@ -236,10 +236,7 @@ Partial Public Class OFFRES_Lister
             ProgressBar1.Visible = False
 
         Catch ex As Exception
-            If appExcel IsNot Nothing AndAlso Not appExcel.Visible Then
-                appExcel.DisplayAlerts = False
-                appExcel.Quit()
-            End If
+            quitter_excel_cache(appExcel)
             Dim essai As String = "! Erreur dans le code : log_Lister_Offres_02 !" + vbNewLine + vbNewLine + "Description :" + vbNewLine + ex.ToString
             ' File number 1 in Output mode overwrites the log on each error. The erreurs folder
             ' must already exist under the current directory.

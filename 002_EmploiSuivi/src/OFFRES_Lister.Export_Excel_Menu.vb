@@ -315,10 +315,7 @@ suivant2:
             ProgressBar1.Visible = False
             Exit Sub
         Catch ex As Exception
-            If oExcel IsNot Nothing AndAlso Not oExcel.Visible Then
-                oExcel.DisplayAlerts = False
-                oExcel.Quit()
-            End If
+            quitter_excel_cache(oExcel)
             Dim texte As String = "! Erreur dans le code : log_Lister_Offres_06 !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
             ' Output mode truncates the file, so the log keeps only the latest error, and file
             ' number 1 must not already be open.

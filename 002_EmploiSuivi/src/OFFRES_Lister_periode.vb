@@ -134,10 +134,7 @@ Public Class OFFRES_Lister_periode
             duree = 8
             sauve_reussie_clignotement()
         Catch ex As Exception
-            If appExcel IsNot Nothing AndAlso Not appExcel.Visible Then
-                appExcel.DisplayAlerts = False
-                appExcel.Quit()
-            End If
+            quitter_excel_cache(appExcel)
             Dim description_erreur As String = "! Erreur dans le code : log_Lister_Offres_periode_02 !" + vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
             FileOpen(1, "erreurs/log_Lister_Offres_periode_02.txt", OpenMode.Output)
             Print(1, description_erreur)

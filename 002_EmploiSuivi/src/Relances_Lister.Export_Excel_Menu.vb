@@ -387,10 +387,7 @@ Partial Public Class Relances_Lister
             ProgressBar1.Visible = False
 
         Catch ex As Exception
-            If Excel IsNot Nothing AndAlso Not Excel.Visible Then
-                Excel.DisplayAlerts = False
-                Excel.Quit()
-            End If
+            quitter_excel_cache(Excel)
 
             Dim mes As String = "! Erreur dans le code : log_Relances_Lister_06 !" + _
                   vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString()

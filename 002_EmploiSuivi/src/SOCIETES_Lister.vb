@@ -368,10 +368,7 @@ Public Class SOCIETES_Lister
             sauve_reussie_clignotement()
             ProgressBar1.Visible = False
         Catch ex As Exception
-            If xlsApp IsNot Nothing AndAlso Not xlsApp.Visible Then
-                xlsApp.DisplayAlerts = False
-                xlsApp.Quit()
-            End If
+            quitter_excel_cache(xlsApp)
             Dim msg As String = "! Erreur dans le code : log_Societe_Lister_03 !" + vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString
             FileOpen(1, "erreurs/log_Societe_Lister_03.txt", OpenMode.Output)
             Print(1, msg)
@@ -700,10 +697,7 @@ Public Class SOCIETES_Lister
             sauve_reussie_clignotement()
             ProgressBar1.Visible = False
         Catch ex As Exception
-            If xlsApp IsNot Nothing AndAlso Not xlsApp.Visible Then
-                xlsApp.DisplayAlerts = False
-                xlsApp.Quit()
-            End If
+            quitter_excel_cache(xlsApp)
             Dim msg As String = "! Erreur dans le code : log_Societe_Lister_07 !" + vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString
             FileOpen(1, "erreurs/log_Societe_Lister_07.txt", OpenMode.Output)
             Print(1, msg)
