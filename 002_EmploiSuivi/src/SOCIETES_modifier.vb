@@ -280,16 +280,16 @@ Public Class SOCIETES_modifier
                 For i = 0 To cpt Step 6
                     'Vérifie qu'il n'y a pas une case vide
                     If data(i) = "" Then
-                        Exit Sub
+                        Continue For
                     End If
                     ii = ii + 1
                     ' Writes the edited company back into the offer grid: name (column 0), contact
                     ' (5) and mail (4) into three adjacent offer columns.
                     If data(i) = OFFRES_Modifiers.DataGridView1.Rows(spplig).Cells(sppcol).Value Then
                         'Modifie l'offre sélectionnée
-                        OFFRES_Modifiers.DataGridView1.Rows(spplig).Cells(sppcol).Value = DataGridView1.Item(0, pplig).Value.ToString
-                        OFFRES_Modifiers.DataGridView1.Rows(spplig).Cells(sppcol + 1).Value = DataGridView1.Item(5, pplig).Value.ToString
-                        OFFRES_Modifiers.DataGridView1.Rows(spplig).Cells(sppcol + 2).Value = DataGridView1.Item(4, pplig).Value.ToString
+                        OFFRES_Modifiers.DataGridView1.Rows(spplig).Cells(sppcol).Value = DataGridView1.Item(0, ligne_a_modifier).Value.ToString
+                        OFFRES_Modifiers.DataGridView1.Rows(spplig).Cells(sppcol + 1).Value = DataGridView1.Item(5, ligne_a_modifier).Value.ToString
+                        OFFRES_Modifiers.DataGridView1.Rows(spplig).Cells(sppcol + 2).Value = DataGridView1.Item(4, ligne_a_modifier).Value.ToString
                     End If
                 Next
 
@@ -336,13 +336,20 @@ Public Class SOCIETES_modifier
                 jj = -1
                 pplig = 0
                 Dim ligne As String
+                ' k is the file slot of the row's cell: the records with an empty name, which Load
+                ' does not show, are stepped over and keep their place.
+                Dim k As Integer = -1
                 For i = 0 To cpt_modif_offres
                     jj = jj + 1
                     If jj = 6 Then
                         jj = 0
                         pplig += 1
                     End If
-                    data(i) = DataGridView1(jj, pplig).Value.ToString
+                    k = k + 1
+                    Do While jj = 0 And data(k) = ""
+                        k = k + 6
+                    Loop
+                    data(k) = DataGridView1(jj, pplig).Value.ToString
                 Next
 
                 tout = ""

@@ -183,7 +183,9 @@ Public Class OffresTests
                    Assert.Equal("Commercial", Offre("B2")(2))
                    Assert.Equal("Commercial", File.ReadAllLines(Fichier(Code, "_metiers.fic"))(0))
 
-                   ' La société de l'offre : son contact changé dans la ligne de la société.
+                   ' La société de l'offre : son contact changé dans la ligne de la société, puis un clic
+                   ' refusé sur une autre ligne ; le fichier a aussi une société sans nom.
+                   File.AppendAllLines(Fichier(Code, "_societes.fic"), {"/", "3 rue Basse", "Nice", "/", "/", "/"})
                    menu.ToolStripMenuItem7.PerformClick()
                    grille = Formes.OFFRES_Modifiers.DataGridView1
                    Cliquer(grille, 4, Ligne(grille, "B2"))
@@ -192,8 +194,10 @@ Public Class OffresTests
                    Assert.Equal(Color.Tomato, societes.Rows(bolt).DefaultCellStyle.BackColor)
                    societes.Rows(bolt).Cells(5).Value = "Mme Perrin"
                    Cliquer(societes, 5, bolt)
+                   Cliquer(societes, 5, Ligne(societes, "Acme"))
+                   Assert.Contains(Ui.Messages, Function(m) m.Contains("Vous ne pouvez pas Modifier cette Cellule"))
                    Formes.SOCIETES_modifier.bt_modifier_societes_sauver.PerformClick()
-                   Assert.Equal({"Bolt", "2 rue Haute", "Lyon", "0401020304", "rh@exemple.fr", "Mme Perrin"}, File.ReadAllLines(Fichier(Code, "_societes.fic")).Skip(6))
+                   Assert.Equal({"Bolt", "2 rue Haute", "Lyon", "0401020304", "rh@exemple.fr", "Mme Perrin", "/", "3 rue Basse", "Nice", "/", "/", "/"}, File.ReadAllLines(Fichier(Code, "_societes.fic")).Skip(6))
                    Assert.True(Formes.OFFRES_Modifiers.bt_modifier_offres_sauver.Visible)
                    Formes.OFFRES_Modifiers.bt_modifier_offres_sauver.PerformClick()
 
