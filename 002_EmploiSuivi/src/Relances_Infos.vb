@@ -649,8 +649,8 @@ Public Class Relances_Infos
             Dim compteur_lecteur = 0
             Dim document As New PdfSharp.Pdf.PdfDocument()
             document.Info.Title = "Text File to PDF"
-            ' Only one page is created. At 10 points per line, an A4 page of 842 points holds
-            ' about 84 lines. Later lines are drawn below its bottom edge.
+            ' At 10 points per line, an A4 page of 842 points holds 84 lines; the next line starts
+            ' a new page.
             Dim page As PdfSharp.Pdf.PdfPage = document.AddPage()
             Dim graphics As PdfSharp.Drawing.XGraphics = PdfSharp.Drawing.XGraphics.FromPdfPage(page)
             If PdfSharp.Fonts.GlobalFontSettings.FontResolver Is Nothing Then PdfSharp.Fonts.GlobalFontSettings.FontResolver = New ResolveurPolices()
@@ -662,6 +662,11 @@ Public Class Relances_Infos
 
                 If ligne Is Nothing Then Exit Do
 
+                If compteur_lecteur + 10 > page.Height.Point Then
+                    page = document.AddPage()
+                    graphics = PdfSharp.Drawing.XGraphics.FromPdfPage(page)
+                    compteur_lecteur = 0
+                End If
                 graphics.DrawString(ligne, font, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(10, compteur_lecteur,
                                page.Width.Point, page.Height.Point), PdfSharp.Drawing.XStringFormats.TopLeft)
 
@@ -737,6 +742,11 @@ Public Class Relances_Infos
 
                 If ligne Is Nothing Then Exit Do
 
+                If compteur_lecteur + 10 > page.Height.Point Then
+                    page = document.AddPage()
+                    graphics = PdfSharp.Drawing.XGraphics.FromPdfPage(page)
+                    compteur_lecteur = 0
+                End If
                 graphics.DrawString(ligne, font, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(10, compteur_lecteur,
                                page.Width.Point, page.Height.Point), PdfSharp.Drawing.XStringFormats.TopLeft)
 

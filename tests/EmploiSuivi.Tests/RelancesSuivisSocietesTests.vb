@@ -91,6 +91,26 @@ Public Class RelancesSuivisSocietesTests
                End Sub)
     End Sub
 
+    ''' <summary>Plus de relances qu'une page n'a de lignes : le PDF continue sur une autre page.</summary>
+    <Fact>
+    Public Sub Relances_nombreuses_exportees_en_PDF_sur_plusieurs_pages()
+        Ui.Run(Sub()
+                   Dim menu = Compte("1")
+                   For n = 3 To 9
+                       SaisirOffre(menu, "OF" & n, "Indeed", "Comptable", "Acme", Date.Today.AddDays(-7))
+                   Next
+                   menu.HomeToolStripMenuItem.PerformClick()
+                   menu.bt_relances.PerformClick()
+                   Assert.Equal(17, Formes.Relances_Infos.RichTextBox1.Text.Split({"N° Offre : "}, StringSplitOptions.None).Length - 1)
+                   Formes.Relances_Infos.bt_relances_offres_export_pdf.PerformClick()
+                   Dim chemin = Path.Combine(Dossier, "export", "Vos_Relances.pdf")
+                   Dim lecteur As New iTextSharp.text.pdf.PdfReader(chemin)
+                   Assert.Equal(2, lecteur.NumberOfPages)
+                   lecteur.Close()
+                   Assert.Contains("- Site EMPLOI Suivi", TexteDuPdf(chemin))
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub Relances_listees_avec_leurs_cases_a_relancer()
         Ui.Run(Sub()
@@ -301,6 +321,9 @@ Public Class RelancesSuivisSocietesTests
                    Assert.Equal({"Bidule", "2 rue Haute", "Lyon", "0401020304", "rh@exemple.fr", "M. Martin"},
                                 Ligne(liste, "Bidule").Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.Value)))
 
+                   ' Une société sans nom, que la modification ne montre pas, reste à sa place.
+                   Dim societes = Fichier(Code, "_societes.fic")
+                   File.WriteAllLines(societes, {"/", "3 rue Basse", "Nice", "/", "/", "/"}.Concat(File.ReadAllLines(societes)))
                    ' Modifier des Adresses : une case changée puis Sauver.
                    menu.bt_societes.PerformClick()
                    menu.ModifierDesAdressesToolStripMenuItem.PerformClick()
@@ -308,9 +331,10 @@ Public Class RelancesSuivisSocietesTests
                    Cliquer(modif.DataGridView1, 2, 0)
                    modif.DataGridView1(2, 0).Value = "Grenoble"
                    modif.bt_modifier_societes_sauver.PerformClick()
-                   Assert.Equal({"Acme", "2 rue Haute", "Grenoble", "0401020304", "rh@exemple.fr", "M. Martin",
+                   Assert.Equal({"/", "3 rue Basse", "Nice", "/", "/", "/",
+                                 "Acme", "2 rue Haute", "Grenoble", "0401020304", "rh@exemple.fr", "M. Martin",
                                  "Bidule", "2 rue Haute", "Lyon", "0401020304", "rh@exemple.fr", "M. Martin"},
-                                File.ReadAllLines(Fichier(Code, "_societes.fic")))
+                                File.ReadAllLines(societes))
                    Assert.Empty(Logs())
                End Sub)
     End Sub
