@@ -213,6 +213,7 @@ Partial Public Class OFFRES_Lister
                 .HeaderMargin = xlApp.InchesToPoints(0.05)
                 .FooterMargin = xlApp.InchesToPoints(0.05)
             End With
+            xlApp.Quit()
             ProgressBar1.PerformStep()
             With oSheet.PageSetup
                 .LeftFooter = "&8&I&D / &T"

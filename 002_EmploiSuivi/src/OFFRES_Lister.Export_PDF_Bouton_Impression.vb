@@ -246,6 +246,10 @@ Partial Public Class OFFRES_Lister
             MenuStrip1.Visible = True
 
         Catch ex As Exception
+            bt_lister_offres_export_excel.Visible = True
+            bt_lister_offres_export_pdf.Visible = True
+            bt_lister_offres_fermer.Visible = True
+            MenuStrip1.Visible = True
             Dim message_erreur As String
             message_erreur = "! Erreur dans le code : log_Lister_Offres_04 !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
             FileOpen(1, "erreurs/log_Lister_Offres_04.txt", OpenMode.Output)
@@ -290,6 +294,10 @@ Partial Public Class OFFRES_Lister
             Call sauve_reussie_clignotement()
 
         Catch ex As Exception
+            bt_lister_offres_export_excel.Visible = True
+            bt_lister_offres_export_pdf.Visible = True
+            bt_lister_offres_fermer.Visible = True
+            MenuStrip1.Visible = True
             Dim message_erreur As String
             message_erreur = "! Erreur dans le code : log_Lister_Offres_05 !" & vbNewLine & vbNewLine & "Description :" & vbNewLine & ex.ToString
             FileOpen(1, "erreurs/log_Lister_Offres_05.txt", OpenMode.Output)

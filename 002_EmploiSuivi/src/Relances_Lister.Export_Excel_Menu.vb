@@ -346,6 +346,7 @@ Partial Public Class Relances_Lister
                 .FooterMargin = objApp.InchesToPoints(0.05)
 
             End With
+            objApp.Quit()
 
             ProgressBar1.PerformStep()
 

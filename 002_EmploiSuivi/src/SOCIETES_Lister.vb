@@ -344,6 +344,7 @@ Public Class SOCIETES_Lister
                 .FooterMargin = xlApp.InchesToPoints(0.05)
 
             End With
+            xlApp.Quit()
             ProgressBar1.PerformStep()
             With xlsSheet.PageSetup
                 .LeftFooter = "&8&I&D / &T"
@@ -486,8 +487,8 @@ Public Class SOCIETES_Lister
 
     Private Sub AperçuImpressionToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles AperçuImpressionToolStripMenuItem.Click
         Try
-            ' The buttons and menu are hidden while the dialog is open and shown again afterwards.
-            ' If an exception is thrown in between, they stay hidden.
+            ' The buttons and menu are hidden while the dialog is open and shown again afterwards,
+            ' also by the Catch if an exception is thrown in between.
             bt_lister_societes_export_excel.Visible = False
             bt_lister_offres_export_pdf.Visible = False
             bt_lister_offres_fermer.Visible = False
@@ -506,6 +507,10 @@ Public Class SOCIETES_Lister
             bt_lister_offres_fermer.Visible = True
             MenuStrip1.Visible = True
         Catch ex As Exception
+            bt_lister_societes_export_excel.Visible = True
+            bt_lister_offres_export_pdf.Visible = True
+            bt_lister_offres_fermer.Visible = True
+            MenuStrip1.Visible = True
             Dim msg As String = "! Erreur dans le code : log_Societe_Lister_05 !" + vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString
             FileOpen(1, "erreurs/log_Societe_Lister_05.txt", OpenMode.Output)
             Print(1, msg)
@@ -518,8 +523,8 @@ Public Class SOCIETES_Lister
 
     Private Sub ImprimerToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ImprimerToolStripMenuItem.Click
         Try
-            ' The buttons and menu are hidden while printing and shown again afterwards. If Print
-            ' throws, they stay hidden.
+            ' The buttons and menu are hidden while printing and shown again afterwards, also by
+            ' the Catch if Print throws.
             bt_lister_societes_export_excel.Visible = False
             bt_lister_offres_export_pdf.Visible = False
             bt_lister_offres_fermer.Visible = False
@@ -541,6 +546,10 @@ Public Class SOCIETES_Lister
             duree = 8
             sauve_reussie_clignotement()
         Catch ex As Exception
+            bt_lister_societes_export_excel.Visible = True
+            bt_lister_offres_export_pdf.Visible = True
+            bt_lister_offres_fermer.Visible = True
+            MenuStrip1.Visible = True
             Dim msg As String = "! Erreur dans le code : log_Societe_Lister_06 !" + vbCrLf + vbCrLf + "Description :" + vbCrLf + ex.ToString
             FileOpen(1, "erreurs/log_Societe_Lister_06.txt", OpenMode.Output)
             Print(1, msg)
@@ -675,6 +684,7 @@ Public Class SOCIETES_Lister
                 .FooterMargin = xlApp.InchesToPoints(0.05)
 
             End With
+            xlApp.Quit()
             ProgressBar1.PerformStep()
             With xlsSheet.PageSetup
                 .LeftFooter = "&8&I&D / &T"
